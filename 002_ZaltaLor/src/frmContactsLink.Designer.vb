@@ -1,0 +1,208 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmContactsLink
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim Tool1 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Close")
+        Dim Tool2 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Link")
+        Dim Tool5 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Close")
+        Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
+        Dim Tool6 As Infragistics.Win.UltraWinToolbars.ButtonTool = New Infragistics.Win.UltraWinToolbars.ButtonTool("Link")
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmContactsLink))
+        Me.cboFilter = New System.Windows.Forms.ComboBox
+        Me.lblFilter = New System.Windows.Forms.Label
+        Me.cmdLink = New System.Windows.Forms.Button
+        Me.cmdClose = New System.Windows.Forms.Button
+        Me.lvwContacts = New System.Windows.Forms.ListView
+        Me.editToolbar = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
+        Me.frmContactsLink_Fill_Panel = New System.Windows.Forms.Panel
+        Me._frmContactsLink_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._frmContactsLink_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._frmContactsLink_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+        CType(Me.editToolbar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.frmContactsLink_Fill_Panel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'cboFilter
+        '
+        Me.cboFilter.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cboFilter.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboFilter.FormattingEnabled = True
+        Me.cboFilter.Items.AddRange(New Object() {"My Contacts", "All Contacts"})
+        Me.cboFilter.Location = New System.Drawing.Point(358, 12)
+        Me.cboFilter.Name = "cboFilter"
+        Me.cboFilter.Size = New System.Drawing.Size(153, 21)
+        Me.cboFilter.TabIndex = 37
+        '
+        'lblFilter
+        '
+        Me.lblFilter.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblFilter.AutoSize = True
+        Me.lblFilter.BackColor = System.Drawing.Color.Transparent
+        Me.lblFilter.Location = New System.Drawing.Point(311, 15)
+        Me.lblFilter.Name = "lblFilter"
+        Me.lblFilter.Size = New System.Drawing.Size(32, 13)
+        Me.lblFilter.TabIndex = 36
+        Me.lblFilter.Text = "Filter:"
+        '
+        'cmdLink
+        '
+        Me.cmdLink.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdLink.Location = New System.Drawing.Point(317, 252)
+        Me.cmdLink.Name = "cmdLink"
+        Me.cmdLink.Size = New System.Drawing.Size(94, 23)
+        Me.cmdLink.TabIndex = 35
+        Me.cmdLink.Text = "&Link"
+        Me.cmdLink.UseVisualStyleBackColor = True
+        '
+        'cmdClose
+        '
+        Me.cmdClose.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmdClose.Location = New System.Drawing.Point(417, 252)
+        Me.cmdClose.Name = "cmdClose"
+        Me.cmdClose.Size = New System.Drawing.Size(94, 23)
+        Me.cmdClose.TabIndex = 34
+        Me.cmdClose.Text = "&Close"
+        Me.cmdClose.UseVisualStyleBackColor = True
+        '
+        'lvwContacts
+        '
+        Me.lvwContacts.AllowColumnReorder = True
+        Me.lvwContacts.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or (System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right)), System.Windows.Forms.AnchorStyles)
+        Me.lvwContacts.FullRowSelect = True
+        Me.lvwContacts.HideSelection = False
+        Me.lvwContacts.Location = New System.Drawing.Point(12, 39)
+        Me.lvwContacts.Name = "lvwContacts"
+        Me.lvwContacts.Size = New System.Drawing.Size(499, 207)
+        Me.lvwContacts.TabIndex = 33
+        Me.lvwContacts.UseCompatibleStateImageBehavior = False
+        Me.lvwContacts.View = System.Windows.Forms.View.Details
+        '
+        'editToolbar
+        '
+        Me.editToolbar.DesignerFlags = 1
+        Me.editToolbar.DockWithinContainer = Me
+        Me.editToolbar.Ribbon.ApplicationMenu.ToolAreaLeft.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {Tool1, Tool2})
+        Me.editToolbar.Ribbon.Visible = True
+        Appearance1.Image = CType(resources.GetObject("Appearance1.Image"), Object)
+        Tool5.SharedProps.AppearancesLarge.Appearance = Appearance1
+        Tool5.SharedProps.Caption = "Close"
+        Tool5.SharedProps.DescriptionOnMenu = "Close current window."
+        Tool6.SharedProps.Caption = "Link"
+        Tool6.SharedProps.DescriptionOnMenu = "Create item link."
+        Me.editToolbar.Tools.AddRange(New Infragistics.Win.UltraWinToolbars.ToolBase() {Tool5, Tool6})
+        '
+        'frmContactsLink_Fill_Panel
+        '
+        Me.frmContactsLink_Fill_Panel.Controls.Add(Me.cboFilter)
+        Me.frmContactsLink_Fill_Panel.Controls.Add(Me.lblFilter)
+        Me.frmContactsLink_Fill_Panel.Controls.Add(Me.cmdLink)
+        Me.frmContactsLink_Fill_Panel.Controls.Add(Me.cmdClose)
+        Me.frmContactsLink_Fill_Panel.Controls.Add(Me.lvwContacts)
+        Me.frmContactsLink_Fill_Panel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.frmContactsLink_Fill_Panel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.frmContactsLink_Fill_Panel.Location = New System.Drawing.Point(4, 51)
+        Me.frmContactsLink_Fill_Panel.Name = "frmContactsLink_Fill_Panel"
+        Me.frmContactsLink_Fill_Panel.Size = New System.Drawing.Size(523, 287)
+        Me.frmContactsLink_Fill_Panel.TabIndex = 0
+        '
+        '_frmContactsLink_Toolbars_Dock_Area_Left
+        '
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Left
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.InitialResizeAreaExtent = 4
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.Location = New System.Drawing.Point(0, 51)
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.Name = "_frmContactsLink_Toolbars_Dock_Area_Left"
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.Size = New System.Drawing.Size(4, 287)
+        Me._frmContactsLink_Toolbars_Dock_Area_Left.ToolbarsManager = Me.editToolbar
+        '
+        '_frmContactsLink_Toolbars_Dock_Area_Right
+        '
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Right
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.InitialResizeAreaExtent = 4
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.Location = New System.Drawing.Point(527, 51)
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.Name = "_frmContactsLink_Toolbars_Dock_Area_Right"
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.Size = New System.Drawing.Size(4, 287)
+        Me._frmContactsLink_Toolbars_Dock_Area_Right.ToolbarsManager = Me.editToolbar
+        '
+        '_frmContactsLink_Toolbars_Dock_Area_Top
+        '
+        Me._frmContactsLink_Toolbars_Dock_Area_Top.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frmContactsLink_Toolbars_Dock_Area_Top.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._frmContactsLink_Toolbars_Dock_Area_Top.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Top
+        Me._frmContactsLink_Toolbars_Dock_Area_Top.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frmContactsLink_Toolbars_Dock_Area_Top.Location = New System.Drawing.Point(0, 0)
+        Me._frmContactsLink_Toolbars_Dock_Area_Top.Name = "_frmContactsLink_Toolbars_Dock_Area_Top"
+        Me._frmContactsLink_Toolbars_Dock_Area_Top.Size = New System.Drawing.Size(531, 51)
+        Me._frmContactsLink_Toolbars_Dock_Area_Top.ToolbarsManager = Me.editToolbar
+        '
+        '_frmContactsLink_Toolbars_Dock_Area_Bottom
+        '
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.AccessibleRole = System.Windows.Forms.AccessibleRole.Grouping
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.BackColor = System.Drawing.Color.FromArgb(CType(CType(191, Byte), Integer), CType(CType(219, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.DockedPosition = Infragistics.Win.UltraWinToolbars.DockedPosition.Bottom
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.ForeColor = System.Drawing.SystemColors.ControlText
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.InitialResizeAreaExtent = 4
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.Location = New System.Drawing.Point(0, 338)
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.Name = "_frmContactsLink_Toolbars_Dock_Area_Bottom"
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.Size = New System.Drawing.Size(531, 4)
+        Me._frmContactsLink_Toolbars_Dock_Area_Bottom.ToolbarsManager = Me.editToolbar
+        '
+        'frmContactsLink
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(531, 342)
+        Me.Controls.Add(Me.frmContactsLink_Fill_Panel)
+        Me.Controls.Add(Me._frmContactsLink_Toolbars_Dock_Area_Left)
+        Me.Controls.Add(Me._frmContactsLink_Toolbars_Dock_Area_Right)
+        Me.Controls.Add(Me._frmContactsLink_Toolbars_Dock_Area_Top)
+        Me.Controls.Add(Me._frmContactsLink_Toolbars_Dock_Area_Bottom)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MinimumSize = New System.Drawing.Size(531, 342)
+        Me.Name = "frmContactsLink"
+        Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Show
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Link Contacts"
+        CType(Me.editToolbar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.frmContactsLink_Fill_Panel.ResumeLayout(False)
+        Me.frmContactsLink_Fill_Panel.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents cboFilter As System.Windows.Forms.ComboBox
+    Friend WithEvents lblFilter As System.Windows.Forms.Label
+    Friend WithEvents cmdLink As System.Windows.Forms.Button
+    Friend WithEvents cmdClose As System.Windows.Forms.Button
+    Friend WithEvents lvwContacts As System.Windows.Forms.ListView
+    Friend WithEvents editToolbar As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents frmContactsLink_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents _frmContactsLink_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmContactsLink_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmContactsLink_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmContactsLink_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+End Class

@@ -1,0 +1,135 @@
+Option Explicit On 
+
+Imports System.Windows.Forms
+
+Module modCommon
+    Public mIntSelectedCol As Integer
+
+    Public Sub LoadDatFile()
+        Dim objStreamReader As IO.StreamReader
+        Dim strTitle As String
+
+        Try
+            ' The file holds four lines: a title, the IP, a title, the port. The titles are read
+            ' only to be skipped.
+            objStreamReader = New IO.StreamReader(My.Application.Info.DirectoryPath & "\connect.dat")
+
+            strTitle = objStreamReader.ReadLine
+            frmMain.strServerIP = objStreamReader.ReadLine()
+            strTitle = objStreamReader.ReadLine
+            frmMain.strServerPort = objStreamReader.ReadLine()
+            objStreamReader.Close()
+
+        Catch eX As Exception
+            frmMain.strServerIP = Nothing
+            frmMain.strServerPort = Nothing
+        End Try
+
+    End Sub
+
+    Public Sub SaveDatFile(ByVal strIP As String, ByVal strPort As String)
+        ' Opened outside the Try, so a failure to create the file reaches the caller.
+        Dim objStreamWriter As New IO.StreamWriter(My.Application.Info.DirectoryPath & "\connect.dat")
+
+        Try
+            ' These title lines are what LoadDatFile skips, so the four-line order must match.
+            objStreamWriter.WriteLine("[JaldetiaCM Enterprise Server IP Address]")
+            objStreamWriter.WriteLine(strIP)
+            objStreamWriter.WriteLine("[JaldetiaCM Enterprise Server Port]")
+            objStreamWriter.WriteLine(strPort)
+            objStreamWriter.Flush()
+            objStreamWriter.Close()
+        Catch eX As Exception
+            objStreamWriter.Close()
+        End Try
+    End Sub
+
+    Public Class SortClass
+        Implements System.Collections.IComparer
+
+        Private mColumn As Integer
+        Private mSortType As Integer
+        Private m_bAltSort As Boolean
+
+        Public Property column() As Integer
+            Get
+                Return mColumn
+            End Get
+            Set(ByVal Value As Integer)
+                mColumn = Value
+            End Set
+        End Property
+
+        Public Property SortType() As Integer
+            Get
+                Return mSortType
+            End Get
+            Set(ByVal Value As Integer)
+                mSortType = Value
+            End Set
+        End Property
+
+        Public Property AltSort() As Boolean
+            Get
+                Return m_bAltSort
+            End Get
+            Set(ByVal Value As Boolean)
+                m_bAltSort = Value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Returns 0, meaning equal, whenever a sub-item is missing or its text does not convert,
+        ''' since the Catch leaves Result unset.
+        ''' </summary>
+        Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements System.Collections.IComparer.Compare
+            Dim lvwItem_x As ListViewItem
+            Dim lvwItem_y As ListViewItem
+            Dim Result As Integer
+
+            lvwItem_x = CType(x, ListViewItem)
+            lvwItem_y = CType(y, ListViewItem)
+
+            Try
+                ' 1 is text, 2 is date, 3 is numeric; any other value sorts as text. AltSort
+                ' reverses each order.
+                Select Case mSortType
+                    Case 1     'Text
+                        If m_bAltSort Then
+                            Result = String.Compare(lvwItem_y.SubItems(mColumn).Text, lvwItem_x.SubItems(mColumn).Text)
+                        Else
+                            Result = String.Compare(lvwItem_x.SubItems(mColumn).Text, lvwItem_y.SubItems(mColumn).Text)
+                        End If
+                    Case 2     'Date
+                        If m_bAltSort Then
+                            ' Alternate sort swaps the DateDiff arguments, giving newest first.
+                            ' Text that cannot be read as a date throws, leaving Result at 0.
+                            Result = CType(DateDiff(DateInterval.Day, lvwItem_x.SubItems(mColumn).Text, lvwItem_y.SubItems(mColumn).Text), Integer)
+                        Else
+                            ' DateDiff(y, x) is x minus y in days, so if x is 7 days after y the
+                            ' result is 7 and x sorts after y (oldest first).
+                            Result = CType(DateDiff(DateInterval.Day, lvwItem_y.SubItems(mColumn).Text, lvwItem_x.SubItems(mColumn).Text), Integer)
+                        End If
+                    Case 3     'Numeric
+                        If m_bAltSort Then
+                            ' Both texts are converted to numbers for the subtraction. Integer
+                            ' conversion rounds, so values 0.4 apart give 0 and compare as equal.
+                            Result = CType(lvwItem_y.SubItems(mColumn).Text - lvwItem_x.SubItems(mColumn).Text, Integer)
+                        Else
+                            Result = CType(lvwItem_x.SubItems(mColumn).Text - lvwItem_y.SubItems(mColumn).Text, Integer)
+                        End If
+                    Case Else   'Text
+                        If m_bAltSort Then
+                            Result = String.Compare(lvwItem_y.SubItems(mColumn).Text, lvwItem_x.SubItems(mColumn).Text)
+                        Else
+                            Result = String.Compare(lvwItem_x.SubItems(mColumn).Text, lvwItem_y.SubItems(mColumn).Text)
+                        End If
+                End Select
+            Catch ex As Exception
+            End Try
+
+            Return Result
+        End Function
+    End Class
+
+End Module
