@@ -877,7 +877,7 @@ Public Class Accounts
         End Try
 
     End Function
-    Public Function UpdateAccountsCustomFields(ByVal strUpdateQuery As String) As Integer
+    Public Function UpdateAccountsCustomFields(ByVal strUpdateQuery As String) As Integer Implements WelraNex.Accounts.UpdateAccountsCustomFields
         ServerConnection.CheckConnection()
         Dim rsCustomFields As New Recordset
 

@@ -1,7 +1,7 @@
 Imports System
 Imports System.EventArgs
 Imports System.ComponentModel
-Imports CalreZo.Server_Connection
+Imports CalreZo.Common
 Imports CalreZo.AdminCustom
 Imports CalreZo.Accounts
 Imports CalreZo.Contacts
@@ -10,12 +10,12 @@ Imports System.Data.OleDb
 Public Class Activities
     Inherits System.MarshalByRefObject
     Implements WelraNex.Activities
-    Private Event LibCalled() Implements WelraNex.Activities.LibActivitiesCalled
-    Private ServerConnection As New Server_Connection.Common
-    Private AdminCustom As New AdminCustom.AdminCustom
-    Private Sales As New Sales.Sales
-    Private Contacts As New Contacts.Contacts
-    Private Accounts As New Accounts.Accounts
+    Private Event LibCalled(ByVal message As String) Implements WelraNex.Activities.LibActivitiesCalled
+    Private ServerConnection As New Common
+    Private AdminCustom As New AdminCustom
+    Private Sales As New Sales
+    Private Contacts As New Contacts
+    Private Accounts As New Accounts
 
 
     Public Function ListActivities(ByVal strFilter As String) As DataSet Implements WelraNex.Activities.ListActivities

@@ -1,4 +1,3 @@
-Imports WelraNex.AdminCustom
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
 Imports System.Convert
@@ -35,7 +34,7 @@ Public Class AdminCustom
             Return ds
         End Try
     End Function
-    Public Sub AddLog(ByVal intLevel As Integer, ByVal strMessage As String, ByVal intErrorNumber As Integer, ByVal strUsername As String)
+    Public Sub AddLog(ByVal intLevel As Integer, ByVal strMessage As String, ByVal intErrorNumber As Integer, ByVal strUsername As String) Implements WelraNex.AdminCustom.AddLog
         Dim strCurrentDate As String
         Dim strSQL As String
 

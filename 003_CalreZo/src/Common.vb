@@ -49,7 +49,7 @@ Public Class Common
         For i = 1 To length Step 3
             s = Val(Mid$(Encrypted, point, 3))
             point += 3
-            Ret = Ret & Chr$(CInt(s))
+            Ret = Ret & Chr(CInt(s))
         Next i
 
         Return Ret
@@ -85,7 +85,7 @@ Public Class Common
 
         End Try
     End Sub
-    Public Sub LoadDatFile() Implements WelraNex.Common.LoadDatFile
+    Public Sub LoadDatFile()
         Try
             ' Read the dat file
             Dim datFileName As String
@@ -113,7 +113,7 @@ Public Class Common
     Public Sub SaveDatFile(ByVal strConnectionString As String) Implements WelraNex.Common.SaveDatFile
 
     End Sub
-    Public Function to_sql(ByVal Value As Object, ByVal DataType As Object) As String Implements WelraNex.Common.to_sql
+    Public Function to_sql(ByVal Value As Object, ByVal DataType As Object) As String
 
         If Value = Nothing Then
             to_sql = "NULL"
@@ -126,7 +126,7 @@ Public Class Common
         End If
 
     End Function
-    Public Function ReadServerConnectRegistryKey() As String Implements WelraNex.Common.ReadServerConnectRegistryKey
+    Public Function ReadServerConnectRegistryKey() As String
         Try
             Dim serverConnectFile As String = Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\DorvoTor\DorvoTor Server\", "server_connect_path", "")
             If serverConnectFile = "" Then

@@ -383,7 +383,7 @@ Public Class Contacts
     End Function
 
     'link supportcaase to the contact
-    Public Function LinkSupportCaseContact(ByVal intContactID As Integer, ByVal intCaseID As Integer) As Integer Implements WelraNex.Contacts.LinkSupportCaseContact
+    Public Function LinkSupportCaseContact(ByVal intContactID As Integer, ByVal intCaseID As Integer) As Integer
         Dim rs As New ADODB.Recordset
         Dim sSQL As String = ""
         Dim strDateLinked As String

@@ -291,7 +291,7 @@ Public Class CustomerService
     End Function
 
     '   Getting the query based on the foldder queries
-    Public Function GetSupportCaseFolderQuery(ByVal intSupportFolderID As Integer) As String
+    Public Function GetSupportCaseFolderQuery(ByVal intSupportFolderID As Integer) As String Implements WelraNex.CustomerService.GetSupportCaseFolderQuery
         Dim rsFolders As New ADODB.Recordset
         Dim Retvalue As String = ""
         ServerConnection.CheckConnection()
@@ -349,7 +349,7 @@ Public Class CustomerService
     ''' <summary>
     ''' If user setup the custom field in the contact window, we must add the control fields query while update the contact data
     ''' </summary>
-    Public Function UpdateSupportCaseCustomFields(ByVal strUpdateQuery As String) As Integer
+    Public Function UpdateSupportCaseCustomFields(ByVal strUpdateQuery As String) As Integer Implements WelraNex.CustomerService.UpdateSupportCaseCustomFields
         ServerConnection.CheckConnection()
         Dim strRecordset() As String
         Dim i, intCount As Integer

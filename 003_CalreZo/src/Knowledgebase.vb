@@ -1,12 +1,11 @@
 Imports ADODB
 Imports System.Data.OleDb
 Imports System.Data
-Imports WelraNex.Knowledgebase
 
 Public Class Knowledgebase
     Inherits MarshalByRefObject
     Implements WelraNex.Knowledgebase
-    Private Event LibCalled As LibKnowledgebaseCalledEventHandler Implements WelraNex.Knowledgebase.LibKnowledgebaseCalled
+    Private Event LibCalled As WelraNex.Knowledgebase.LibKnowledgebaseCalledEventHandler Implements WelraNex.Knowledgebase.LibKnowledgebaseCalled
     Dim ServerConnection As New Common()
     Dim AdminCustom As New AdminCustom()
     Public Function ListKB(ByVal strFilter As String) As DataSet Implements WelraNex.Knowledgebase.ListKB

@@ -1,8 +1,7 @@
 Imports ADODB
-Imports WelraNex.Library
 
 Public Class Library
     Inherits MarshalByRefObject
     Implements WelraNex.Library
-    Private Event LibCalled As LibLibraryCalledEventHandler Implements WelraNex.Library.LibLibraryCalled
+    Private Event LibCalled As WelraNex.Library.LibLibraryCalledEventHandler Implements WelraNex.Library.LibLibraryCalled
 End Class

@@ -1,8 +1,7 @@
 Imports ADODB
-Imports WelraNex.Marketing
 
 Public Class Marketing
     Inherits MarshalByRefObject
     Implements WelraNex.Marketing
-    Private Event LibCalled As LibMarketingCalledEventHandler Implements WelraNex.Marketing.LibMarketingCalled
+    Private Event LibCalled As WelraNex.Marketing.LibMarketingCalledEventHandler Implements WelraNex.Marketing.LibMarketingCalled
 End Class

@@ -5,7 +5,7 @@ Imports WelraNex
 Public Class Products
     Inherits MarshalByRefObject
     Implements WelraNex.Products
-    Private Event LibCalled() Implements WelraNex.Products.LibProductsCalled
+    Private Event LibCalled(ByVal message As String) Implements WelraNex.Products.LibProductsCalled
     Dim ServerConnection As New Common
     Dim AdminCustom As New AdminCustom
 

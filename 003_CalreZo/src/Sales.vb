@@ -11,7 +11,7 @@ Public Class Sales
     Dim Accounts As New Accounts
 
 #Region "Leads"
-    Public Function ListLeads(ByVal strFilter As String, ByVal intLeadFolderID As Integer) As DataSet
+    Public Function ListLeads(ByVal strFilter As String, ByVal intLeadFolderID As Integer) As DataSet Implements WelraNex.Sales.ListLeads
         Dim dsLeads As New DataSet
         Dim dpLeads As New OleDb.OleDbDataAdapter
         Dim rsLeads As New ADODB.Recordset
@@ -66,7 +66,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function AddLead(ByVal intAssignedTo As Integer, ByVal strName As String, ByVal strAddress As String, ByVal strCountry As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strContactName As String, ByVal strEMail As String, ByVal strRequirments As String, ByVal strNotes As String, ByVal intActive As Integer, ByVal intWon As Integer, ByVal intLost As Integer, ByVal intSusp As Integer, ByVal strstdate As String, ByVal strstreason As String, ByVal intCreatedBy As Integer, ByVal intDeleted As Integer, ByVal intLinkOppID As Integer, ByVal strzipcode As String, ByVal strState As String) As Integer
+    Public Function AddLead(ByVal intAssignedTo As Integer, ByVal strName As String, ByVal strAddress As String, ByVal strCountry As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strContactName As String, ByVal strEMail As String, ByVal strRequirments As String, ByVal strNotes As String, ByVal intActive As Integer, ByVal intWon As Integer, ByVal intLost As Integer, ByVal intSusp As Integer, ByVal strstdate As String, ByVal strstreason As String, ByVal intCreatedBy As Integer, ByVal intDeleted As Integer, ByVal intLinkOppID As Integer, ByVal strzipcode As String, ByVal strState As String) As Integer Implements WelraNex.Sales.AddLead
         Dim rsLeads As New ADODB.Recordset
         Dim strDateCreated, strLeadID As String
 
@@ -123,7 +123,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function UpdateLead(ByVal intLeadID As Integer, ByVal intAssignedTo As Integer, ByVal strName As String, ByVal strAddress As String, ByVal strCountry As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strContactName As String, ByVal strEMail As String, ByVal strRequirments As String, ByVal strNotes As String, ByVal intActive As Integer, ByVal intWon As Integer, ByVal intLost As Integer, ByVal intSusp As Integer, ByVal strstdate As String, ByVal strstreason As String, ByVal intCreatedBy As Integer, ByVal intDeleted As Integer, ByVal strzipcode As String, ByVal strState As String) As Integer
+    Public Function UpdateLead(ByVal intLeadID As Integer, ByVal intAssignedTo As Integer, ByVal strName As String, ByVal strAddress As String, ByVal strCountry As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strContactName As String, ByVal strEMail As String, ByVal strRequirments As String, ByVal strNotes As String, ByVal intActive As Integer, ByVal intWon As Integer, ByVal intLost As Integer, ByVal intSusp As Integer, ByVal strstdate As String, ByVal strstreason As String, ByVal intCreatedBy As Integer, ByVal intDeleted As Integer, ByVal strzipcode As String, ByVal strState As String) As Integer Implements WelraNex.Sales.UpdateLead
         Dim rsLeads As New ADODB.Recordset
 
         ServerConnection.CheckConnection()
@@ -169,7 +169,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function DeleteLead(ByVal intLeadID As Integer, ByVal strLeadListID As String) As Integer
+    Public Function DeleteLead(ByVal intLeadID As Integer, ByVal strLeadListID As String) As Integer Implements WelraNex.Sales.DeleteLead
         Dim arrLeadID, strLeads() As String
         Dim intLeadCount, intCounter As Integer
 
@@ -199,7 +199,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function DeactivateLead(ByVal intLeadID As Integer, ByVal strLeadListID As String) As Integer
+    Public Function DeactivateLead(ByVal intLeadID As Integer, ByVal strLeadListID As String) As Integer Implements WelraNex.Sales.DeactivateLead
         Dim arrLeadID, strLeads() As String
         Dim intLeadCount, intCounter As Integer
 
@@ -230,7 +230,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function GetLeadPreview(ByVal intLeadID As Integer) As DataSet
+    Public Function GetLeadPreview(ByVal intLeadID As Integer) As DataSet Implements WelraNex.Sales.GetLeadPreview
         Dim dsLeads As New DataSet
         Dim dpLeads As New OleDb.OleDbDataAdapter
         Dim rsLeads As New ADODB.Recordset
@@ -253,7 +253,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function GetLeadForEdit(ByVal intLeadID As Integer) As DataSet
+    Public Function GetLeadForEdit(ByVal intLeadID As Integer) As DataSet Implements WelraNex.Sales.GetLeadForEdit
         Dim dsLeads As New DataSet
         Dim dpLeads As New OleDb.OleDbDataAdapter
         Dim rsLeads As New ADODB.Recordset
@@ -276,7 +276,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function ListActivitiesForLead(ByVal intLeadID As Integer) As DataSet
+    Public Function ListActivitiesForLead(ByVal intLeadID As Integer) As DataSet Implements WelraNex.Sales.ListActivitiesForLead
         Dim dsActivities As New DataSet
         Dim dpActivities As New OleDb.OleDbDataAdapter
         Dim rsActivities As New ADODB.Recordset
@@ -300,7 +300,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function ListLeadsFolders(ByVal intUserID As Integer) As DataSet
+    Public Function ListLeadsFolders(ByVal intUserID As Integer) As DataSet Implements WelraNex.Sales.ListLeadsFolders
         Dim dsLeadsFolders As New DataSet
         Dim dpLeadsFolders As New OleDb.OleDbDataAdapter
         Dim rsLeadsFolders As New ADODB.Recordset
@@ -324,7 +324,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function GetLeadsFolderQuery(ByVal intLeadsFolderID As Integer) As String
+    Public Function GetLeadsFolderQuery(ByVal intLeadsFolderID As Integer) As String Implements WelraNex.Sales.GetLeadsFolderQuery
         Dim rsLeadsSearch As New ADODB.Recordset, strWhere As String = ""
         Dim strFieldValue, strJoinValue As String
         Dim strFieldType, objCount As Object
@@ -383,7 +383,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function PromoteLeadToOpp(ByVal intLeadID As Integer, ByVal strLeadName As String, ByVal intAssignedTo As Integer) As String
+    Public Function PromoteLeadToOpp(ByVal intLeadID As Integer, ByVal strLeadName As String, ByVal intAssignedTo As Integer) As String Implements WelraNex.Sales.PromoteLeadToOpp
         Dim rsLeads As New ADODB.Recordset, rsOpp As ADODB.Recordset
         Dim intNewOppID, intContactMan, intEcoContactID, intTechContact, intUserContact, intCoAContact As Integer
         Dim strName, strAddress, strZipCode, strCountry, strContactName, strEMail, strPhone, strFax, strMobile, strDate, strRequirments, strNotes, strState As String
@@ -619,7 +619,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function ListContactsForLead(ByVal intLeadID As Integer) As DataSet
+    Public Function ListContactsForLead(ByVal intLeadID As Integer) As DataSet Implements WelraNex.Sales.ListContactsForLead
         Dim dsContacts As New DataSet
         Dim dpContacts As New OleDb.OleDbDataAdapter
         Dim rsContacts As New ADODB.Recordset
@@ -643,7 +643,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function LinkLead(ByVal intLeadID As Integer, ByVal intAccountID As Integer, ByVal intContactID As Integer) As Integer
+    Public Function LinkLead(ByVal intLeadID As Integer, ByVal intAccountID As Integer, ByVal intContactID As Integer) As Integer Implements WelraNex.Sales.LinkLead
         Dim rsLeadsLink As New ADODB.Recordset, strWhere As String = ""
         Dim strDate, strLinkID As String
 
@@ -703,7 +703,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function DeleteLeadLink(ByVal intLeadID As Integer, ByVal intAccountID As Integer, ByVal intContactID As Integer) As Integer
+    Public Function DeleteLeadLink(ByVal intLeadID As Integer, ByVal intAccountID As Integer, ByVal intContactID As Integer) As Integer Implements WelraNex.Sales.DeleteLeadLink
         Dim strWhere As String = ""
 
         ServerConnection.CheckConnection()
@@ -729,7 +729,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function CheckLeadsDuplicateData(ByVal strName As String, ByVal strEMail As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strReq As String, ByVal strContactName As String) As String
+    Public Function CheckLeadsDuplicateData(ByVal strName As String, ByVal strEMail As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strReq As String, ByVal strContactName As String) As String Implements WelraNex.Sales.CheckLeadsDuplicateData
         Dim rsChecks, rsData As New ADODB.Recordset, strResults As String = ""
 
         ServerConnection.CheckConnection()
@@ -836,7 +836,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function SearchForLeadID(ByVal strEMail As String) As String
+    Public Function SearchForLeadID(ByVal strEMail As String) As String Implements WelraNex.Sales.SearchForLeadID
         Dim rsLeads As New ADODB.Recordset
         Dim intContactID, intAccountNameCheck As Integer
         Dim arrEMailData() As String, strAccountNameCheck, strContactName As String
@@ -893,7 +893,7 @@ Public Class Sales
 #End Region
 
 #Region "Opps"
-    Public Function ListOpps(ByVal strFilter As String, ByVal intOppFolderID As Integer) As DataSet
+    Public Function ListOpps(ByVal strFilter As String, ByVal intOppFolderID As Integer) As DataSet Implements WelraNex.Sales.ListOpps
         Dim dsOpps As New DataSet
         Dim dpOpps As New OleDb.OleDbDataAdapter
         Dim rsOpps As New ADODB.Recordset
@@ -946,7 +946,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function AddOpp(ByVal intAssignedTo As Integer, ByVal strName As String, ByVal strAddress As String, ByVal strCountry As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strContactName As String, ByVal strEMail As String, ByVal strRequirments As String, ByVal strNotes As String, ByVal intActive As Integer, ByVal intWon As Integer, ByVal intLost As Integer, ByVal intSusp As Integer, ByVal strstdate As String, ByVal strstreason As String, ByVal intCreatedBy As Integer, ByVal intQualifiedBy As Integer, ByVal intQualified As Integer, ByVal intStatusID As Integer, ByVal intPercOfClose As Integer, ByVal intRanking As Integer, ByVal strValue As String, ByVal strCurrency As String, ByVal strCloseDate As String, ByVal intDeleted As Integer, ByVal intLinkLeadID As Integer, ByVal intLinkContactID As Integer, ByVal intLinkAccountID As Integer, ByVal strzipcode As String, ByVal strState As String) As Integer
+    Public Function AddOpp(ByVal intAssignedTo As Integer, ByVal strName As String, ByVal strAddress As String, ByVal strCountry As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strContactName As String, ByVal strEMail As String, ByVal strRequirments As String, ByVal strNotes As String, ByVal intActive As Integer, ByVal intWon As Integer, ByVal intLost As Integer, ByVal intSusp As Integer, ByVal strstdate As String, ByVal strstreason As String, ByVal intCreatedBy As Integer, ByVal intQualifiedBy As Integer, ByVal intQualified As Integer, ByVal intStatusID As Integer, ByVal intPercOfClose As Integer, ByVal intRanking As Integer, ByVal strValue As String, ByVal strCurrency As String, ByVal strCloseDate As String, ByVal intDeleted As Integer, ByVal intLinkLeadID As Integer, ByVal intLinkContactID As Integer, ByVal intLinkAccountID As Integer, ByVal strzipcode As String, ByVal strState As String) As Integer Implements WelraNex.Sales.AddOpp
         Dim rsOpp As New ADODB.Recordset
         Dim strDateCreated, strOppID As String
 
@@ -1015,7 +1015,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function UpdateOpp(ByVal intOppID As Integer, ByVal intAssignedTo As Integer, ByVal strName As String, ByVal strAddress As String, ByVal strCountry As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strContactName As String, ByVal strEMail As String, ByVal strRequirments As String, ByVal strNotes As String, ByVal intActive As Integer, ByVal intWon As Integer, ByVal intLost As Integer, ByVal intSusp As Integer, ByVal strstdate As String, ByVal strstreason As String, ByVal intCreatedBy As Integer, ByVal intQualifiedBy As Integer, ByVal intQualified As Integer, ByVal intStatusID As Integer, ByVal intPercOfClose As Integer, ByVal intRanking As Integer, ByVal strValue As String, ByVal strCurrency As String, ByVal strCloseDate As String, ByVal intDeleted As Integer, ByVal strCustomFieldsQuery As String, ByVal strzipcode As String, ByVal strState As String) As Integer
+    Public Function UpdateOpp(ByVal intOppID As Integer, ByVal intAssignedTo As Integer, ByVal strName As String, ByVal strAddress As String, ByVal strCountry As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strContactName As String, ByVal strEMail As String, ByVal strRequirments As String, ByVal strNotes As String, ByVal intActive As Integer, ByVal intWon As Integer, ByVal intLost As Integer, ByVal intSusp As Integer, ByVal strstdate As String, ByVal strstreason As String, ByVal intCreatedBy As Integer, ByVal intQualifiedBy As Integer, ByVal intQualified As Integer, ByVal intStatusID As Integer, ByVal intPercOfClose As Integer, ByVal intRanking As Integer, ByVal strValue As String, ByVal strCurrency As String, ByVal strCloseDate As String, ByVal intDeleted As Integer, ByVal strCustomFieldsQuery As String, ByVal strzipcode As String, ByVal strState As String) As Integer Implements WelraNex.Sales.UpdateOpp
         Dim rsOpp As New ADODB.Recordset
 
         ServerConnection.CheckConnection()
@@ -1073,7 +1073,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function DeleteOpp(ByVal intOppID As Integer, ByVal strOppListID As String) As Integer
+    Public Function DeleteOpp(ByVal intOppID As Integer, ByVal strOppListID As String) As Integer Implements WelraNex.Sales.DeleteOpp
         Dim arrOppID, strOpps() As String
         Dim intOppCount, intCounter As Integer
 
@@ -1103,7 +1103,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function DeactivateOpp(ByVal intOppID As Integer, ByVal strOppListID As String) As Integer
+    Public Function DeactivateOpp(ByVal intOppID As Integer, ByVal strOppListID As String) As Integer Implements WelraNex.Sales.DeactivateOpp
         Dim arrOppID, strOpps() As String
         Dim intOppCount, intCounter As Integer
 
@@ -1134,7 +1134,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function GetOppPreview(ByVal intOppID As Integer) As DataSet
+    Public Function GetOppPreview(ByVal intOppID As Integer) As DataSet Implements WelraNex.Sales.GetOppPreview
         Dim dsOpp As New DataSet
         Dim dpOpp As New OleDb.OleDbDataAdapter
         Dim rsOpp As New ADODB.Recordset
@@ -1158,7 +1158,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function GetOppForEdit(ByVal intOppID As Integer) As DataSet
+    Public Function GetOppForEdit(ByVal intOppID As Integer) As DataSet Implements WelraNex.Sales.GetOppForEdit
         Dim dsOpp As New DataSet
         Dim dpOpp As New OleDb.OleDbDataAdapter
         Dim rsOpp As New ADODB.Recordset
@@ -1182,7 +1182,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function UpdateOppCustomFields(ByVal strUpdateQuery As String) As Integer
+    Public Function UpdateOppCustomFields(ByVal strUpdateQuery As String) As Integer Implements WelraNex.Sales.UpdateOppCustomFields
         ServerConnection.CheckConnection()
 
         Dim rsOpp As New ADODB.Recordset
@@ -1210,7 +1210,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function ListOppStatus(ByVal strFilter As String) As DataSet
+    Public Function ListOppStatus(ByVal strFilter As String) As DataSet Implements WelraNex.Sales.ListOppStatus
         Dim dsOppsStatus As New DataSet
         Dim dpOppsStatus As New OleDb.OleDbDataAdapter
         Dim rsOppsStatus As New ADODB.Recordset
@@ -1234,7 +1234,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function ListActivitiesForOpp(ByVal intOppID As Integer) As DataSet
+    Public Function ListActivitiesForOpp(ByVal intOppID As Integer) As DataSet Implements WelraNex.Sales.ListActivitiesForOpp
         Dim dsActivities As New DataSet
         Dim dpActivities As New OleDb.OleDbDataAdapter
         Dim rsActivities As New ADODB.Recordset
@@ -1258,7 +1258,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function LinkOpportunity(ByVal intOppID As Integer, ByVal intLeadID As Integer, ByVal intAccountID As Integer, ByVal intContactID As Integer) As Integer
+    Public Function LinkOpportunity(ByVal intOppID As Integer, ByVal intLeadID As Integer, ByVal intAccountID As Integer, ByVal intContactID As Integer) As Integer Implements WelraNex.Sales.LinkOpportunity
         Dim rsOppLink As New ADODB.Recordset, strWhere As String = ""
         Dim strDate, strLinkID As String
 
@@ -1322,7 +1322,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function DeleteOpportunityLink(ByVal intOppID As Integer, ByVal intLeadID As Integer, ByVal intAccountID As Integer, ByVal intContactID As Integer) As Integer
+    Public Function DeleteOpportunityLink(ByVal intOppID As Integer, ByVal intLeadID As Integer, ByVal intAccountID As Integer, ByVal intContactID As Integer) As Integer Implements WelraNex.Sales.DeleteOpportunityLink
         Dim strWhere As String = ""
 
         ServerConnection.CheckConnection()
@@ -1352,7 +1352,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function ListContactsForOpp(ByVal intOppID As Integer) As DataSet
+    Public Function ListContactsForOpp(ByVal intOppID As Integer) As DataSet Implements WelraNex.Sales.ListContactsForOpp
         Dim dsContacts As New DataSet
         Dim dpContacts As New OleDb.OleDbDataAdapter
         Dim rsContacts As New ADODB.Recordset
@@ -1376,7 +1376,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function ListLeadsForOpp(ByVal intOppID As Integer) As DataSet
+    Public Function ListLeadsForOpp(ByVal intOppID As Integer) As DataSet Implements WelraNex.Sales.ListLeadsForOpp
         Dim dsLinked As New DataSet
         Dim dpLinked As New OleDb.OleDbDataAdapter
         Dim rsLinked As New ADODB.Recordset
@@ -1399,7 +1399,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function ListOppsFolders(ByVal intUserID As Integer) As DataSet
+    Public Function ListOppsFolders(ByVal intUserID As Integer) As DataSet Implements WelraNex.Sales.ListOppsFolders
         Dim dsOppsFolders As New DataSet
         Dim dpOppsFolders As New OleDb.OleDbDataAdapter
         Dim rsOppsFolders As New ADODB.Recordset
@@ -1423,7 +1423,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function GetOppsFolderQuery(ByVal intOppsFolderID As Integer) As String
+    Public Function GetOppsFolderQuery(ByVal intOppsFolderID As Integer) As String Implements WelraNex.Sales.GetOppsFolderQuery
         Dim rsOppsSearch As New ADODB.Recordset, strWhere As String = ""
         Dim strFieldValue, strJoinValue As String
         Dim strFieldType, objCount As Object
@@ -1482,7 +1482,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function PromoteOppToAcc(ByVal intOppID As Integer, ByVal strOppName As String, ByVal intUserID As Integer, ByVal intOppWon As Integer, ByVal intOppLost As Integer, ByVal intOppSusp As Integer, ByVal strOppReason As String, ByVal intOppStatusID As Integer, ByVal strOppCloseDate As String, ByVal intOppActive As Integer) As String
+    Public Function PromoteOppToAcc(ByVal intOppID As Integer, ByVal strOppName As String, ByVal intUserID As Integer, ByVal intOppWon As Integer, ByVal intOppLost As Integer, ByVal intOppSusp As Integer, ByVal strOppReason As String, ByVal intOppStatusID As Integer, ByVal strOppCloseDate As String, ByVal intOppActive As Integer) As String Implements WelraNex.Sales.PromoteOppToAcc
         Dim rsOpps As New ADODB.Recordset, rsAcc As ADODB.Recordset
         Dim strName, strAddress, strZipCode, strCountry, strContactName, strEMail, strPhone, strFax, strMobile, strDate, strState As String
         Dim intNewAccountID, intAssignedTo As Integer
@@ -1658,7 +1658,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function LinkKeyContacts(ByVal intLeadID As Integer, ByVal intOppID As Integer, ByVal intAccountID As Integer, ByVal intPriContactID As Integer, ByVal intEcoContactID As Integer, ByVal intTechContactID As Integer, ByVal intUserContactID As Integer, ByVal intCoaContactID As Integer) As Integer
+    Public Function LinkKeyContacts(ByVal intLeadID As Integer, ByVal intOppID As Integer, ByVal intAccountID As Integer, ByVal intPriContactID As Integer, ByVal intEcoContactID As Integer, ByVal intTechContactID As Integer, ByVal intUserContactID As Integer, ByVal intCoaContactID As Integer) As Integer Implements WelraNex.Sales.LinkKeyContacts
         Dim rsContacts As New ADODB.Recordset
 
         ServerConnection.CheckConnection()
@@ -1859,7 +1859,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function DeleteKeyContactLinks(ByVal intLeadID As Integer, ByVal intOppID As Integer, ByVal intAccountID As Integer, ByVal intPriContactID As Integer, ByVal intEcoContactID As Integer, ByVal intTechContactID As Integer, ByVal intUserContactID As Integer, ByVal intCoaContactID As Integer) As Integer
+    Public Function DeleteKeyContactLinks(ByVal intLeadID As Integer, ByVal intOppID As Integer, ByVal intAccountID As Integer, ByVal intPriContactID As Integer, ByVal intEcoContactID As Integer, ByVal intTechContactID As Integer, ByVal intUserContactID As Integer, ByVal intCoaContactID As Integer) As Integer Implements WelraNex.Sales.DeleteKeyContactLinks
         Dim rsContacts As New ADODB.Recordset
 
         ServerConnection.CheckConnection()
@@ -2060,7 +2060,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function CheckOppsDuplicateData(ByVal strName As String, ByVal strEMail As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strReq As String, ByVal strContactName As String) As String
+    Public Function CheckOppsDuplicateData(ByVal strName As String, ByVal strEMail As String, ByVal strPhone As String, ByVal strFax As String, ByVal strMobile As String, ByVal strReq As String, ByVal strContactName As String) As String Implements WelraNex.Sales.CheckOppsDuplicateData
         Dim rsChecks, rsData As New ADODB.Recordset, strResults As String = ""
 
         ServerConnection.CheckConnection()
@@ -2167,7 +2167,7 @@ Public Class Sales
         End Try
     End Function
 
-    Public Function SearchForOppID(ByVal strEMail As String) As String
+    Public Function SearchForOppID(ByVal strEMail As String) As String Implements WelraNex.Sales.SearchForOppID
         Dim rsOpps As New ADODB.Recordset
         Dim intContactID, intAccountNameCheck As Integer
         Dim arrEMailData() As String, strAccountNameCheck, strContactName As String

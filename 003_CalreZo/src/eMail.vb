@@ -1,4 +1,3 @@
-Imports WelraNex.EMail
 
 ''' <summary>
 ''' Queues outgoing e-mail in the mailmsg table and sends it through the SMTP server configured in
@@ -8,7 +7,7 @@ Public Class EMail
     Inherits MarshalByRefObject
     Implements WelraNex.EMail
 
-    Private Event LibCalled() Implements WelraNex.EMail.LibEMailCalled
+    Private Event LibCalled(ByVal message As String) Implements WelraNex.EMail.LibEMailCalled
 
     Private ServerConnection As New Common
     Private AdminCustom As New AdminCustom
@@ -21,7 +20,7 @@ Public Class EMail
     Private strSMTPAccountName As String
     Private intInProgress As Integer
 
-    Public Function AddSMTPEMail(ByVal strToEMail As String, ByVal strFromName As String, ByVal strSubject As String, ByVal strBodyTXT As String, ByVal strBodyHTML As String) As Integer
+    Public Function AddSMTPEMail(ByVal strToEMail As String, ByVal strFromName As String, ByVal strSubject As String, ByVal strBodyTXT As String, ByVal strBodyHTML As String) As Integer Implements WelraNex.EMail.AddSMTPEMail
 
         Dim Recordset As New ADODB.Recordset
         Dim strID As String
@@ -65,7 +64,7 @@ Public Class EMail
 
     End Function
 
-    Public Function ProcessSMTPMessages() As Integer
+    Public Function ProcessSMTPMessages() As Integer Implements WelraNex.EMail.ProcessSMTPMessages
 
         Dim strSendMessage As String
 

@@ -360,243 +360,243 @@ Module modDBCreate
                 ' column names are case-insensitive. Table-name case depends on the server's file
                 ' system and lower_case_table_names setting, so queries should use these exact
                 ' lower-case table names.
-                strTemp = "CREATE TABLE `currency_types` ( `id` bigint(20) NOT NULL auto_increment, `currency_name` varchar(255) default NULL, `isactive` bigint(20) default NULL, PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `currency_types` ( `id` bigint(20) NOT NULL auto_increment, `currency_name` varchar(255) default NULL, `isactive` bigint(20) default NULL, PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `countries` ( `id` bigint(20) NOT NULL auto_increment, `country_name` varchar(255) default NULL, `isactive` bigint(20) default NULL, PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `countries` ( `id` bigint(20) NOT NULL auto_increment, `country_name` varchar(255) default NULL, `isactive` bigint(20) default NULL, PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `rssfeed` (`id` bigint(20) NOT NULL auto_increment,`title` varchar(255) default NULL,`url` varchar(1000) default NULL,`datecreated` varchar(50) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `rssfeed` (`id` bigint(20) NOT NULL auto_increment,`title` varchar(255) default NULL,`url` varchar(1000) default NULL,`datecreated` varchar(50) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' reference is text here, where SQL Server uses varchar(255) and Access uses memo.
                 ' Across all three engines, 255 characters is the length that fits everywhere.
-                strTemp = "CREATE TABLE `activities` (`id` bigint(20) NOT NULL auto_increment,`typeid` bigint(20) default NULL,`userid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`reference` text,`description` text,`datedue` varchar(50) default NULL,`timedue` varchar(50) default NULL,`duration` bigint(20) default NULL,`isprivate` bigint(20) default NULL,`completed` bigint(20) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `activities` (`id` bigint(20) NOT NULL auto_increment,`typeid` bigint(20) default NULL,`userid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`reference` text,`description` text,`datedue` varchar(50) default NULL,`timedue` varchar(50) default NULL,`duration` bigint(20) default NULL,`isprivate` bigint(20) default NULL,`completed` bigint(20) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' A MySQL BLOB holds at most 65,535 bytes, while SQL Server image holds up to
                 ' 2,147,483,647. A 100,000-byte attachment therefore fits on SQL Server and Access
                 ' but not in this column. The same limit applies to every fileblob column in this
                 ' branch, and MySQL text columns share the 65,535-byte ceiling.
-                strTemp = "CREATE TABLE `activities_attach` (`id` bigint(20) NOT NULL auto_increment,`activityid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `activities_attach` (`id` bigint(20) NOT NULL auto_increment,`activityid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `activities_notify` (`id` bigint(20) NOT NULL auto_increment,`activityid` bigint(20) default NULL,`notifyemail` text,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `activities_notify` (`id` bigint(20) NOT NULL auto_increment,`activityid` bigint(20) default NULL,`notifyemail` text,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `activities_types` (`id` bigint(20) NOT NULL auto_increment,`typename` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `activities_types` (`id` bigint(20) NOT NULL auto_increment,`typename` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `activities_linked` (`id` bigint(20) NOT NULL auto_increment,`activityid` bigint(20) default NULL,`leadid` bigint(20) default NULL,`oppertunityid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `activities_linked` (`id` bigint(20) NOT NULL auto_increment,`activityid` bigint(20) default NULL,`leadid` bigint(20) default NULL,`oppertunityid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `contacts` (`id` bigint(20) NOT NULL auto_increment,`userid` bigint(20) default NULL,`assignedto` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contacttitle` varchar(255) default NULL,`firstname` varchar(255) default NULL,`lastname` varchar(255) default NULL,`phone` varchar(255) default NULL,`mobile` varchar(255) default NULL,`fax` varchar(255) default NULL,`email` text,`company` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`notes` text,`isactive` bigint(20) default NULL,`isoutlookimport` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`pricontactid` bigint(20) default NULL ,`ecocontactid` bigint(20) default NULL ,`techcontactid` bigint(20) default NULL ,`usercontactid` bigint(20) default NULL ,`coacontactid` bigint(20) default NULL ,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `contacts` (`id` bigint(20) NOT NULL auto_increment,`userid` bigint(20) default NULL,`assignedto` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contacttitle` varchar(255) default NULL,`firstname` varchar(255) default NULL,`lastname` varchar(255) default NULL,`phone` varchar(255) default NULL,`mobile` varchar(255) default NULL,`fax` varchar(255) default NULL,`email` text,`company` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`notes` text,`isactive` bigint(20) default NULL,`isoutlookimport` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`pricontactid` bigint(20) default NULL ,`ecocontactid` bigint(20) default NULL ,`techcontactid` bigint(20) default NULL ,`usercontactid` bigint(20) default NULL ,`coacontactid` bigint(20) default NULL ,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `contacts_linked` (`id` bigint(20) NOT NULL auto_increment,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `contacts_linked` (`id` bigint(20) NOT NULL auto_increment,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `contacts_attach` (`id` bigint(20) NOT NULL auto_increment,`contactid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `contacts_attach` (`id` bigint(20) NOT NULL auto_increment,`contactid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `contacts_cusfieldlist` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`listvalue` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `contacts_cusfieldlist` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`listvalue` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `contacts_cusfields` (`id` bigint(20) NOT NULL auto_increment,`fieldname` varchar(255) default NULL,`fieldcode` varchar(50) default NULL,`fieldtype` varchar(50) default NULL,`fieldformat` varchar(50) default NULL,`fieldsize` varchar(50) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `contacts_cusfields` (`id` bigint(20) NOT NULL auto_increment,`fieldname` varchar(255) default NULL,`fieldcode` varchar(50) default NULL,`fieldtype` varchar(50) default NULL,`fieldformat` varchar(50) default NULL,`fieldsize` varchar(50) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `contacts_cusfieldval` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`itemvalue` text,`contactid` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `contacts_cusfieldval` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`itemvalue` text,`contactid` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `customers` (`id` bigint(20) NOT NULL auto_increment,`catid` bigint(20) default NULL,`assignedto` bigint(20) default NULL,`customernumber` varchar(50) default NULL,`customername` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`shipment_address` text,`shipment_zipcode` varchar(255) default NULL,`shipment_state` varchar(255) default NULL,`town` varchar(255) default NULL,`country` varchar(255) default NULL,`phone` varchar(50) default NULL,`mobile` varchar(50) default NULL,`fax` varchar(50) default NULL,`email` text,`business_area` varchar(255) default NULL,`business_size` bigint(20) default NULL,`isactive` bigint(20) default NULL,`ispartner` bigint(20) default NULL,`isoutlookimport` bigint(20) default NULL,`deleted` bigint(20) default NULL,`pricontactid` bigint(20) default NULL ,`ecocontactid` bigint(20) default NULL ,`techcontactid` bigint(20) default NULL ,`usercontactid` bigint(20) default NULL ,`coacontactid` bigint(20) default NULL ,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers` (`id` bigint(20) NOT NULL auto_increment,`catid` bigint(20) default NULL,`assignedto` bigint(20) default NULL,`customernumber` varchar(50) default NULL,`customername` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`shipment_address` text,`shipment_zipcode` varchar(255) default NULL,`shipment_state` varchar(255) default NULL,`town` varchar(255) default NULL,`country` varchar(255) default NULL,`phone` varchar(50) default NULL,`mobile` varchar(50) default NULL,`fax` varchar(50) default NULL,`email` text,`business_area` varchar(255) default NULL,`business_size` bigint(20) default NULL,`isactive` bigint(20) default NULL,`ispartner` bigint(20) default NULL,`isoutlookimport` bigint(20) default NULL,`deleted` bigint(20) default NULL,`pricontactid` bigint(20) default NULL ,`ecocontactid` bigint(20) default NULL ,`techcontactid` bigint(20) default NULL ,`usercontactid` bigint(20) default NULL ,`coacontactid` bigint(20) default NULL ,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `customers_attach` (`id` bigint(20) NOT NULL auto_increment,`customerid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers_attach` (`id` bigint(20) NOT NULL auto_increment,`customerid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `customers_cusfieldlist` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`listvalue` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers_cusfieldlist` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`listvalue` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `customers_cusfields` (`id` bigint(20) NOT NULL auto_increment,`fieldname` varchar(255) default NULL,`fieldcode` varchar(50) default NULL,`fieldtype` varchar(50) default NULL,`fieldformat` varchar(50) default NULL,`fieldsize` varchar(50) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers_cusfields` (`id` bigint(20) NOT NULL auto_increment,`fieldname` varchar(255) default NULL,`fieldcode` varchar(50) default NULL,`fieldtype` varchar(50) default NULL,`fieldformat` varchar(50) default NULL,`fieldsize` varchar(50) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `customers_cusfieldval` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`itemvalue` text,`customerid` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers_cusfieldval` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`itemvalue` text,`customerid` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' shipment_address and email are longtext, holding up to 4 GB. The matching
                 ' columns in customers are text, limited to 65,535 bytes.
-                strTemp = "CREATE TABLE `customers_history` (`id` bigint(20) NOT NULL auto_increment,`customerid` varchar(50) default NULL,`customernumber` varchar(50) default NULL,`customername` varchar(255) default NULL,`address` text,`shipment_address` longtext,`town` varchar(255) default NULL,`country` varchar(255) default NULL,`phone` varchar(50) default NULL,`mobile` varchar(50) default NULL,`fax` varchar(50) default NULL,`email` longtext,`business_area` varchar(255) default NULL,`business_size` bigint(20) default NULL,`isactive` bigint(20) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers_history` (`id` bigint(20) NOT NULL auto_increment,`customerid` varchar(50) default NULL,`customernumber` varchar(50) default NULL,`customername` varchar(255) default NULL,`address` text,`shipment_address` longtext,`town` varchar(255) default NULL,`country` varchar(255) default NULL,`phone` varchar(50) default NULL,`mobile` varchar(50) default NULL,`fax` varchar(50) default NULL,`email` longtext,`business_area` varchar(255) default NULL,`business_size` bigint(20) default NULL,`isactive` bigint(20) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `customers_products` (`id` bigint(20) NOT NULL auto_increment,`customerid` bigint(20) default NULL,`productid` bigint(20) default NULL,`priceid` bigint(20) default NULL,`datepurchased` varchar(50) default NULL,`dateexpired` varchar(50) default NULL,`serialnum` text,`quotenum` varchar(255) default NULL,`salesprice` varchar(255) default NULL,`salescurrency` varchar(255) default NULL,`notes` text,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers_products` (`id` bigint(20) NOT NULL auto_increment,`customerid` bigint(20) default NULL,`productid` bigint(20) default NULL,`priceid` bigint(20) default NULL,`datepurchased` varchar(50) default NULL,`dateexpired` varchar(50) default NULL,`serialnum` text,`quotenum` varchar(255) default NULL,`salesprice` varchar(255) default NULL,`salescurrency` varchar(255) default NULL,`notes` text,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `customers_structure` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`childid` bigint(20) default NULL,`description` varchar(255) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers_structure` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`childid` bigint(20) default NULL,`description` varchar(255) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `customers_cat` (`id` bigint(20) NOT NULL auto_increment,`catname` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `customers_cat` (`id` bigint(20) NOT NULL auto_increment,`catname` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `dboptions` ( `id` bigint(20) NOT NULL auto_increment,`optiondescription` text,`optionvalue` text,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `dboptions` ( `id` bigint(20) NOT NULL auto_increment,`optiondescription` text,`optionvalue` text,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `leads` (`id` bigint(20) NOT NULL auto_increment,`assignedto` bigint(20) default NULL,`name` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`country` varchar(255) default NULL,`phone` varchar(255) default NULL,`fax` varchar(255) default NULL,`mobile` varchar(255) default NULL,`contact_name` varchar(255) default NULL,`email` text,`requirments` text,`notes` text,`stwon` bigint(20) default NULL,`stlost` bigint(20) default NULL,`stsusp` bigint(20) default NULL,`stdate` varchar(50) default NULL,`streason` varchar(255) default NULL,`isactive` bigint(20) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`pricontactid` bigint(20) default NULL ,`ecocontactid` bigint(20) default NULL ,`techcontactid` bigint(20) default NULL ,`usercontactid` bigint(20) default NULL ,`coacontactid` bigint(20) default NULL ,`createdby` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `leads` (`id` bigint(20) NOT NULL auto_increment,`assignedto` bigint(20) default NULL,`name` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`country` varchar(255) default NULL,`phone` varchar(255) default NULL,`fax` varchar(255) default NULL,`mobile` varchar(255) default NULL,`contact_name` varchar(255) default NULL,`email` text,`requirments` text,`notes` text,`stwon` bigint(20) default NULL,`stlost` bigint(20) default NULL,`stsusp` bigint(20) default NULL,`stdate` varchar(50) default NULL,`streason` varchar(255) default NULL,`isactive` bigint(20) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`pricontactid` bigint(20) default NULL ,`ecocontactid` bigint(20) default NULL ,`techcontactid` bigint(20) default NULL ,`usercontactid` bigint(20) default NULL ,`coacontactid` bigint(20) default NULL ,`createdby` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `mailmsg` (`id` bigint(20) NOT NULL auto_increment,`sent` bigint(20) default NULL,`datesent` varchar(50) default NULL,`senderaddress` varchar(255) default NULL,`sendername` varchar(50) default NULL,`subject` text,`bodytext` text,`bodyhtml` text,`errordesc` varchar(255) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `mailmsg` (`id` bigint(20) NOT NULL auto_increment,`sent` bigint(20) default NULL,`datesent` varchar(50) default NULL,`senderaddress` varchar(255) default NULL,`sendername` varchar(50) default NULL,`subject` text,`bodytext` text,`bodyhtml` text,`errordesc` varchar(255) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `mailtmp` (`id` bigint(20) NOT NULL auto_increment,`templatename` varchar(255) default NULL,`subject` varchar(255) default NULL,`txtbody` text,`htmlbody` text,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `mailtmp` (`id` bigint(20) NOT NULL auto_increment,`templatename` varchar(255) default NULL,`subject` varchar(255) default NULL,`txtbody` text,`htmlbody` text,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `mslog` (`id` bigint(20) NOT NULL auto_increment,`logdate` varchar(50) default NULL,`errorlevel` bigint(20) default NULL,`message` text,`errornumber` varchar(50) default NULL,`username` varchar(50) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `mslog` (`id` bigint(20) NOT NULL auto_increment,`logdate` varchar(50) default NULL,`errorlevel` bigint(20) default NULL,`message` text,`errornumber` varchar(50) default NULL,`username` varchar(50) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' CloseDate and stdate are datetime on this engine, so values written to them must
                 ' convert to a MySQL date. Free-form date text that the varchar columns of the
                 ' other engines accept may not convert here.
-                strTemp = "CREATE TABLE `oppertunities` (`id` bigint(20) NOT NULL auto_increment,`assignedto` bigint(20) default NULL,`qualifiedby` bigint(20) default NULL,`qualified` bigint(20) default NULL,`statusid` bigint(20) default NULL,`percentageofclose` varchar(255) default NULL, `CloseDate` datetime default NULL,`dealranking` bigint(20) default NULL,`dealvalue` varchar(50) default NULL,`DealCurrency` varchar(50) default NULL,`name` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`country` varchar(255) default NULL,`phone` varchar(255) default NULL,`fax` varchar(255) default NULL,`mobile` varchar(255) default NULL,`contactname` varchar(255) default NULL,`email` text,`requirments` text,`notes` text,`stwon` bigint(20) default NULL,`stlost` bigint(20) default NULL,`stsusp` bigint(20) default NULL,`stdate` datetime default NULL,`streason` varchar(255) default NULL,`isactive` bigint(20) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`pricontactid` bigint(20) default NULL ,`ecocontactid` bigint(20) default NULL ,`techcontactid` bigint(20) default NULL ,`usercontactid` bigint(20) default NULL ,`coacontactid` bigint(20) default NULL ,`createdby` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities` (`id` bigint(20) NOT NULL auto_increment,`assignedto` bigint(20) default NULL,`qualifiedby` bigint(20) default NULL,`qualified` bigint(20) default NULL,`statusid` bigint(20) default NULL,`percentageofclose` varchar(255) default NULL, `CloseDate` datetime default NULL,`dealranking` bigint(20) default NULL,`dealvalue` varchar(50) default NULL,`DealCurrency` varchar(50) default NULL,`name` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`country` varchar(255) default NULL,`phone` varchar(255) default NULL,`fax` varchar(255) default NULL,`mobile` varchar(255) default NULL,`contactname` varchar(255) default NULL,`email` text,`requirments` text,`notes` text,`stwon` bigint(20) default NULL,`stlost` bigint(20) default NULL,`stsusp` bigint(20) default NULL,`stdate` datetime default NULL,`streason` varchar(255) default NULL,`isactive` bigint(20) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`pricontactid` bigint(20) default NULL ,`ecocontactid` bigint(20) default NULL ,`techcontactid` bigint(20) default NULL ,`usercontactid` bigint(20) default NULL ,`coacontactid` bigint(20) default NULL ,`createdby` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `oppertunities_attach` (`id` bigint(20) NOT NULL auto_increment,`oppertunityid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_attach` (`id` bigint(20) NOT NULL auto_increment,`oppertunityid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `oppertunities_linked` (`id` bigint(20) NOT NULL auto_increment,`leadid` bigint(20) default NULL,`oppertunityid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_linked` (`id` bigint(20) NOT NULL auto_increment,`leadid` bigint(20) default NULL,`oppertunityid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' discount is bigint here but text on SQL Server, so a fractional discount is not
                 ' kept as written on this engine.
-                strTemp = "CREATE TABLE `oppertunities_prices` (`id` bigint(20) NOT NULL auto_increment,`oppertunityid` bigint(20) default NULL,`productid` bigint(20) default NULL,`priceid` bigint(20) default NULL,`quantity` varchar(50) default NULL,`salesprice` varchar(50) default NULL,`salescurrency` varchar(50) default NULL,`orgprice` varchar(50) default NULL,`discount` bigint(20) default NULL,`isactive` bigint(20) default NULL,`createdby` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_prices` (`id` bigint(20) NOT NULL auto_increment,`oppertunityid` bigint(20) default NULL,`productid` bigint(20) default NULL,`priceid` bigint(20) default NULL,`quantity` varchar(50) default NULL,`salesprice` varchar(50) default NULL,`salescurrency` varchar(50) default NULL,`orgprice` varchar(50) default NULL,`discount` bigint(20) default NULL,`isactive` bigint(20) default NULL,`createdby` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `oppertunities_status` (`id` bigint(20) NOT NULL auto_increment,`statusname` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_status` (`id` bigint(20) NOT NULL auto_increment,`statusname` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `product_attach` (`id` bigint(20) NOT NULL auto_increment,`productid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `product_attach` (`id` bigint(20) NOT NULL auto_increment,`productid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `products` (`id` bigint(20) NOT NULL auto_increment,`name` varchar(255) default NULL,`description` text,`notes` text,`url` text,`company` varchar(255) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `products` (`id` bigint(20) NOT NULL auto_increment,`name` varchar(255) default NULL,`description` text,`notes` text,`url` text,`company` varchar(255) default NULL,`deleted` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `products_price` (`id` bigint(20) NOT NULL auto_increment,`productid` bigint(20) default NULL,`description` text,`itemprice` varchar(50) default NULL,`salesprice` varchar(50) default NULL,`salescurrency` varchar(255) default NULL,`discountallowed` bigint(20) default NULL,`isactive` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`createdby` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `products_price` (`id` bigint(20) NOT NULL auto_increment,`productid` bigint(20) default NULL,`description` text,`itemprice` varchar(50) default NULL,`salesprice` varchar(50) default NULL,`salescurrency` varchar(255) default NULL,`discountallowed` bigint(20) default NULL,`isactive` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`createdby` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' securitycat and securityitems have no primary key and default id to 0. An insert
                 ' that omits id stores 0 rather than failing, so several rows can end up sharing
                 ' id 0.
-                strTemp = "CREATE TABLE `securitycat` (`id` bigint(20) NOT NULL default '0',`categoryname` varchar(255) default NULL) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `securitycat` (`id` bigint(20) NOT NULL default '0',`categoryname` varchar(255) default NULL) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `securityitems` (`id` bigint(20) NOT NULL default '0',`catid` bigint(20) default NULL,`itemname` varchar(255) default NULL) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `securityitems` (`id` bigint(20) NOT NULL default '0',`catid` bigint(20) default NULL,`itemname` varchar(255) default NULL) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `securityper` (`id` bigint(20) NOT NULL auto_increment,`groupid` bigint(20) default NULL,`itemid` bigint(20) default NULL,`itempermission` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `securityper` (`id` bigint(20) NOT NULL auto_increment,`groupid` bigint(20) default NULL,`itemid` bigint(20) default NULL,`itempermission` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_attach` (`id` bigint(20) NOT NULL auto_increment,`caseid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_attach` (`id` bigint(20) NOT NULL auto_increment,`caseid` bigint(20) default NULL,`filename` varchar(255) default NULL,`filesize` varchar(50) default NULL,`fileblob` blob,`category` varchar(255) default NULL,`description` varchar(255) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_changed` (`id` bigint(20) NOT NULL auto_increment,`caseid` bigint(20) default NULL,`description` text,`datechanged` varchar(50) default NULL,`changedby` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_changed` (`id` bigint(20) NOT NULL auto_increment,`caseid` bigint(20) default NULL,`description` text,`datechanged` varchar(50) default NULL,`changedby` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_cusfieldlist` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`listvalue` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_cusfieldlist` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`listvalue` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_cusfields` (`id` bigint(20) NOT NULL auto_increment,`fieldname` varchar(255) default NULL,`fieldcode` varchar(50) default NULL,`fieldtype` varchar(50) default NULL,`fieldformat` varchar(50) default NULL,`fieldsize` varchar(50) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_cusfields` (`id` bigint(20) NOT NULL auto_increment,`fieldname` varchar(255) default NULL,`fieldcode` varchar(50) default NULL,`fieldtype` varchar(50) default NULL,`fieldformat` varchar(50) default NULL,`fieldsize` varchar(50) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_cusfieldval` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`itemvalue` text,`caseid` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_cusfieldval` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`itemvalue` text,`caseid` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_folders` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`foldername` varchar(255) default NULL,`query` text,`usecustomquery` bigint(20) default NULL,`userid` bigint(20) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_folders` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`foldername` varchar(255) default NULL,`query` text,`usecustomquery` bigint(20) default NULL,`userid` bigint(20) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_notify` (`id` bigint(20) NOT NULL auto_increment,`caseid` bigint(20) default NULL,`notifyemail` text,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_notify` (`id` bigint(20) NOT NULL auto_increment,`caseid` bigint(20) default NULL,`notifyemail` text,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_status` (`id` bigint(20) NOT NULL auto_increment,`statusname` varchar(255) default NULL,`description` text,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_status` (`id` bigint(20) NOT NULL auto_increment,`statusname` varchar(255) default NULL,`description` text,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' casenumber is varchar(50) here against 255 on SQL Server. summary is text, not
                 ' varchar(255).
-                strTemp = "CREATE TABLE `supportcases` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`statusid` bigint(20) default NULL,`productid` bigint(20) default NULL,`new` bigint(20) default NULL,`casenumber` varchar(50) default NULL,`summary` text,`description` text,`workaround` text,`steptoreproduce` text,`resolution` text,`datecreated` varchar(50) default NULL,`createdby` bigint(20) default NULL,`foundby` bigint(20) default NULL,`assignedto` bigint(20) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcases` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`statusid` bigint(20) default NULL,`productid` bigint(20) default NULL,`new` bigint(20) default NULL,`casenumber` varchar(50) default NULL,`summary` text,`description` text,`workaround` text,`steptoreproduce` text,`resolution` text,`datecreated` varchar(50) default NULL,`createdby` bigint(20) default NULL,`foundby` bigint(20) default NULL,`assignedto` bigint(20) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `todo_links` (`id` bigint(20) NOT NULL auto_increment,`todoid` bigint(20) default NULL,`itemtype` varchar(25) default NULL,`itemdescription` longtext,`itemid` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `todo_links` (`id` bigint(20) NOT NULL auto_increment,`todoid` bigint(20) default NULL,`itemtype` varchar(25) default NULL,`itemdescription` longtext,`itemid` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' importanceid precedes assignedto here, the reverse of SQL Server, so name the
                 ' columns in inserts.
-                strTemp = "CREATE TABLE `todo_list` (`id` bigint(20) NOT NULL auto_increment,`summary` varchar(255) default NULL,`description` text,`ispublic` bigint(20) default NULL,`importanceid` bigint(20) default NULL,`assignedto` bigint(20) default NULL,`createdby` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`datedue` varchar(50) default NULL,`timedue` varchar(50) default NULL,`completed` bigint(20) default NULL,`datecompleted` varchar(50) default NULL,`completedby` bigint(20) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `todo_list` (`id` bigint(20) NOT NULL auto_increment,`summary` varchar(255) default NULL,`description` text,`ispublic` bigint(20) default NULL,`importanceid` bigint(20) default NULL,`assignedto` bigint(20) default NULL,`createdby` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`datedue` varchar(50) default NULL,`timedue` varchar(50) default NULL,`completed` bigint(20) default NULL,`datecompleted` varchar(50) default NULL,`completedby` bigint(20) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
                 ' The key is declared on `ID` while the column is `id`. MySQL matches column names
                 ' without regard to case, so both refer to the same column.
-                strTemp = "CREATE TABLE `todo_importance` ( `id` bigint(20) NOT NULL auto_increment, `importancename` varchar(255) default NULL, `ordervalue` bigint(20) default NULL, PRIMARY KEY  (`ID`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `todo_importance` ( `id` bigint(20) NOT NULL auto_increment, `importancename` varchar(255) default NULL, `ordervalue` bigint(20) default NULL, PRIMARY KEY  (`ID`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `usergroups` (`id` bigint(20) NOT NULL auto_increment,`groupname` varchar(255) default NULL,`description` text,`isactive` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `usergroups` (`id` bigint(20) NOT NULL auto_increment,`groupname` varchar(255) default NULL,`description` text,`isactive` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `users` (`id` bigint(20) NOT NULL auto_increment,`usergroupid` bigint(20) default NULL,`usernames` varchar(255) default NULL,`passwords` text,`isactive` bigint(20) default NULL,`firstname` varchar(255) default NULL,`lastname` varchar(255) default NULL,`phone` varchar(255) default NULL,`mobile` varchar(255) default NULL,`email` varchar(255) default NULL,`company` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`notes` text,`iscustomer` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`deleted` bigint(20) default NULL,`deletedby` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `users` (`id` bigint(20) NOT NULL auto_increment,`usergroupid` bigint(20) default NULL,`usernames` varchar(255) default NULL,`passwords` text,`isactive` bigint(20) default NULL,`firstname` varchar(255) default NULL,`lastname` varchar(255) default NULL,`phone` varchar(255) default NULL,`mobile` varchar(255) default NULL,`email` varchar(255) default NULL,`company` varchar(255) default NULL,`address` text,`zipcode` varchar(255) default NULL,`state` varchar(255) default NULL,`notes` text,`iscustomer` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`deleted` bigint(20) default NULL,`deletedby` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `users_options` (`id` bigint(20) NOT NULL auto_increment,`userid` bigint(20) default NULL,`tempdirpath` text,`flushtempdir` bigint(20) default NULL,`firstformtoshow` varchar(255) default NULL,`outlookrefresh` bigint(20) default NULL,`outlookrefreshinterval` varchar(50) default NULL,`supportrefresh` bigint(20) default NULL,`supportrefreshinterval` varchar(50) default NULL,`listviewmdi` bigint(20) default NULL,`listviewmax` bigint(20) default NULL,`editviewmax` bigint(20) default NULL,`editviewmdi` bigint(20) default NULL,`send_mail` bigint(20) default NULL,`customer_active` bigint(20) default NULL,`customer_partner` bigint(20) default NULL,`customer_country` varchar(255) default NULL,`customer_cat` bigint(20) default NULL,`contacts_active` bigint(20) default NULL,`calendar_view` varchar(255) default NULL,`activities_private` bigint(20) default NULL,`activities_type` bigint(20) default NULL,`todo_public` bigint(20) default NULL,`todo_completed` bigint(20) default NULL,`leads_active` bigint(20) default NULL,`leads_country` varchar(255) default NULL,`opps_active` bigint(20) default NULL,`opps_country` varchar(255) default NULL,`reports_public` bigint(20) default NULL,`skin_type` varchar(255) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `users_options` (`id` bigint(20) NOT NULL auto_increment,`userid` bigint(20) default NULL,`tempdirpath` text,`flushtempdir` bigint(20) default NULL,`firstformtoshow` varchar(255) default NULL,`outlookrefresh` bigint(20) default NULL,`outlookrefreshinterval` varchar(50) default NULL,`supportrefresh` bigint(20) default NULL,`supportrefreshinterval` varchar(50) default NULL,`listviewmdi` bigint(20) default NULL,`listviewmax` bigint(20) default NULL,`editviewmax` bigint(20) default NULL,`editviewmdi` bigint(20) default NULL,`send_mail` bigint(20) default NULL,`customer_active` bigint(20) default NULL,`customer_partner` bigint(20) default NULL,`customer_country` varchar(255) default NULL,`customer_cat` bigint(20) default NULL,`contacts_active` bigint(20) default NULL,`calendar_view` varchar(255) default NULL,`activities_private` bigint(20) default NULL,`activities_type` bigint(20) default NULL,`todo_public` bigint(20) default NULL,`todo_completed` bigint(20) default NULL,`leads_active` bigint(20) default NULL,`leads_country` varchar(255) default NULL,`opps_active` bigint(20) default NULL,`opps_country` varchar(255) default NULL,`reports_public` bigint(20) default NULL,`skin_type` varchar(255) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `mailtemplate` (`id` bigint(20) NOT NULL auto_increment,`userid` bigint(20) default NULL,`templatename` text,`templatedescription` text,`mailsubject` text,`mailbody` text,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `mailtemplate` (`id` bigint(20) NOT NULL auto_increment,`userid` bigint(20) default NULL,`templatename` text,`templatedescription` text,`mailsubject` text,`mailbody` text,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `leads_folders` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`foldername` varchar(255) default NULL,`query` text,`usecustomquery` bigint(20) default NULL,`userid` bigint(20) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `leads_folders` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`foldername` varchar(255) default NULL,`query` text,`usecustomquery` bigint(20) default NULL,`userid` bigint(20) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `oppertunities_folders` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`foldername` varchar(255) default NULL,`query` text,`usecustomquery` bigint(20) default NULL,`userid` bigint(20) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_folders` (`id` bigint(20) NOT NULL auto_increment,`parentid` bigint(20) default NULL,`foldername` varchar(255) default NULL,`query` text,`usecustomquery` bigint(20) default NULL,`userid` bigint(20) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
                 ' kb is created here, after the folder tables, while the other branches create it
                 ' near the start. Nothing references it, so the position has no effect.
-                strTemp = "CREATE TABLE `kb` (`id` bigint(20) NOT NULL auto_increment,`productid` bigint(20) default NULL,`kb_num` varchar(255) default NULL,`title` varchar(255) default NULL,`article` varchar(1000) default NULL,`url` varchar(1000) default NULL,`createdby` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `kb` (`id` bigint(20) NOT NULL auto_increment,`productid` bigint(20) default NULL,`kb_num` varchar(255) default NULL,`title` varchar(255) default NULL,`article` varchar(1000) default NULL,`url` varchar(1000) default NULL,`createdby` bigint(20) default NULL,`datecreated` varchar(50) default NULL,`deleted` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `oppertunities_cusfieldlist` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`listvalue` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_cusfieldlist` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`listvalue` varchar(255) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `oppertunities_cusfields` (`id` bigint(20) NOT NULL auto_increment,`fieldname` varchar(255) default NULL,`fieldcode` varchar(50) default NULL,`fieldtype` varchar(50) default NULL,`fieldformat` varchar(50) default NULL,`fieldsize` varchar(50) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_cusfields` (`id` bigint(20) NOT NULL auto_increment,`fieldname` varchar(255) default NULL,`fieldcode` varchar(50) default NULL,`fieldtype` varchar(50) default NULL,`fieldformat` varchar(50) default NULL,`fieldsize` varchar(50) default NULL,`ordervalue` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `oppertunities_cusfieldval` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`itemvalue` text,`oppid` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_cusfieldval` (`id` bigint(20) NOT NULL auto_increment,`fieldid` bigint(20) default NULL,`itemvalue` text,`oppid` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `dblic` (`id` bigint(20) NOT NULL auto_increment,`licensekey` text,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `dblic` (`id` bigint(20) NOT NULL auto_increment,`licensekey` text,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcase_folders_rest` (`id` bigint(20) NOT NULL auto_increment,`folderid` bigint(20) default NULL,`fieldname` varchar(255) default NULL,`operatortype` text,`restvalue` text,`andorvalue` text,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcase_folders_rest` (`id` bigint(20) NOT NULL auto_increment,`folderid` bigint(20) default NULL,`fieldname` varchar(255) default NULL,`operatortype` text,`restvalue` text,`andorvalue` text,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `leads_folders_rest` (`id` bigint(20) NOT NULL auto_increment,`folderid` bigint(20) default NULL,`fieldname` varchar(255) default NULL,`operatortype` text,`restvalue` text,`andorvalue` text,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `leads_folders_rest` (`id` bigint(20) NOT NULL auto_increment,`folderid` bigint(20) default NULL,`fieldname` varchar(255) default NULL,`operatortype` text,`restvalue` text,`andorvalue` text,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `oppertunities_folders_rest` (`id` bigint(20) NOT NULL auto_increment,`folderid` bigint(20) default NULL,`fieldname` varchar(255) default NULL,`operatortype` text,`restvalue` text,`andorvalue` text,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `oppertunities_folders_rest` (`id` bigint(20) NOT NULL auto_increment,`folderid` bigint(20) default NULL,`fieldname` varchar(255) default NULL,`operatortype` text,`restvalue` text,`andorvalue` text,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `supportcases_linked` (`id` bigint(20) NOT NULL auto_increment,`caseid` bigint(20) default NULL,`kbid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `supportcases_linked` (`id` bigint(20) NOT NULL auto_increment,`caseid` bigint(20) default NULL,`kbid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `reports` (`id` bigint(20) NOT NULL auto_increment ,`assignedto` bigint(20) default NULL ,`report_title` varchar(255) default NULL ,`report_query` varchar(1000) default NULL ,`report_type` varchar(255) default NULL ,`report_module` varchar(255) default NULL ,`report_option` varchar(255) default NULL ,`filterdate` bigint(20) default NULL ,`filterfrommonth` varchar(50) default NULL ,`filterfromyear` varchar(50) default NULL ,`filtertomonth` varchar(50) default NULL ,`filtertoyear` varchar(50) default NULL ,`filteractive` bigint(20) default NULL ,`fonttype` varchar(50) default NULL ,`fontsize` varchar(50) default NULL ,`totalrow` bigint(20) default NULL ,`deleted` bigint(20) default NULL ,`datecreated` varchar(50) default NULL ,`createdby` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `reports` (`id` bigint(20) NOT NULL auto_increment ,`assignedto` bigint(20) default NULL ,`report_title` varchar(255) default NULL ,`report_query` varchar(1000) default NULL ,`report_type` varchar(255) default NULL ,`report_module` varchar(255) default NULL ,`report_option` varchar(255) default NULL ,`filterdate` bigint(20) default NULL ,`filterfrommonth` varchar(50) default NULL ,`filterfromyear` varchar(50) default NULL ,`filtertomonth` varchar(50) default NULL ,`filtertoyear` varchar(50) default NULL ,`filteractive` bigint(20) default NULL ,`fonttype` varchar(50) default NULL ,`fontsize` varchar(50) default NULL ,`totalrow` bigint(20) default NULL ,`deleted` bigint(20) default NULL ,`datecreated` varchar(50) default NULL ,`createdby` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
-                strTemp = "CREATE TABLE `reports_fields` (`id` bigint(20) NOT NULL auto_increment ,`reportid` bigint(20) default NULL ,`fieldname` varchar(255) default NULL ,`fieldheading` varchar(255) default NULL ,`fieldwidth` varchar(255) default NULL ,`fieldalign` varchar(255) default NULL ,`istotalfield` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `reports_fields` (`id` bigint(20) NOT NULL auto_increment ,`reportid` bigint(20) default NULL ,`fieldname` varchar(255) default NULL ,`fieldheading` varchar(255) default NULL ,`fieldwidth` varchar(255) default NULL ,`fieldalign` varchar(255) default NULL ,`istotalfield` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
-                strTemp = "CREATE TABLE `reports_sections` (`id` bigint(20) NOT NULL auto_increment ,`reportid` bigint(20) default NULL ,`sectionname` varchar(255) default NULL ,`sectionheading` varchar(255) default NULL ,`inctotal` bigint(20) default NULL ,`incchart` bigint(20) default NULL ,`chartplace` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
-                serverCN.Execute(strTemp)
-
-                strTemp = "CREATE TABLE `leads_linked` (`id` bigint(20) NOT NULL auto_increment,`leadid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `reports_sections` (`id` bigint(20) NOT NULL auto_increment ,`reportid` bigint(20) default NULL ,`sectionname` varchar(255) default NULL ,`sectionheading` varchar(255) default NULL ,`inctotal` bigint(20) default NULL ,`incchart` bigint(20) default NULL ,`chartplace` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `dupfields_check` (`id` bigint(20) NOT NULL auto_increment,`tablename` varchar(255) default NULL,`fieldname` varchar(255) default NULL,`fieldheading` varchar(255) default NULL,`ischeck` bigint(20) default NULL,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `leads_linked` (`id` bigint(20) NOT NULL auto_increment,`leadid` bigint(20) default NULL,`customerid` bigint(20) default NULL,`contactid` bigint(20) default NULL,`datecreated` varchar(50) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `action_plan` (`id` bigint(20) NOT NULL auto_increment ,`name` varchar(255) default NULL ,`description` varchar(255) default NULL ,`isactive` bigint(20) default NULL ,`userid` bigint(20) default NULL ,`skipweekedns` bigint(20) default NULL ,`startdate` varchar(255) default NULL ,`deleted` bigint(20) default NULL ,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                strTemp = "CREATE TABLE `dupfields_check` (`id` bigint(20) NOT NULL auto_increment,`tablename` varchar(255) default NULL,`fieldname` varchar(255) default NULL,`fieldheading` varchar(255) default NULL,`ischeck` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
-                strTemp = "CREATE TABLE `action_plan_items` (`id` bigint(20) NOT NULL auto_increment ,`planid` bigint(20) default NULL ,`typeid` bigint(20) default NULL ,`reference` varchar(255) default NULL ,`description` varchar(255) default NULL ,`assignedto` bigint(20) default NULL ,`timedue` bigint(20) default NULL ,`datedue` varchar(255) default NULL ,PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+
+                strTemp = "CREATE TABLE `action_plan` (`id` bigint(20) NOT NULL auto_increment ,`name` varchar(255) default NULL ,`description` varchar(255) default NULL ,`isactive` bigint(20) default NULL ,`userid` bigint(20) default NULL ,`skipweekedns` bigint(20) default NULL ,`startdate` varchar(255) default NULL ,`deleted` bigint(20) default NULL ,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
+                serverCN.Execute(strTemp)
+                strTemp = "CREATE TABLE `action_plan_items` (`id` bigint(20) NOT NULL auto_increment ,`planid` bigint(20) default NULL ,`typeid` bigint(20) default NULL ,`reference` varchar(255) default NULL ,`description` varchar(255) default NULL ,`assignedto` bigint(20) default NULL ,`timedue` bigint(20) default NULL ,`datedue` varchar(255) default NULL ,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
             Catch ex As Exception

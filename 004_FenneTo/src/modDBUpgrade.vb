@@ -499,7 +499,7 @@ DBContinue89:
         End If
 
         ' The same steps as the SQL Server branch in MySQL syntax: bigint(20) in place of int,
-        ' auto_increment ids with a PRIMARY KEY clause, and TYPE=MyISAM tables.
+        ' auto_increment ids with a PRIMARY KEY clause, and ENGINE=MyISAM tables.
         If intmySQL = 1 Then
             Try
                 Dim rs As New ADODB.Recordset
@@ -537,7 +537,7 @@ MYSQLDBContinue:
             Try
                 strSQLCommand = "CREATE TABLE `customers_cat` (`id` bigint(20) NOT NULL auto_increment," & _
                     "`catname` varchar(255) default NULL,`ordervalue` bigint(20) default NULL," & _
-                    "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                    "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
             Catch ex As Exception
             End Try
@@ -575,7 +575,7 @@ MYSQLDBContinue:
             Try
                 strSQLCommand = "CREATE TABLE `dblic` (`id` bigint(20) NOT NULL auto_increment," & _
                     "`licensekey` text," & _
-                     "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                     "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
             Catch ex As Exception
             End Try
@@ -588,7 +588,7 @@ MYSQLDBContinue:
                     "`operatortype` text," & _
                     "`restvalue` text," & _
                     "`andorvalue` text," & _
-                     "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                     "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
             Catch ex As Exception
             End Try
@@ -600,7 +600,7 @@ MYSQLDBContinue:
                     "`operatortype` text," & _
                     "`restvalue` text," & _
                     "`andorvalue` text," & _
-                     "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                     "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
             Catch ex As Exception
             End Try
@@ -612,7 +612,7 @@ MYSQLDBContinue:
                     "`operatortype` text," & _
                     "`restvalue` text," & _
                     "`andorvalue` text," & _
-                     "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                     "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
             Catch ex As Exception
             End Try
@@ -643,7 +643,7 @@ MYSQLDBContinue:
                     "`customerid` bigint(20) default NULL," & _
                     "`contactid` bigint(20) default NULL," & _
                     "`datecreated` varchar(50) default NULL," & _
-                     "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                     "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
 
                 strSQLCommand = "INSERT INTO securityitems (id,catid,itemname) VALUES (88,16,'Link Knowledgebase')"
@@ -677,7 +677,7 @@ MYSQLDBContinue:
                     "`deleted` bigint(20) default NULL ," & _
                     "`datecreated` varchar(50) default NULL ," & _
                     "`createdby` bigint(20) default NULL," & _
-                    "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                    "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
 
                 strSQLCommand = "CREATE TABLE `reports_fields` (`id` bigint(20) NOT NULL auto_increment ," & _
@@ -687,7 +687,7 @@ MYSQLDBContinue:
                     "`fieldwidth` varchar(255) default NULL ," & _
                     "`fieldalign` varchar(255) default NULL ," & _
                     "`istotalfield` bigint(20) default NULL," & _
-                    "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                    "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
 
                 strSQLCommand = "CREATE TABLE `reports_sections` (`id` bigint(20) NOT NULL auto_increment ," & _
@@ -697,7 +697,7 @@ MYSQLDBContinue:
                     "`inctotal` bigint(20) default NULL ," & _
                     "`incchart` bigint(20) default NULL ," & _
                     "`chartplace` bigint(20) default NULL," & _
-                    "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                    "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
             Catch ex As Exception
             End Try
@@ -745,7 +745,7 @@ MYSQLDBContinue:
                     "`customerid` bigint(20) default NULL," & _
                     "`contactid` bigint(20) default NULL," & _
                     "`datecreated` varchar(50) default NULL," & _
-                    "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                    "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
 
                 Call ServerCN.Execute(strSQLCommand)
 
@@ -806,7 +806,7 @@ MYSQLDBContinue89:
                     "`fieldname` varchar(255) default NULL," & _
                     "`fieldheading` varchar(255) default NULL," & _
                     "`ischeck` bigint(20) default NULL," & _
-                    "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                    "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
             Catch ex As Exception
             End Try
@@ -875,7 +875,7 @@ MYSQLDBContinue89:
                     "`skipweekedns` bigint(20) default NULL ," & _
                     "`startdate` varchar(255) default NULL ," & _
                     "`deleted` bigint(20) default NULL ," & _
-                    "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                    "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
 
                 ' timedue is bigint(20) here, while SQL Server and Access create TimeDue as a text
@@ -888,7 +888,7 @@ MYSQLDBContinue89:
                     "`assignedto` bigint(20) default NULL ," & _
                     "`timedue` bigint(20) default NULL ," & _
                     "`datedue` varchar(255) default NULL ," & _
-                    "PRIMARY KEY  (`id`)) TYPE=MyISAM;"
+                    "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)
             Catch ex As Exception
             End Try

@@ -1,0 +1,120 @@
+Imports System.Collections.Generic
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the programs' own code as a person would: on one UI thread with a message loop, whose
+''' message boxes are answered (first button) and recorded, against a MariaDB database that the
+''' server's own Create Database built.
+''' </summary>
+Public Module Harness
+    Public Const DBHost As String = "127.0.0.1"
+    Public Const DBPort As String = "3306"
+    Public Const DBUser As String = "dorvotor"
+    Public Const DBPassword As String = "dorvotor"
+    Public Const DBName As String = "dorvotor_test"
+    Public Const ServerPort As String = "18110"
+
+    ''' <summary>The texts of the message boxes shown so far, in order.</summary>
+    Public ReadOnly Messages As New List(Of String)
+
+    Private objUI As Control
+    Private bDatabaseReady As Boolean
+
+    Public Function ConnectionString(ByVal strDatabase As String) As String
+        Return "DRIVER={MySQL ODBC 3.51 Driver};SERVER=" & DBHost & ";Port=" & DBPort & ";Option=2051;DATABASE=" & strDatabase & ";UID=" & DBUser & ";PWD=" & DBPassword & ";"
+    End Function
+
+    ''' <summary>Runs the action on the UI thread and rethrows what it throws.</summary>
+    Public Sub OnUI(ByVal action As Action)
+        If objUI Is Nothing Then StartUI()
+        Dim exError As Exception = Nothing
+        objUI.Invoke(New MethodInvoker(Sub()
+                                           Try
+                                               action()
+                                           Catch ex As Exception
+                                               exError = ex
+                                           End Try
+                                       End Sub))
+        If exError IsNot Nothing Then Throw New Exception(exError.ToString(), exError)
+    End Sub
+
+    Public Function LastMessage() As String
+        If Messages.Count = 0 Then Return ""
+        Return Messages(Messages.Count - 1)
+    End Function
+
+    Private Sub StartUI()
+        Dim evReady As New ManualResetEvent(False)
+        Dim thrUI As New Thread(Sub()
+                                    objUI = New Control()
+                                    Dim hwnd As IntPtr = objUI.Handle
+                                    Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
+                                    AddHandler tmrAnswer.Tick, AddressOf AnswerMessageBoxes
+                                    tmrAnswer.Start()
+                                    evReady.Set()
+                                    Application.Run()
+                                End Sub)
+        thrUI.SetApartmentState(ApartmentState.STA)
+        thrUI.IsBackground = True
+        thrUI.Start()
+        evReady.WaitOne()
+    End Sub
+
+    Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each frm As Form In Application.OpenForms
+            If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
+                Messages.Add(CStr(frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)))
+                Dim buttons As Button() = CType(frm.GetType().GetField("buttons", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Button())
+                buttons(0).PerformClick()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' An empty database, the server's connection file pointing at it (as the Database Connection
+    ''' screen saves it), the server's main window started, and Create Database run from it.
+    ''' </summary>
+    Public Sub EnsureDatabase()
+        If bDatabaseReady Then Return
+        Dim cn As New ADODB.Connection
+        cn.ConnectionString = ConnectionString("")
+        cn.Open()
+        cn.Execute("DROP DATABASE IF EXISTS " & DBName)
+        cn.Execute("CREATE DATABASE " & DBName)
+        cn.Close()
+        FenneTo.modCommon.UpdateServerConnectRegistryKey(IO.Path.Combine(IO.Path.GetTempPath(), "suite_server_connect.dat"))
+        FenneTo.modCommon.SaveDatFile(FenneTo.modCommon.Encrypt(ConnectionString(DBName)), "127.0.0.1", ServerPort)
+        OnUI(Sub()
+                 FenneTo.My.MyProject.Forms.frmFenneTo.Show()
+                 Assert.Equal("", FenneTo.My.MyProject.Forms.frmFenneTo.CreateDatabase())
+             End Sub)
+        bDatabaseReady = True
+    End Sub
+
+    ''' <summary>Runs a query on the test database through the ADODB stand-in.</summary>
+    Public Function Query(ByVal strSQL As String) As DataTable
+        Dim cn As New ADODB.Connection
+        cn.ConnectionString = ConnectionString(DBName)
+        cn.Open()
+        Dim ds As New DataSet
+        Dim rs As ADODB.Recordset = cn.Execute(strSQL)
+        Dim table As New DataTable
+        Dim intField As Integer
+        For intField = 0 To rs.Fields.Count - 1
+            table.Columns.Add(rs.Fields(intField).Name, rs.Fields(intField).DataType)
+        Next
+        Do Until rs.EOF
+            Dim row As DataRow = table.NewRow()
+            For intField = 0 To rs.Fields.Count - 1
+                row(intField) = rs.Fields(intField).Value
+            Next
+            table.Rows.Add(row)
+            rs.MoveNext()
+        Loop
+        cn.Close()
+        Return table
+    End Function
+End Module
