@@ -1978,6 +1978,10 @@ Public Class AdminCustom
         End Try
     End Function
     Private Function QuoteTableName(ByVal strName As String) As String
+        ' MySQL, reached through its ODBC driver, quotes names with backticks.
+        If InStr(LCase(ServerConnection.cn.Provider), "msdasql") > 0 Then
+            Return "`" & Replace(strName, "`", "``") & "`"
+        End If
         Return "[" & Replace(strName, "]", "]]") & "]"
     End Function
 #End Region

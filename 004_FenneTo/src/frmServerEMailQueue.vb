@@ -109,5 +109,8 @@ Public Class frmServerEMailQueue
     End Sub
 
     Private Sub cmdProcessSMTP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdProcessSMTP.Click
+        'sends the next queued e-mail now, as the server's timer does, and shows what is left
+        ProcessEMail()
+        ListEMailMessagesLog()
     End Sub
 End Class

@@ -94,6 +94,15 @@ Public Module Harness
         bDatabaseReady = True
     End Sub
 
+    ''' <summary>Runs a statement on the test database through the ADODB stand-in.</summary>
+    Public Sub Exec(ByVal strSQL As String)
+        Dim cn As New ADODB.Connection
+        cn.ConnectionString = ConnectionString(DBName)
+        cn.Open()
+        cn.Execute(strSQL)
+        cn.Close()
+    End Sub
+
     ''' <summary>Runs a query on the test database through the ADODB stand-in.</summary>
     Public Function Query(ByVal strSQL As String) As DataTable
         Dim cn As New ADODB.Connection
@@ -118,3 +127,83 @@ Public Module Harness
         Return table
     End Function
 End Module
+
+Public Module Logs
+    ''' <summary>The newest server log entries: what a failing service call wrote.</summary>
+    Public Function LastLog() As String
+        Dim strLog As String = ""
+        For Each row As DataRow In Query("select message from mslog order by id desc limit 3").Rows
+            strLog &= row(0).ToString() & vbCrLf
+        Next
+        Return strLog
+    End Function
+End Module
+
+Public Module Controls
+    ''' <summary>Clicks a control as the user would: its Click, or LinkClicked for a link.</summary>
+    Public Sub Click(ByVal ctl As Control)
+        If TypeOf ctl Is LinkLabel Then
+            Raise(ctl, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(New LinkLabel.Link()))
+        Else
+            Raise(ctl, "OnClick", EventArgs.Empty)
+        End If
+    End Sub
+
+    ''' <summary>Raises a control's event through its protected On... method.</summary>
+    Public Sub Raise(ByVal obj As Object, ByVal strMethod As String, ByVal args As Object)
+        obj.GetType().GetMethod(strMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance, Nothing, New Type() {args.GetType()}, Nothing).Invoke(obj, New Object() {args})
+    End Sub
+
+    ''' <summary>Calls a form's private event handler.</summary>
+    Public Sub Handler(ByVal frm As Object, ByVal strName As String)
+        frm.GetType().GetMethod(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, New Object() {frm, EventArgs.Empty})
+    End Sub
+End Module
+
+''' <summary>A minimal SMTP server on this machine that takes one message.</summary>
+Public Class SmtpListener
+    Private ReadOnly listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 25)
+    Public Message As String = ""
+    Public Recipient As String = ""
+    Private ReadOnly thrServe As Threading.Thread
+
+    Public Sub New()
+        listener.Start()
+        thrServe = New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
+        thrServe.Start()
+    End Sub
+
+    Private Sub Serve()
+        Using client As Net.Sockets.TcpClient = listener.AcceptTcpClient()
+            Dim stream As IO.Stream = client.GetStream()
+            Dim reader As New IO.StreamReader(stream)
+            Dim writer As New IO.StreamWriter(stream) With {.AutoFlush = True, .NewLine = vbCrLf}
+            writer.WriteLine("220 localhost SMTP")
+            Do
+                Dim strLine As String = reader.ReadLine()
+                If strLine Is Nothing Then Exit Do
+                Dim strVerb As String = UCase(Left(strLine, 4))
+                If strVerb = "DATA" Then
+                    writer.WriteLine("354 End data with <CR><LF>.<CR><LF>")
+                    Do
+                        strLine = reader.ReadLine()
+                        If strLine = "." Then Exit Do
+                        Message &= strLine & vbCrLf
+                    Loop
+                    writer.WriteLine("250 OK")
+                ElseIf strVerb = "QUIT" Then
+                    writer.WriteLine("221 Bye")
+                    Exit Do
+                Else
+                    If strVerb = "RCPT" Then Recipient = strLine
+                    writer.WriteLine("250 OK")
+                End If
+            Loop
+        End Using
+        listener.Stop()
+    End Sub
+
+    Public Function Wait() As Boolean
+        Return thrServe.Join(10000)
+    End Function
+End Class
