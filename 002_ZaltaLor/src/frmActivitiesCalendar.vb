@@ -127,12 +127,12 @@ Public Class frmActivitiesCalendar
         Try
             SortedList.column = e.Column
             If IsNumeric(lvwActivities.Items(0).SubItems(e.Column).Text.ToUpper.Trim) = True Then
-                SortedList.SortType = SortClass.sSortType.NumericSort
+                SortedList.SortType = 3
             Else
                 If IsDate(lvwActivities.Items(0).SubItems(e.Column).Text.ToUpper.Trim) = True Then
-                    SortedList.SortType = SortClass.sSortType.DateSort
+                    SortedList.SortType = 2
                 Else
-                    SortedList.SortType = SortClass.sSortType.AlphaSort
+                    SortedList.SortType = 1
                 End If
             End If
 
@@ -168,12 +168,12 @@ Public Class frmActivitiesCalendar
         Try
             SortedList.column = e.Column
             If IsNumeric(lvwToDo.Items(0).SubItems(e.Column).Text.ToUpper.Trim) = True Then
-                SortedList.SortType = SortClass.sSortType.NumericSort
+                SortedList.SortType = 3
             Else
                 If IsDate(lvwToDo.Items(0).SubItems(e.Column).Text.ToUpper.Trim) = True Then
-                    SortedList.SortType = SortClass.sSortType.DateSort
+                    SortedList.SortType = 2
                 Else
-                    SortedList.SortType = SortClass.sSortType.AlphaSort
+                    SortedList.SortType = 1
                 End If
             End If
 

@@ -332,11 +332,11 @@ Public Class frmContactsSetKeyContacts
             ' first value sorts the whole column numerically. On an empty list Items(0) throws,
             ' the empty Catch swallows it, and the click does nothing.
             If IsNumeric(lvwContacts.Items(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                sorter.SortType = SortTypeCode.Numeric
+                sorter.SortType = 3
             ElseIf IsDate(lvwContacts.Items(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                sorter.SortType = SortTypeCode.DateTime
+                sorter.SortType = 2
             Else
-                sorter.SortType = SortTypeCode.String
+                sorter.SortType = 1
             End If
 
             ' First click on column 3 sorts ascending and stores 3. A second click on column 3

@@ -41,11 +41,11 @@ Public Class frmEMailSendTemplates
             ' The sort type is guessed from the first row only. On an empty list Items(0) throws,
             ' the Catch swallows it, and no sort happens.
             If IsNumeric(Me.lvwTemplates.Items(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                objSortClass.SortType = modCommon.SortClass.SortTypeConstants.Num
+                objSortClass.SortType = 3
             ElseIf IsDate(Me.lvwTemplates.Items(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                objSortClass.SortType = modCommon.SortClass.SortTypeConstants.Dated
+                objSortClass.SortType = 2
             Else
-                objSortClass.SortType = modCommon.SortClass.SortTypeConstants.Str
+                objSortClass.SortType = 1
             End If
             ' A second click on the same column sorts the other way and resets the column to -1,
             ' so a third click sorts the normal way again.

@@ -19,7 +19,7 @@ Public Class frmImportCSV
         Me.frmImportCSV_Fill_Panel.BackColor = Infragistics.Win.Office2007ColorTable.Colors.TabSelectedGradientDark
 
         '-- verify access
-        If frmMain.ItemPermission(enumModules.frmCustomerCreditCardImport) = enumAccess.CheckWrite Then
+        If frmMain.ItemPermission(36) = 1 Then
             Me.cmdImport.Enabled = True
         Else
             Me.cmdImport.Enabled = False

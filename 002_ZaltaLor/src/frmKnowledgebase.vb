@@ -98,11 +98,11 @@ Public Class frmKnowledgebase
             ' The sort type is guessed from the first row only. On an empty list this throws and
             ' the empty Catch leaves the sort unchanged.
             If IsNumeric(lvwKB.Items.Item(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                Sorter.SortType = SortClass.SortAs.ByNumber
+                Sorter.SortType = 3
             ElseIf IsDate(lvwKB.Items.Item(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                Sorter.SortType = SortClass.SortAs.ByDate
+                Sorter.SortType = 2
             Else
-                Sorter.SortType = SortClass.SortAs.ByString
+                Sorter.SortType = 1
             End If
 
             ' A second click on the same column sorts in reverse and resets to -1, so a third

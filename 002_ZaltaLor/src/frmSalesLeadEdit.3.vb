@@ -206,7 +206,7 @@ Partial Public Class frmSalesLeadEdit
         If optWon.Checked = True Then
             ' The date is day first and not zero-padded, so the fifth day of the third month gives
             ' "5/3/" followed by the four-digit year.
-            strDate = Day(Date.Now) & "/" & Month(Date.Now) & "/" & Year(Date.Now)
+            strDate = Date.Now.Day & "/" & Month(Date.Now) & "/" & Year(Date.Now)
             intWon = 1
         Else
             strDate = ""
@@ -214,14 +214,14 @@ Partial Public Class frmSalesLeadEdit
         End If
 
         If optLost.Checked = True Then
-            strDate = Day(Date.Now) & "/" & Month(Date.Now) & "/" & Year(Date.Now)
+            strDate = Date.Now.Day & "/" & Month(Date.Now) & "/" & Year(Date.Now)
             intLost = 1
         Else
             intLost = 0
         End If
 
         If optSusp.Checked = True Then
-            strDate = Day(Date.Now) & "/" & Month(Date.Now) & "/" & Year(Date.Now)
+            strDate = Date.Now.Day & "/" & Month(Date.Now) & "/" & Year(Date.Now)
             intSusp = 1
         Else
             intSusp = 0

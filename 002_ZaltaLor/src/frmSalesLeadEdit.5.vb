@@ -38,7 +38,7 @@ Partial Public Class frmSalesLeadEdit
                 Dim strResult As String
 
                 ' A denied permission item 28 exits without any message.
-                If frmMain.ItemPermission(28) = smPermission.prDenied Then Exit Sub
+                If frmMain.ItemPermission(28) = 0 Then Exit Sub
 
                 If Me.Tag = 0 Or Me.Tag Is Nothing Then Exit Sub
 
@@ -93,7 +93,7 @@ Partial Public Class frmSalesLeadEdit
                 If Me.Tag = 0 Or Me.Tag Is Nothing Then Exit Sub
 
                 ' Only an explicit prAllowed opens the plan; any other value does nothing.
-                If frmMain.ItemPermission(95) = smPermission.prAllowed Then
+                If frmMain.ItemPermission(95) = 1 Then
 
                     frmActionPlanGenerate.Show()
                     frmActionPlanGenerate.Focus()

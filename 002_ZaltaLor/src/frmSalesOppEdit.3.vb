@@ -1,6 +1,5 @@
 Imports System.Windows.Forms.LinkLabel
 Imports System.Data.SqlClient
-Imports Redemption = Redemption
 
 
 Partial Public Class frmSalesOppEdit

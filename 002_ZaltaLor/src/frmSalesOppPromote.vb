@@ -40,7 +40,7 @@ Public Class frmSalesOppPromote
     End If
     If optWon.Checked = True Then
       'opportunity won
-      strStatusOrig = Day(Now) & "/" & Month(Now) & "/" & Year(Now)
+      strStatusOrig = Now.Day & "/" & Month(Now) & "/" & Year(Now)
       intStatusWon = 1
     Else
       strStatusOrig = ""
@@ -48,7 +48,7 @@ Public Class frmSalesOppPromote
     End If
     If optLost.Checked = True Then
       'opportunity Lost
-      strStatusOrig = Day(Now) & "/" & Month(Now) & "/" & Year(Now)
+      strStatusOrig = Now.Day & "/" & Month(Now) & "/" & Year(Now)
       intStatusLost = 1
     Else
       strStatusOrig = ""
@@ -56,7 +56,7 @@ Public Class frmSalesOppPromote
     End If
     If optSusp.Checked = True Then
       'opportunity Suspended
-      strStatusOrig = Day(Now) & "/" & Month(Now) & "/" & Year(Now)
+      strStatusOrig = Now.Day & "/" & Month(Now) & "/" & Year(Now)
       intStatusSusp = 1
     Else
       strStatusOrig = ""
@@ -64,7 +64,7 @@ Public Class frmSalesOppPromote
     End If
     ' The closing date is sent as day/month/year without zero padding, so day 5 of month 3 becomes
     ' "5/3/" plus the four-digit year.
-    strSQLDate = Day(dtpCloseDate.Value) & "/" & Month(dtpCloseDate.Value) & "/" & Year(dtpCloseDate.Value)
+    strSQLDate = dtpCloseDate.Value.Day & "/" & Month(dtpCloseDate.Value) & "/" & Year(dtpCloseDate.Value)
    
     'now save the opportunity to DB
     strResult = frmMain.Sales.PromoteOppToAcc(intPromoteOppID, strPromoteOppName, frmMain.intCurrentUserID, intStatusWon, intStatusLost, intStatusSusp, txtReason.Text, CInt(cboStatus.SelectedValue), strSQLDate, strActive)

@@ -21,19 +21,19 @@ Public Class frmUsers
 
 
         'Set Access Permissions
-        If frmMain.ItemPermission(intItemID:=Citems.itmUsers_Add) = Cpermission.prm_Visible Then
+        If frmMain.ItemPermission(intItemID:=1) = 1 Then
             cmdAdd.Enabled = True
         Else
             cmdAdd.Enabled = False
         End If
 
-        If frmMain.ItemPermission(intItemID:=Citems.itmUsers_Edit) = Cpermission.prm_Visible Then
+        If frmMain.ItemPermission(intItemID:=2) = 1 Then
             cmdEdit.Enabled = True
         Else
             cmdEdit.Enabled = False
         End If
 
-        If frmMain.ItemPermission(intItemID:=Citems.itmUsers_Delete) = Cpermission.prm_Visible Then
+        If frmMain.ItemPermission(intItemID:=3) = 1 Then
             cmdDelete.Enabled = True
             ' Undelete shares the Delete permission.
             cmdUndelete.Enabled = True
@@ -43,17 +43,17 @@ Public Class frmUsers
         End If
 
         ' Without the List permission the list is never loaded, so the counts show 0 items.
-        If frmMain.ItemPermission(intItemID:=Citems.itmUsers_List) = Cpermission.prm_Visible Then
+        If frmMain.ItemPermission(intItemID:=39) = 1 Then
             cmdRefresh.Enabled = True
             'Load data in the users listview 
-            Call modUsers.UsersListRefresh(lvwListView:=lvwUsers, strFilter:="")
+            Call modUsers.UsersListRefresh(objListView:=lvwUsers, strFilter:="")
         Else
             cmdRefresh.Enabled = False
         End If
 
         ' Counts are refreshed here, on key up and on mouse click, because selection can change
         ' through any of these.
-        Call StatusBarUpdate(objListView:=lvwUsers, objTotalItems:=lblTotalItems, objTotalSelected:=lblTotalSelected)
+        Call StatusBarUpdate(objListView:=lvwUsers, objLabelAll:=lblTotalItems, objLabelSelected:=lblTotalSelected)
 
     End Sub
 
@@ -69,11 +69,11 @@ Public Class frmUsers
 
             'Set column sorting type
             If IsNumeric(lvwUsers.Items(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                objSortClick.SortType = SortClass.enumSortType.ssNumeric
+                objSortClick.SortType = 3
             ElseIf IsDate(lvwUsers.Items(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                objSortClick.SortType = SortClass.enumSortType.ssDATE
+                objSortClick.SortType = 2
             Else
-                objSortClick.SortType = SortClass.enumSortType.ssString
+                objSortClick.SortType = 1
             End If
 
             'Toggle boolean or turn it on.
@@ -115,11 +115,11 @@ Public Class frmUsers
             If IsNumeric(lvwUsers.Items(0).SubItems(e.Column).Text.ToUpper.Trim) Then
                 ' The sort type is guessed from the first row's text in the clicked column only.
                 ' Rows whose text differs in kind are compared with that same type.
-                objSortClick.SortType = SortClass.enumSortType.ssNumeric
+                objSortClick.SortType = 3
             ElseIf IsDate(lvwUsers.Items(0).SubItems(e.Column).Text.ToUpper.Trim) Then
-                objSortClick.SortType = SortClass.enumSortType.ssDATE
+                objSortClick.SortType = 2
             Else
-                objSortClick.SortType = SortClass.enumSortType.ssString
+                objSortClick.SortType = 1
             End If
 
             'Toggle boolean or turn it on.
@@ -149,29 +149,29 @@ Public Class frmUsers
     End Sub
 
     Private Sub lvwUsers_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lvwUsers.KeyUp
-        Call StatusBarUpdate(objListView:=lvwUsers, objTotalItems:=lblTotalItems, objTotalSelected:=lblTotalSelected)
+        Call StatusBarUpdate(objListView:=lvwUsers, objLabelAll:=lblTotalItems, objLabelSelected:=lblTotalSelected)
     End Sub
 
     Private Sub lvwUsers_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvwUsers.MouseClick
-        Call StatusBarUpdate(objListView:=lvwUsers, objTotalItems:=lblTotalItems, objTotalSelected:=lblTotalSelected)
+        Call StatusBarUpdate(objListView:=lvwUsers, objLabelAll:=lblTotalItems, objLabelSelected:=lblTotalSelected)
     End Sub
 
     Private Sub RefreshItems()
 
         ' Only prm_Access stops the refresh. Any other permission value goes ahead.
-        If frmMain.ItemPermission(intItemID:=Citems.itmUsers_List) = Cpermission.prm_Access Then Exit Sub
+        If frmMain.ItemPermission(intItemID:=39) = 0 Then Exit Sub
 
         'Reload data in the users listview 
-        Call modUsers.UsersListRefresh(lvwListView:=lvwUsers, strFilter:="")
+        Call modUsers.UsersListRefresh(objListView:=lvwUsers, strFilter:="")
 
-        Call StatusBarUpdate(objListView:=lvwUsers, objTotalItems:=lblTotalItems, objTotalSelected:=lblTotalSelected)
+        Call StatusBarUpdate(objListView:=lvwUsers, objLabelAll:=lblTotalItems, objLabelSelected:=lblTotalSelected)
 
     End Sub
 
     Private Sub AddItem()
 
         ' Only prm_Access stops the add. Any other permission value opens the edit form.
-        If frmMain.ItemPermission(intItemID:=Citems.itmUsers_Add) = Cpermission.prm_Access Then Exit Sub
+        If frmMain.ItemPermission(intItemID:=1) = 0 Then Exit Sub
 
         'Modal form mdi or dialog
         If frmMain.intEditViewMDI = 1 Then
@@ -209,17 +209,17 @@ Public Class frmUsers
 
         ' Only prm_Access stops the edit. The selection check above runs first, so nothing happens
         ' without a selected row.
-        If frmMain.ItemPermission(intItemID:=Citems.itmUsers_Edit) = Cpermission.prm_Access Then Exit Sub
+        If frmMain.ItemPermission(intItemID:=2) = 0 Then Exit Sub
 
 
         'Modal form mdi or dialog
-        Call modUsers.LoadUserForEdit(intID:=lvwUsers.SelectedItems(0).Text, _
-                                     lvwListView:=lvwUsers, _
-                                     intFilterID:="", _
+        Call modUsers.LoadUserForEdit(intUserID:=lvwUsers.SelectedItems(0).Text, _
+                                     objListView:=lvwUsers, _
+                                     strGroupBy:="", _
                                      strFilter:="")
 
         'Update status bar
-        Call StatusBarUpdate(objListView:=lvwUsers, objTotalItems:=lblTotalItems, objTotalSelected:=lblTotalSelected)
+        Call StatusBarUpdate(objListView:=lvwUsers, objLabelAll:=lblTotalItems, objLabelSelected:=lblTotalSelected)
 
     End Sub
 
@@ -280,12 +280,12 @@ Public Class frmUsers
 
 
             'Refresh listview
-            Call modUsers.UsersListRefresh(lvwListView:=lvwUsers, strFilter:="")
+            Call modUsers.UsersListRefresh(objListView:=lvwUsers, strFilter:="")
 
         End If
 
         'Update status bar
-        Call StatusBarUpdate(objListView:=lvwUsers, objTotalItems:=lblTotalItems, objTotalSelected:=lblTotalSelected)
+        Call StatusBarUpdate(objListView:=lvwUsers, objLabelAll:=lblTotalItems, objLabelSelected:=lblTotalSelected)
 
     End Sub
 

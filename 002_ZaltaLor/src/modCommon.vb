@@ -104,11 +104,11 @@ Module modCommon
                         If m_bAltSort Then
                             ' Alternate sort swaps the DateDiff arguments, giving newest first.
                             ' Text that cannot be read as a date throws, leaving Result at 0.
-                            Result = CType(DateDiff(DateInterval.Day, lvwItem_x.SubItems(mColumn).Text, lvwItem_y.SubItems(mColumn).Text), Integer)
+                            Result = CType(DateDiff(DateInterval.Day, CDate(lvwItem_x.SubItems(mColumn).Text), CDate(lvwItem_y.SubItems(mColumn).Text)), Integer)
                         Else
                             ' DateDiff(y, x) is x minus y in days, so if x is 7 days after y the
                             ' result is 7 and x sorts after y (oldest first).
-                            Result = CType(DateDiff(DateInterval.Day, lvwItem_y.SubItems(mColumn).Text, lvwItem_x.SubItems(mColumn).Text), Integer)
+                            Result = CType(DateDiff(DateInterval.Day, CDate(lvwItem_y.SubItems(mColumn).Text), CDate(lvwItem_x.SubItems(mColumn).Text)), Integer)
                         End If
                     Case 3     'Numeric
                         If m_bAltSort Then
