@@ -263,7 +263,7 @@ Public Class frmMain
             ItemPermission = 0
         End Try
     End Function
-    Private Sub UltraToolbarsManager2_ToolClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager2.ToolClick
+    Friend Sub UltraToolbarsManager2_ToolClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager2.ToolClick
         Cursor.Current = Cursors.WaitCursor
         Dim strKey As String = e.Tool.Key()
         Select Case strKey

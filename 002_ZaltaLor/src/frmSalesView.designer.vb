@@ -1,5 +1,8 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmSalesView
     Inherits System.Windows.Forms.Form
+
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -927,4 +930,50 @@ Partial Class frmSalesView
 
     End Sub
 
+    Friend WithEvents tvwLeads As System.Windows.Forms.TreeView
+    Friend WithEvents imgFolderList As System.Windows.Forms.ImageList
+    Friend WithEvents lvwLeads As System.Windows.Forms.ListView
+    Friend WithEvents RightClickMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGroupByLeads As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGroupLeadNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGroupLeadCountry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGroupLeadAssigned As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGroupByOpps As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGroupOppNone As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGroupOppCountry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGroupOppAssigned As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGroupOppStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuShowLeftPane As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHideLeftPane As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmdAssignToLeads As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmdAssignToOpps As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tvwOpps As System.Windows.Forms.TreeView
+    Friend WithEvents lvwOpp As System.Windows.Forms.ListView
+    Friend WithEvents UltraExplorerBarContainerControl1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents cmdAssign As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdDelete As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdEdit As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdAdd As System.Windows.Forms.LinkLabel
+    Friend WithEvents cmdRefresh As System.Windows.Forms.LinkLabel
+    Friend WithEvents UltraExplorerBarContainerControl2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents lblTotalSelected As System.Windows.Forms.Label
+    Friend WithEvents lblTotalItems As System.Windows.Forms.Label
+    Friend WithEvents cboFilter As System.Windows.Forms.ComboBox
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents RightClickDetails As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuRefreshDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuEditDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeleteDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UltraExplorerBar1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
 End Class

@@ -44,6 +44,62 @@ Module modCommon
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Sorts a list view on the clicked column as the list screens do: the first row decides
+    ''' numeric, date or text, and a second click on the same column reverses the order.
+    ''' </summary>
+    Public Sub SortListViewColumn(ByVal objListView As ListView, ByVal intColumn As Integer)
+        Dim objSort As New SortClass
+        Try
+            objSort.column = intColumn
+            If IsNumeric(objListView.Items(0).SubItems(intColumn).Text.Trim) Then
+                objSort.SortType = 3
+            ElseIf IsDate(objListView.Items(0).SubItems(intColumn).Text.Trim) Then
+                objSort.SortType = 2
+            Else
+                objSort.SortType = 1
+            End If
+            If mIntSelectedCol = intColumn Then
+                objSort.AltSort = True
+                mIntSelectedCol = -1
+            Else
+                mIntSelectedCol = intColumn
+            End If
+            objListView.ListViewItemSorter = objSort
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    ''' <summary>The ids (item text) of the selected rows as "4,7,9".</summary>
+    Public Function SelectedItemsIDList(ByVal objListView As ListView) As String
+        Dim strIDList As String = ""
+        For Each objItem As ListViewItem In objListView.SelectedItems
+            strIDList &= objItem.Text & ","
+        Next
+        Return strIDList.TrimEnd(","c)
+    End Function
+
+    ''' <summary>
+    ''' Opens the assign-to screen for the selected rows of a list, as the support cases list does:
+    ''' one row goes as its id, several as a list of ids.
+    ''' </summary>
+    Public Sub ShowAssignTo(ByVal strItemType As String, ByVal objListView As ListView, ByVal strGroupBy As String, ByVal strFilter As String, ByVal intFolderID As Integer)
+        If objListView.SelectedItems.Count = 0 Then Exit Sub
+        frmAssignTo.Show()
+        frmAssignTo.Focus()
+        frmAssignTo.strItemType = strItemType
+        frmAssignTo.objItemsListView = objListView
+        frmAssignTo.strItemsGroupBy = strGroupBy
+        frmAssignTo.strItemsFilter = strFilter
+        frmAssignTo.intItemsEditFolderID = intFolderID
+        If objListView.SelectedItems.Count > 1 Then
+            frmAssignTo.intItemID = 0
+            frmAssignTo.strItemListID = SelectedItemsIDList(objListView)
+        Else
+            frmAssignTo.intItemID = objListView.SelectedItems(0).Text
+        End If
+    End Sub
+
     Public Class SortClass
         Implements System.Collections.IComparer
 

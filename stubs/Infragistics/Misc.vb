@@ -20,6 +20,13 @@ Namespace Win.Misc
     ''' <summary>A group box whose caption is its text; its panel holds the controls.</summary>
     Public Class UltraExpandableGroupBox
         Inherits GroupBox
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Public Property ViewStyle As GroupBoxViewStyle
         Public Property CaptionAlignment As GroupBoxCaptionAlignment

@@ -136,10 +136,6 @@ Namespace Win.UltraWinTabbedMdi
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
-
-        ''' <summary>With no dictionary there is nothing to mark, so no dialog opens.</summary>
-        Public Sub ShowSpellCheckDialog(ByVal ctl As Control)
-        End Sub
     End Class
 End Namespace
 
@@ -176,6 +172,10 @@ Namespace Win.UltraWinSpellChecker
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
+        ''' <summary>With no dictionary there is nothing to mark, so no dialog opens.</summary>
+        Public Sub ShowSpellCheckDialog(ByVal ctl As Control)
         End Sub
     End Class
 End Namespace

@@ -59,6 +59,13 @@ Namespace Win.UltraWinExplorerBar
 
     Public Class UltraExplorerBar
         Inherits Panel
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Public Property ViewStyle As UltraExplorerBarViewStyle
         Public Property Style As UltraExplorerBarStyle

@@ -119,6 +119,13 @@ Namespace Win.UltraWinTabControl
 
     Public Class UltraTabControlBase
         Inherits Control
+        Implements ISupportInitialize
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Private Const HeaderHeight As Integer = 22
         Private objSelected As UltraTab
