@@ -15,7 +15,7 @@ Public Class frmAdminActionPlans
         lvwActionPlans.Columns.Add("Description", 300, HorizontalAlignment.Left)
         lvwActionPlans.Columns.Add("Active", 70, HorizontalAlignment.Left)
         strActionPlansGroupBy = ""
-        strActionPlansFilter = " where deleted=0"
+        strActionPlansFilter = ""
         cmdAdd.Enabled = (frmMain.ItemPermission(91) = 1)
         cmdEdit.Enabled = (frmMain.ItemPermission(92) = 1)
         cmdDelete.Enabled = (frmMain.ItemPermission(93) = 1)

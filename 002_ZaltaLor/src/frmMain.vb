@@ -99,7 +99,9 @@ Public Class frmMain
         Catch ex As Exception
             Cursor.Current = Cursors.Default
         End Try
-        Application.Exit()
+        ' Closing the other windows once: Application.Exit closes this window too, and on Mono it
+        ' raises this event again instead of returning.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
 
     Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -12,7 +12,7 @@ Namespace Win.Misc
     Public Class UltraLabel
         Inherits Label
 
-        Public Property Appearance As Appearance
+        Public Property Appearance As New Appearance
         Public Property WrapText As Boolean = True
         Public Property BorderStyleOuter As UIElementBorderStyle
     End Class

@@ -161,8 +161,15 @@ End Namespace
 Namespace Win.UltraWinChart
     Public Class UltraChart
         Inherits Control
+        Implements ISupportInitialize
 
         Private objSource As Object
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Public Property ChartType As ChartType
         Public Property EmptyChartText As String = ""

@@ -529,7 +529,7 @@ Namespace Win.UltraWinSchedule
         Inherits Control
         Implements ISupportInitialize
 
-        Private ReadOnly calMonth As New MonthCalendar With {.Dock = DockStyle.Fill, .MaxSelectionCount = 1}
+        Private ReadOnly calMonth As New MonthCalendar With {.MaxSelectionCount = 1}
 
         Public Property CalendarInfo As UltraCalendarInfo
         Public Property CalendarLook As UltraCalendarLook

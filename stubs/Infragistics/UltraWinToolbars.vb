@@ -253,7 +253,7 @@ Namespace Win.UltraWinToolbars
             AddItems(menu.Items, Ribbon.QuickAccessToolbar.Tools)
             If menu.Items.Count > 0 Then strips.Add(menu)
             For Each tab As RibbonTab In Ribbon.Tabs
-                Dim strip As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .Name = tab.Key}
+                Dim strip As New ToolStrip With {.Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden, .Name = tab.Key, .LayoutStyle = ToolStripLayoutStyle.Flow}
                 strip.Items.Add(New ToolStripLabel(tab.Caption & ":") With {.Font = New Font(strip.Font, FontStyle.Bold)})
                 For Each group As RibbonGroup In tab.Groups
                     strip.Items.Add(New ToolStripSeparator)

@@ -1,4 +1,3 @@
-Imports System.Collections.Generic
 Imports System.Threading
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
@@ -21,6 +20,8 @@ Public Module Harness
 
     Private objUI As Control
     Private bDatabaseReady As Boolean
+    Private bServicesHosted As Boolean
+    Private ReadOnly DialogActions As New List(Of KeyValuePair(Of String, Action(Of Form)))
 
     Public Function ConnectionString(ByVal strDatabase As String) As String
         Return "DRIVER={MySQL ODBC 3.51 Driver};SERVER=" & DBHost & ";Port=" & DBPort & ";Option=2051;DATABASE=" & strDatabase & ";UID=" & DBUser & ";PWD=" & DBPassword & ";"
@@ -30,13 +31,14 @@ Public Module Harness
     Public Sub OnUI(ByVal action As Action)
         If objUI Is Nothing Then StartUI()
         Dim exError As Exception = Nothing
-        objUI.Invoke(New MethodInvoker(Sub()
-                                           Try
-                                               action()
-                                           Catch ex As Exception
-                                               exError = ex
-                                           End Try
-                                       End Sub))
+        Dim result As IAsyncResult = objUI.BeginInvoke(New MethodInvoker(Sub()
+                                                                         Try
+                                                                             action()
+                                                                         Catch ex As Exception
+                                                                             exError = ex
+                                                                         End Try
+                                                                     End Sub))
+        If Not result.AsyncWaitHandle.WaitOne(120000) Then Throw New TimeoutException("The UI thread is busy; open forms: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name)))
         If exError IsNot Nothing Then Throw New Exception(exError.ToString(), exError)
     End Sub
 
@@ -60,9 +62,28 @@ Public Module Harness
         thrUI.IsBackground = True
         thrUI.Start()
         evReady.WaitOne()
+        ' The message loop ends before the test domain unloads, so that no paint is cut off
+        ' holding the windowing system's lock that the finalizers then wait for.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             objUI.BeginInvoke(New MethodInvoker(AddressOf Application.ExitThread))
+                                                             thrUI.Join(10000)
+                                                         End Sub
+    End Sub
+
+    ''' <summary>Runs the action on the named form once it is shown, also as a modal dialog.</summary>
+    Public Sub WhenShown(ByVal strFormName As String, ByVal action As Action(Of Form))
+        DialogActions.Add(New KeyValuePair(Of String, Action(Of Form))(strFormName, action))
     End Sub
 
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
+        For Each frm As Form In Application.OpenForms
+            Dim pending = DialogActions.FirstOrDefault(Function(p) p.Key = frm.Name AndAlso frm.Visible)
+            If pending.Value IsNot Nothing Then
+                DialogActions.Remove(pending)
+                pending.Value.Invoke(frm)
+                Exit Sub
+            End If
+        Next
         For Each frm As Form In Application.OpenForms
             If frm.GetType().Name = "MessageBoxForm" AndAlso frm.Visible Then
                 Messages.Add(CStr(frm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm)))
@@ -92,6 +113,26 @@ Public Module Harness
                  Assert.Equal("", FenneTo.My.MyProject.Forms.frmFenneTo.CreateDatabase())
              End Sub)
         bDatabaseReady = True
+    End Sub
+
+    ''' <summary>
+    ''' Hosts the CalreZo services on this machine as modServer.StartupServer does after its
+    ''' licence and version checks, on the port the client's connect.dat names.
+    ''' </summary>
+    Public Sub HostServices()
+        EnsureDatabase()
+        If bServicesHosted Then Return
+        Dim providerServer As New Runtime.Remoting.Channels.BinaryServerFormatterSinkProvider
+        providerServer.TypeFilterLevel = Runtime.Serialization.Formatters.TypeFilterLevel.Full
+        providerServer.Next = New FenneTo.IpInjectorSinkProvider
+        Dim properties As New Hashtable
+        properties("port") = ServerPort
+        properties("name") = "FenneTo"
+        Runtime.Remoting.Channels.ChannelServices.RegisterChannel(New Runtime.Remoting.Channels.Tcp.TcpChannel(properties, New Runtime.Remoting.Channels.BinaryClientFormatterSinkProvider, providerServer), False)
+        For Each typService As Type In New Type() {GetType(CalreZo.Common), GetType(CalreZo.Users), GetType(CalreZo.Activities), GetType(CalreZo.Accounts), GetType(CalreZo.Contacts), GetType(CalreZo.Sales), GetType(CalreZo.Knowledgebase), GetType(CalreZo.Products), GetType(CalreZo.CustomerService), GetType(CalreZo.ToDo), GetType(CalreZo.AdminCustom), GetType(CalreZo.EMail), GetType(CalreZo.Reports)}
+            Runtime.Remoting.RemotingConfiguration.RegisterWellKnownServiceType(typService, typService.Name, Runtime.Remoting.WellKnownObjectMode.Singleton)
+        Next
+        bServicesHosted = True
     End Sub
 
     ''' <summary>Runs a statement on the test database through the ADODB stand-in.</summary>
@@ -207,3 +248,72 @@ Public Class SmtpListener
         Return thrServe.Join(10000)
     End Function
 End Class
+
+''' <summary>The client program: its main window and the default administrator's session.</summary>
+Friend Module Client
+    Private bLoggedIn As Boolean
+
+    Public ReadOnly Property Main As ZaltaLor.frmMain
+        Get
+            Return ZaltaLor.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    Public ReadOnly Property Forms As ZaltaLor.My.MyProject.MyForms
+        Get
+            Return ZaltaLor.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Starts the client as its program does (frmMain, whose Shown opens the login), saves the
+    ''' server setup through the login's link and logs the default administrator in.
+    ''' </summary>
+    Public Sub LoginClient()
+        HostServices()
+        If bLoggedIn Then Return
+        OnUI(Sub() Main.Show())
+        WhenShown("frmConnection", Sub(frm)
+                                       CType(frm, ZaltaLor.frmConnection).txtIP.Text = "127.0.0.1"
+                                       CType(frm, ZaltaLor.frmConnection).txtPort.Text = ServerPort
+                                       Click(CType(frm, ZaltaLor.frmConnection).cmdSave)
+                                   End Sub)
+        OnUI(Sub() Click(Forms.frmLogin.lblServerSetup))
+        Login("admin", "admin")
+        bLoggedIn = True
+    End Sub
+
+    Public Sub Login(ByVal strUser As String, ByVal strPassword As String)
+        OnUI(Sub()
+                 Forms.frmLogin.txtUsername.Text = strUser
+                 Forms.frmLogin.txtPassword.Text = strPassword
+                 Click(Forms.frmLogin.cmdLogin)
+             End Sub)
+    End Sub
+
+    ''' <summary>Clicks a tool of the main window's menu, as the user does.</summary>
+    Public Sub ClickTool(ByVal strKey As String)
+        OnUI(Sub() MenuItem(strKey).PerformClick())
+    End Sub
+
+    ''' <summary>The item that the toolbars manager shows for the tool key.</summary>
+    Public Function MenuItem(ByVal strKey As String) As ToolStripItem
+        Dim items As New List(Of ToolStripItem)
+        Dim pending As New Queue(Of Control)(New Control() {Main})
+        Do While pending.Count > 0
+            Dim ctl As Control = pending.Dequeue()
+            If TypeOf ctl Is ToolStrip Then AddItems(items, CType(ctl, ToolStrip).Items)
+            For Each child As Control In ctl.Controls
+                pending.Enqueue(child)
+            Next
+        Loop
+        Return items.First(Function(i) i.Name = strKey)
+    End Function
+
+    Private Sub AddItems(ByVal items As List(Of ToolStripItem), ByVal collection As ToolStripItemCollection)
+        For Each item As ToolStripItem In collection
+            items.Add(item)
+            If TypeOf item Is ToolStripDropDownItem Then AddItems(items, CType(item, ToolStripDropDownItem).DropDownItems)
+        Next
+    End Sub
+End Module

@@ -1,4 +1,3 @@
-Imports System.Linq
 Imports FenneTo
 Imports FenneTo.My
 

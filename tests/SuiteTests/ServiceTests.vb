@@ -1,4 +1,3 @@
-Imports System.Linq
 ''' <summary>
 ''' Job L1: each CalreZo service adds, lists, updates and deletes rows on the database that the
 ''' server's Create Database built, through the ADODB stand-in, and reads back what it wrote.
