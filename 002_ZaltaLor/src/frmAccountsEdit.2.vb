@@ -32,7 +32,7 @@ Partial Public Class frmAccountsEdit
         ' This must run after ListUsernames has filled the combo. SelectedValue only selects an
         ' entry that already exists in the list, so the current user becomes the default assignee
         ' only if that user is listed.
-        cboAssign.SelectedValue = frmMain.intCurrentUserID
+        cboAssign.SelectedValue = frmMain.intCurrentUserID.ToString
 
         LoadAccountsCustomFields()
 
@@ -113,7 +113,7 @@ Partial Public Class frmAccountsEdit
 
         ' The default category is applied only after ListAccountsCategories has filled the combo,
         ' so the stored ID can match an entry.
-        cboCategory.SelectedValue = frmMain.intDEFACCCatID
+        cboCategory.SelectedValue = frmMain.intDEFACCCatID.ToString
 
 
     End Sub

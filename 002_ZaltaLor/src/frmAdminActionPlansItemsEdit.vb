@@ -31,7 +31,7 @@ Public Class frmAdminActionPlansItemsEdit
         modAdminCustom.LoadTimeDropDown(Me.cboHourFrom, Me.cboMinFrom, Me.cboAMPMFrom)
 
         'Set default activity selection
-        Me.cboType.SelectedValue = frmMain.intDEFACTTypeID
+        Me.cboType.SelectedValue = frmMain.intDEFACTTypeID.ToString
     End Sub
 
     Private Sub cmdUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdate.Click

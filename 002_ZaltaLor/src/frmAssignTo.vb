@@ -25,7 +25,7 @@ Public Class frmAssignTo
 
         ListUsernames(cboAssign)
         ' Must run after ListUsernames fills the list, or there is no entry to preselect.
-        Me.cboAssign.SelectedValue = frmMain.intCurrentUserID
+        Me.cboAssign.SelectedValue = frmMain.intCurrentUserID.ToString
 
     End Sub
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click

@@ -45,7 +45,7 @@ Public Class frmContactsEdit
         ListUsernames(cboAssign)
         ' Defaults the assignee to the current user. The caller can still change it before the
         ' form is shown.
-        cboAssign.SelectedValue = frmMain.intCurrentUserID
+        cboAssign.SelectedValue = frmMain.intCurrentUserID.ToString
         LoadContactsCustomFields()
 
 
@@ -53,7 +53,7 @@ Public Class frmContactsEdit
         ' from an ID missing from the list is ignored, and the account is left unselected.
         If intConAccountID > 0 Then
             Try
-                txtCompany.SelectedValue = intConAccountID
+                txtCompany.SelectedValue = intConAccountID.ToString
             Catch ex As Exception
 
             End Try

@@ -95,7 +95,7 @@ Public Class frmEMailSendTemplates
         frmAdminEMailTemplateEdit.Focus()
         ' Set after Show, so the edit form has loaded before the owner is preset to the current
         ' user.
-        frmAdminEMailTemplateEdit.cboTemplateUser.SelectedValue = frmMain.intCurrentUserID
+        frmAdminEMailTemplateEdit.cboTemplateUser.SelectedValue = frmMain.intCurrentUserID.ToString
         ' Without permission 33 the owner cannot be changed, so the template stays the current
         ' user's.
         If frmMain.ItemPermission(33) = 0 Then

@@ -24,7 +24,7 @@ Public Class frmProductItemsEdit
         ListCurrency(cboCurrency)
         ' Both lists are filled first, since SelectedValue can only pick an entry that is already
         ' in the product list.
-        cboProduct.SelectedValue = intItemsProductID
+        cboProduct.SelectedValue = intItemsProductID.ToString
     End Sub
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         ' *************************************************************

@@ -12,7 +12,7 @@ Partial Public Class frmSalesLeadEdit
         ' entry to select.
         ListUsernames(cboAssign)
         'Current User
-        cboAssign.SelectedValue = frmMain.intCurrentUserID
+        cboAssign.SelectedValue = frmMain.intCurrentUserID.ToString
         ' A permission value of 0 disables the matching buttons. Viewing an activity shares the
         ' edit permission, and linking shares the add permission.
         If frmMain.ItemPermission(7) = 0 Then

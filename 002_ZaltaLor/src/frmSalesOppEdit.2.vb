@@ -51,9 +51,9 @@ Partial Public Class frmSalesOppEdit
 
         ' This must come after ListUsernames. SelectedValue only takes effect once the list holds
         ' an entry with that value.
-        cboAssign.SelectedValue = frmMain.intCurrentUserID
+        cboAssign.SelectedValue = frmMain.intCurrentUserID.ToString
 
-        cboQualified.SelectedValue = frmMain.intCurrentUserID
+        cboQualified.SelectedValue = frmMain.intCurrentUserID.ToString
 
         LoadOppCustomFields()
 

@@ -89,7 +89,7 @@ Partial Public Class frmSalesOppEdit
 
         'set the status to current if not set
         If cboStatus.SelectedValue = 0 Then
-            cboStatus.SelectedValue = 1
+            cboStatus.SelectedValue = "1"
         End If
 
         'get expected close date and format it as day/month/year

@@ -648,7 +648,7 @@ Module modAccounts
                     txtOption.Text = ""
                 Case "ComboBox"
                     cboOption = ctlMe
-                    cboOption.SelectedValue = 0
+                    cboOption.SelectedValue = "0"
                 Case "CheckBox"
                     chkOption = ctlMe
                     chkOption.Checked = False

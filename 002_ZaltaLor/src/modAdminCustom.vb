@@ -368,7 +368,7 @@ Module modAdminCustom
             frmAdminEMailTemplateEdit.txtDescription.Text = objMailTemplateRow("templatedescription").ToString
             frmAdminEMailTemplateEdit.txtSubject.Text = objMailTemplateRow("mailsubject").ToString
             frmAdminEMailTemplateEdit.txtBody.Text = objMailTemplateRow("mailbody").ToString
-            frmAdminEMailTemplateEdit.cboTemplateUser.SelectedValue = objMailTemplateRow("userid")
+            frmAdminEMailTemplateEdit.cboTemplateUser.SelectedValue = objMailTemplateRow("userid").ToString
         Next
         objMailTemplateDataSet = Nothing
         objMailTemplateRow = Nothing
@@ -716,7 +716,7 @@ Module modAdminCustom
             frmAdminFoldersEdit.Tag = objAdminFolderRow("id").ToString
             frmAdminFoldersEdit.txtFolderName.Text = objAdminFolderRow("foldername").ToString
             frmAdminFoldersEdit.txtOrderValue.Text = objAdminFolderRow("ordervalue").ToString
-            frmAdminFoldersEdit.cboFolderUser.SelectedValue = objAdminFolderRow("userid")
+            frmAdminFoldersEdit.cboFolderUser.SelectedValue = objAdminFolderRow("userid").ToString
 
 
             If objAdminFolderRow("usecustomquery").ToString = "1" Then

@@ -600,7 +600,7 @@ Module modContacts
                     objCombo = cntrl
                     ' Selects the entry whose value is 0, the value the save routine writes for a
                     ' blank combo.
-                    objCombo.SelectedValue = 0
+                    objCombo.SelectedValue = "0"
                 Case "CheckBox"
                     objCheck = cntrl
                     objCheck.Checked = False

@@ -574,7 +574,7 @@ Module modCustomerServices
                 Case "ComboBox"
                     objCombo = objCtrl
                     ' Selects the value 0, the same value that saving writes for an empty combo.
-                    objCombo.SelectedValue = 0
+                    objCombo.SelectedValue = "0"
 
 
                 Case "CheckBox"

@@ -1011,7 +1011,7 @@ Module modSales
                     objText.Text = ""
                 Case "ComboBox"
                     objCombo = DirectCast(objObject, System.Windows.Forms.ComboBox)
-                    objCombo.SelectedValue = 0
+                    objCombo.SelectedValue = "0"
                 Case "CheckBox"
                     objCheck = DirectCast(objObject, System.Windows.Forms.CheckBox)
                     objCheck.Checked = False

@@ -293,13 +293,13 @@ Friend Module Client
 
     ''' <summary>Clicks a tool of the main window's menu, as the user does.</summary>
     Public Sub ClickTool(ByVal strKey As String)
-        OnUI(Sub() MenuItem(strKey).PerformClick())
+        OnUI(Sub() MenuItem(strKey, Main).PerformClick())
     End Sub
 
-    ''' <summary>The item that the toolbars manager shows for the tool key.</summary>
-    Public Function MenuItem(ByVal strKey As String) As ToolStripItem
+    ''' <summary>The item that a toolbars manager on the form shows for the tool key.</summary>
+    Public Function MenuItem(ByVal strKey As String, ByVal frm As Form) As ToolStripItem
         Dim items As New List(Of ToolStripItem)
-        Dim pending As New Queue(Of Control)(New Control() {Main})
+        Dim pending As New Queue(Of Control)(New Control() {frm})
         Do While pending.Count > 0
             Dim ctl As Control = pending.Dequeue()
             If TypeOf ctl Is ToolStrip Then AddItems(items, CType(ctl, ToolStrip).Items)

@@ -1,0 +1,138 @@
+Imports ZaltaLor
+Imports Infragistics.Win.UltraWinSchedule
+
+''' <summary>Jobs C2 to C7: start page, accounts, contacts, leads, opportunities, funnel, dashboard.</summary>
+Public Class SalesTests
+    Public Sub New()
+        LoginClient()
+    End Sub
+
+    ''' <summary>The open, visible form of that name.</summary>
+    Friend Shared Function Shown(ByVal strName As String) As Form
+        Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = strName AndAlso f.Visible)
+    End Function
+
+    Friend Shared Function Rows(ByVal lvw As ListView) As List(Of String)
+        Return lvw.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))).ToList()
+    End Function
+
+    Friend Shared Sub SelectRow(ByVal lvw As ListView, ByVal strText As String)
+        For Each item As ListViewItem In lvw.Items
+            item.Selected = item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Any(Function(s) s.Text = strText)
+        Next
+    End Sub
+
+    ''' <summary>A control of the form by its name, also one the form keeps private.</summary>
+    Friend Shared Function Found(ByVal frm As Form, ByVal strName As String) As Control
+        Return frm.Controls.Find(strName, True)(0)
+    End Function
+
+    <Fact>
+    Public Sub StartPageCountsShowsTheCalendarAndQuickSearches()
+        ClickTool("Getting Started")
+        OnUI(Sub() Click(Forms.frmStartup.cmdAddAccount))
+        OnUI(Sub()
+                 Forms.frmAccountsEdit.txtName.Text = "Quickstart Traders"
+                 Click(Forms.frmAccountsEdit.cmdUpdate)
+             End Sub)
+        OnUI(Sub() Click(Forms.frmStartup.cmdAddActivity))
+        OnUI(Sub()
+                 Forms.frmActivitiesEdit.cboType.SelectedIndex = 1
+                 Forms.frmActivitiesEdit.txtReference.Text = "Quickstart call"
+                 Click(Forms.frmActivitiesEdit.cmdUpdate)
+             End Sub)
+        OnUI(Sub()
+                 Dim frm As frmStartup = Forms.frmStartup
+                 Handler(frm, "Timer1_Tick")
+                 Assert.Equal(Query("select count(*) from customers where deleted=0 and assignedto=1").Rows(0)(0).ToString(), frm.lblAccounts.Text)
+                 Assert.Contains(Enumerable.Range(0, frm.CalendarInfoShare.Appointments.Count).Select(Function(i) frm.CalendarInfoShare.Appointments(i).Subject), Function(s) s.Contains("Quickstart call"))
+                 If Shown("frmSearch") IsNot Nothing Then Shown("frmSearch").Close()
+                 frm.cboSearch.Text = "Accounts"
+                 Click(frm.lblSearch)
+                 Assert.Null(Shown("frmSearch"))
+                 frm.txtSearch.Text = "Quickstart"
+                 Click(frm.lblSearch)
+                 Assert.Contains(Rows(Forms.frmSearch.lvwResults), Function(r) r.Contains("Quickstart Traders"))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AccountIsAddedWithAProductAndAContact()
+        Exec("insert into products (name, deleted) values ('Widget Pro', 0)")
+        Exec("insert into products_price (productid, description, salesprice, salescurrency, isactive) select max(id), 'Widget Pro licence', '99', 'USD', 1 from products")
+        ClickTool("Accounts")
+        OnUI(Sub() Click(Forms.frmAccounts.cmdAdd))
+        OnUI(Sub()
+                 Click(Forms.frmAccountsEdit.cmdUpdate)
+                 Assert.Equal("Required Fields: Name; ", Found(Forms.frmAccountsEdit, "lblStatus").Text)
+                 Forms.frmAccountsEdit.txtName.Text = "Northwind Mills"
+                 Click(Forms.frmAccountsEdit.cmdUpdate)
+                 Assert.Contains(Rows(Forms.frmAccounts.lvwAccounts), Function(r) r.Contains("Northwind Mills"))
+                 SelectRow(Forms.frmAccounts.lvwAccounts, "Northwind Mills")
+                 Raise(Forms.frmAccounts.lvwAccounts, "OnDoubleClick", EventArgs.Empty)
+                 Click(Forms.frmAccountsEdit.cmdAddProduct)
+                 Dim frmProduct As frmAccountsProductsEdit = Forms.frmAccountsProductsEdit
+                 frmProduct.cboProduct.Text = "Widget Pro"
+                 frmProduct.cboProductItem.Text = "Widget Pro licence"
+                 Click(frmProduct.cmdUpdate)
+                 Assert.Contains(Rows(Forms.frmAccountsEdit.lvwProducts), Function(r) r.Contains("Widget Pro"))
+                 Click(Forms.frmAccountsEdit.cmdAddContact)
+                 Forms.frmContactsEdit.txtFirstName.Text = "Ada"
+                 Forms.frmContactsEdit.txtLastName.Text = "Mill"
+                 Click(Forms.frmContactsEdit.cmdUpdate)
+                 Assert.Contains(Rows(Forms.frmAccountsEdit.lvwContacts), Function(r) r.Contains("Ada"))
+             End Sub)
+    End Sub
+    <Fact>
+    Public Sub ContactIsKeyContactOfALeadPromotedToAnOpportunityAndThenToAnAccount()
+        ClickTool("Contacts")
+        OnUI(Sub()
+                 Click(Forms.frmContacts.cmdAdd)
+                 Forms.frmContactsEdit.txtFirstName.Text = "Grace"
+                 Forms.frmContactsEdit.txtLastName.Text = "Harbour"
+                 Click(Forms.frmContactsEdit.cmdUpdate)
+                 Assert.Contains(Rows(Forms.frmContacts.lvwContacts), Function(r) r.Contains("Grace"))
+             End Sub)
+        ClickTool("Sales")
+        OnUI(Sub()
+                 Dim frmView As frmSalesView = Forms.frmSalesView
+                 frmView.tabSalesView.Tabs(0).Selected = True
+                 Click(frmView.cmdAdd)
+                 Forms.frmSalesLeadEdit.txtLeadName.Text = "Harbour Freight"
+                 Click(Forms.frmSalesLeadEdit.cmdUpdate)
+                 Assert.Contains(Rows(frmView.lvwLeads), Function(r) r.Contains("Harbour Freight"))
+                 SelectRow(frmView.lvwLeads, "Harbour Freight")
+                 Raise(frmView.lvwLeads, "OnDoubleClick", EventArgs.Empty)
+                 Click(Forms.frmSalesLeadEdit.lblConPrimary)
+                 Dim frmKey As frmContactsSetKeyContacts = Forms.frmContactsSetKeyContacts
+                 frmKey.cboFilter.Text = "All Contacts"
+                 SelectRow(frmKey.lvwContacts, "Grace")
+                 Click(frmKey.cmdLink)
+                 Assert.Equal("Grace Harbour", Forms.frmSalesLeadEdit.txtContactName.Text.Trim())
+                 MenuItem("Promote To Opp", Forms.frmSalesLeadEdit).PerformClick()
+                 frmView.tabSalesView.Tabs(1).Selected = True
+                 Assert.True(frmView.tabDetailView.Tabs("tabOppContacts").Visible)
+                 Click(frmView.cmdRefresh)
+                 Assert.Contains(Rows(frmView.lvwOpp), Function(r) r.Contains("Harbour Freight"))
+                 SelectRow(frmView.lvwOpp, "Harbour Freight")
+                 Raise(frmView.lvwOpp, "OnDoubleClick", EventArgs.Empty)
+                 MenuItem("Promote to Account", Forms.frmSalesOppEdit).PerformClick()
+                 Click(Forms.frmSalesOppPromote.cmdPromote)
+             End Sub)
+        Assert.Equal(1, Query("select count(*) from customers where customername='Harbour Freight'").Rows(0)(0))
+    End Sub
+    <Fact>
+    Public Sub FunnelAndDashboardChartTheOpenSalesItems()
+        Exec("insert into leads (name, country, isactive, deleted, assignedto) values ('Chart Lead', 'Malta', 1, 0, 1)")
+        ClickTool("Sales")
+        ClickTool("Dashboard")
+        OnUI(Sub()
+                 Click(Forms.frmSalesView.cmdSalesFunnel)
+                 Dim chartFunnel As Object = Found(Forms.frmSalesFunnel, "chartSalesFunnel")
+                 Assert.True(chartFunnel.Visible)
+                 Assert.NotEmpty(CType(chartFunnel.DataSource, DataTable).Rows)
+                 Dim dsLeads As DataSet = CType(CObj(Found(Forms.frmDashboard, "LeadsByCountry")).DataSource, DataSet)
+                 Assert.Contains(dsLeads.Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("country").ToString() = "Malta")
+             End Sub)
+    End Sub
+End Class
