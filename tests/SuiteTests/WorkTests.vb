@@ -1,0 +1,82 @@
+Imports ZaltaLor
+Imports SuiteTests.SalesTests
+
+''' <summary>Jobs C8 and C9: activities, their calendar and links, and to-dos.</summary>
+Public Class WorkTests
+    Public Sub New()
+        LoginClient()
+    End Sub
+
+    <Fact>
+    Public Sub ActivityIsAddedEditedLinkedAndMovedOnTheCalendar()
+        Exec("insert into customers (customername, catid, isactive, ispartner, deleted, assignedto) values ('Linkwell Ltd', 0, 1, 0, 0, 1)")
+        ClickTool("Activities")
+        OnUI(Sub()
+                 Click(Forms.frmActivities.cmdAdd)
+                 Dim frmEdit As frmActivitiesEdit = Forms.frmActivitiesEdit
+                 Click(frmEdit.cmdUpdate)
+                 Assert.Contains("Reference; ", frmEdit.lblStatus.Text)
+                 frmEdit.cboType.SelectedIndex = 1
+                 frmEdit.txtReference.Text = "Quarterly review"
+                 frmEdit.cboHourFrom.Text = "10"
+                 frmEdit.cboMinFrom.Text = "30"
+                 frmEdit.cboAMPMFrom.Text = "AM"
+                 Click(frmEdit.cmdUpdate)
+                 Assert.Contains(Rows(Forms.frmActivities.lvwActivities), Function(r) r.Contains("Quarterly review"))
+                 SelectRow(Forms.frmActivities.lvwActivities, "Quarterly review")
+                 Raise(Forms.frmActivities.lvwActivities, "OnDoubleClick", EventArgs.Empty)
+                 Assert.Equal("Quarterly review", Forms.frmActivitiesEdit.txtReference.Text)
+                 Forms.frmActivitiesEdit.txtDescription.Text = "Figures for the quarter"
+                 Click(Forms.frmActivitiesEdit.cmdUpdate)
+             End Sub)
+        Dim strID As String = Query("select id from activities where reference='Quarterly review'").Rows(0)(0).ToString()
+        Assert.Equal("Figures for the quarter", Query("select description from activities where id=" & strID).Rows(0)(0))
+
+        ClickTool("Accounts")
+        OnUI(Sub()
+                 Forms.frmAccounts.cboFilter.SelectedIndex = Forms.frmAccounts.cboFilter.Items.Count - 1
+                 SelectRow(Forms.frmAccounts.lvwAccounts, "Linkwell Ltd")
+                 Raise(Forms.frmAccounts.lvwAccounts, "OnDoubleClick", EventArgs.Empty)
+                 Click(Forms.frmAccountsEdit.cmdLinkAct)
+                 SelectRow(Forms.frmActivitiesLink.lvwActivities, "Quarterly review")
+                 Click(Forms.frmActivitiesLink.cmdLink)
+                 Assert.Contains(Rows(Forms.frmAccountsEdit.lvwActivities), Function(r) r.Contains("Quarterly review"))
+                 Forms.frmAccountsEdit.Close()
+             End Sub)
+
+        ClickTool("Calendar")
+        OnUI(Sub()
+                 Dim calendar = Forms.frmActivitiesCalendar.CalendarInfoShare
+                 Dim appt = Enumerable.Range(0, calendar.Appointments.Count).Select(Function(i) calendar.Appointments(i)).First(Function(a) CStr(a.Tag) = "ACT" & strID)
+                 Assert.Equal(Today.AddHours(10.5), appt.StartDateTime)
+                 appt.StartDateTime = Today.AddDays(1).AddHours(9)
+             End Sub)
+        Dim tomorrow As Date = Today.AddDays(1)
+        Assert.Equal(tomorrow.Day & "/" & tomorrow.Month & "/" & tomorrow.Year, Query("select datedue from activities where id=" & strID).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub ToDoIsAddedEditedAndShownOnTheCalendar()
+        ClickTool("To Do")
+        OnUI(Sub()
+                 Click(Forms.frmToDo.cmdAdd)
+                 Click(Forms.frmToDoEdit.cmdUpdate)
+                 Assert.Equal("Required Fields: Summary; ", Forms.frmToDoEdit.lblStatus.Text)
+                 Forms.frmToDoEdit.txtSummary.Text = "Renew certificates"
+                 Forms.frmToDoEdit.cboImportance.SelectedIndex = 1
+                 Click(Forms.frmToDoEdit.cmdUpdate)
+                 Assert.Contains(Rows(Forms.frmToDo.lvwToDo), Function(r) r.Contains("Renew certificates"))
+                 SelectRow(Forms.frmToDo.lvwToDo, "Renew certificates")
+                 Raise(Forms.frmToDo.lvwToDo, "OnDoubleClick", EventArgs.Empty)
+                 Forms.frmToDoEdit.txtDescription.Text = "Web and mail"
+                 Click(Forms.frmToDoEdit.cmdUpdate)
+             End Sub)
+        Dim strID As String = Query("select id from todo_list where summary='Renew certificates' and description='Web and mail'").Rows(0)(0).ToString()
+        ClickTool("Calendar")
+        OnUI(Sub()
+                 Forms.frmActivitiesCalendar.mnuRefresh.PerformClick()
+                 Dim calendar = Forms.frmActivitiesCalendar.CalendarInfoShare
+                 Assert.Contains(Enumerable.Range(0, calendar.Appointments.Count).Select(Function(i) CStr(calendar.Appointments(i).Tag)), Function(t) t = "TOD" & strID)
+             End Sub)
+    End Sub
+End Class
