@@ -18,7 +18,7 @@ Public Class frmSupportCaseGoTo
         Call LoadSupportCaseForEdit(txtSearch.Text, _
                                     frmSupportCases.lvwSupportCases, _
                                     frmSupportCases.strSupportCaseGroupBy, _
-                                    frmSupportCases.intSelectedFolderID, " where supportcases.deleted=0")
+                                    frmSupportCases.intSelectedFolderID, "")
 
         ' Closing only after the load keeps the dialog open when the checks above exit.
         Me.Close()

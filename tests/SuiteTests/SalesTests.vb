@@ -16,9 +16,10 @@ Public Class SalesTests
         Return lvw.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))).ToList()
     End Function
 
-    Friend Shared Sub SelectRow(ByVal lvw As ListView, ByVal strText As String)
+    ''' <summary>Selects the rows that show one of the texts, and only those.</summary>
+    Friend Shared Sub SelectRow(ByVal lvw As ListView, ByVal ParamArray strTexts As String())
         For Each item As ListViewItem In lvw.Items
-            item.Selected = item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Any(Function(s) s.Text = strText)
+            item.Selected = item.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Any(Function(s) strTexts.Contains(s.Text))
         Next
     End Sub
 
