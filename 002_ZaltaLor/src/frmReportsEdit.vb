@@ -111,7 +111,7 @@ Public Class frmReportsEdit
         End If
     End Sub
 
-    Private Sub cboReportOn_TextChanged(sender As Object, e As System.EventArgs) Handles cboReportOn.TextChanged
+    Private Sub cboReportOn_TextChanged(sender As Object, e As System.EventArgs) Handles cboReportOn.TextChanged, cboReportOn.SelectedIndexChanged
         ' This repeats the KeyUp handling so that changes made with the mouse are handled too.
         If intLoading = 0 Then ReportSetReportOn(Me.cboReportOn.Text, Me.Tag)
         txtFieldHeader.Text = ""

@@ -256,7 +256,7 @@ Module modReports
                 objListviewItem.SubItems.Add("customers.mobile")
                 objListviewItem = frmReportsEdit.lvwFields.Items.Add("Fax")
                 objListviewItem.SubItems.Add("0")
-                objListviewItem.SubItems.Add("customers.mobile")
+                objListviewItem.SubItems.Add("customers.fax")
                 objListviewItem = frmReportsEdit.lvwFields.Items.Add("E-Mail")
                 objListviewItem.SubItems.Add("0")
                 objListviewItem.SubItems.Add("customers.email")

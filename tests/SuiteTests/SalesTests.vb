@@ -25,7 +25,7 @@ Public Class SalesTests
 
     ''' <summary>A control of the form by its name, also one the form keeps private.</summary>
     Friend Shared Function Found(ByVal frm As Form, ByVal strName As String) As Control
-        Return frm.Controls.Find(strName, True)(0)
+        Return CType(frm.GetType().GetProperty(strName, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Control)
     End Function
 
     <Fact>
