@@ -317,7 +317,7 @@ Partial Public Class frmSalesView
         If objList.SelectedItems.Count = 0 Or frmMain.ItemPermission(95) <> 1 Then Exit Sub
         frmActionPlanGenerate.Show()
         frmActionPlanGenerate.Focus()
-        frmActionPlanGenerate.strItemType = IIf(bLeads, "Leads", "Opportunities")
+        frmActionPlanGenerate.strItemType = IIf(bLeads, "Leads", "Opps")
         frmActionPlanGenerate.objItemsListView = objList
         frmActionPlanGenerate.strItemListID = SelectedItemsIDList(objList)
     End Sub

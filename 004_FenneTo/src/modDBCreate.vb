@@ -594,9 +594,9 @@ Module modDBCreate
                 strTemp = "CREATE TABLE `dupfields_check` (`id` bigint(20) NOT NULL auto_increment,`tablename` varchar(255) default NULL,`fieldname` varchar(255) default NULL,`fieldheading` varchar(255) default NULL,`ischeck` bigint(20) default NULL,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
-                strTemp = "CREATE TABLE `action_plan` (`id` bigint(20) NOT NULL auto_increment ,`name` varchar(255) default NULL ,`description` varchar(255) default NULL ,`isactive` bigint(20) default NULL ,`userid` bigint(20) default NULL ,`skipweekedns` bigint(20) default NULL ,`startdate` varchar(255) default NULL ,`deleted` bigint(20) default NULL ,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
+                strTemp = "CREATE TABLE `action_plan` (`id` bigint(20) NOT NULL auto_increment ,`name` varchar(255) default NULL ,`description` varchar(255) default NULL ,`isactive` bigint(20) default NULL ,`userid` bigint(20) default NULL ,`skipweekends` bigint(20) default NULL ,`startdate` varchar(255) default NULL ,`deleted` bigint(20) default NULL ,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
-                strTemp = "CREATE TABLE `action_plan_items` (`id` bigint(20) NOT NULL auto_increment ,`planid` bigint(20) default NULL ,`typeid` bigint(20) default NULL ,`reference` varchar(255) default NULL ,`description` varchar(255) default NULL ,`assignedto` bigint(20) default NULL ,`timedue` bigint(20) default NULL ,`datedue` varchar(255) default NULL ,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
+                strTemp = "CREATE TABLE `action_plan_items` (`id` bigint(20) NOT NULL auto_increment ,`planid` bigint(20) default NULL ,`typeid` bigint(20) default NULL ,`reference` varchar(255) default NULL ,`description` varchar(255) default NULL ,`assignedto` bigint(20) default NULL ,`timedue` varchar(255) default NULL ,`datedue` varchar(255) default NULL ,PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 serverCN.Execute(strTemp)
 
             Catch ex As Exception

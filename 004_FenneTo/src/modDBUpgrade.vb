@@ -872,7 +872,7 @@ MYSQLDBContinue89:
                     "`description` varchar(255) default NULL ," & _
                     "`isactive` bigint(20) default NULL ," & _
                     "`userid` bigint(20) default NULL ," & _
-                    "`skipweekedns` bigint(20) default NULL ," & _
+                    "`skipweekends` bigint(20) default NULL ," & _
                     "`startdate` varchar(255) default NULL ," & _
                     "`deleted` bigint(20) default NULL ," & _
                     "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
@@ -886,7 +886,7 @@ MYSQLDBContinue89:
                     "`reference` varchar(255) default NULL ," & _
                     "`description` varchar(255) default NULL ," & _
                     "`assignedto` bigint(20) default NULL ," & _
-                    "`timedue` bigint(20) default NULL ," & _
+                    "`timedue` varchar(255) default NULL ," & _
                     "`datedue` varchar(255) default NULL ," & _
                     "PRIMARY KEY  (`id`)) ENGINE=MyISAM;"
                 Call ServerCN.Execute(strSQLCommand)

@@ -28,6 +28,17 @@ Public Class SalesTests
         Return CType(frm.GetType().GetProperty(strName, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Control)
     End Function
 
+    ''' <summary>Opens the account in its edit screen from the accounts list, showing all accounts.</summary>
+    Friend Shared Sub OpenAccount(ByVal strName As String)
+        ClickTool("Accounts")
+        OnUI(Sub()
+                 Forms.frmAccounts.cboFilter.SelectedIndex = Forms.frmAccounts.cboFilter.Items.Count - 1
+                 Click(Forms.frmAccounts.cmdRefresh)
+                 SelectRow(Forms.frmAccounts.lvwAccounts, strName)
+                 Raise(Forms.frmAccounts.lvwAccounts, "OnDoubleClick", EventArgs.Empty)
+             End Sub)
+    End Sub
+
     <Fact>
     Public Sub StartPageCountsShowsTheCalendarAndQuickSearches()
         ClickTool("Getting Started")
@@ -45,7 +56,7 @@ Public Class SalesTests
         OnUI(Sub()
                  Dim frm As frmStartup = Forms.frmStartup
                  Handler(frm, "Timer1_Tick")
-                 Assert.Equal(Query("select count(*) from customers where deleted=0 and assignedto=1").Rows(0)(0).ToString(), frm.lblAccounts.Text)
+                 Assert.Equal(Query("select count(*) from customers where isactive=1 and deleted=0 and assignedto=1").Rows(0)(0).ToString(), frm.lblAccounts.Text)
                  Assert.Contains(Enumerable.Range(0, frm.CalendarInfoShare.Appointments.Count).Select(Function(i) frm.CalendarInfoShare.Appointments(i).Subject), Function(s) s.Contains("Quickstart call"))
                  If Shown("frmSearch") IsNot Nothing Then Shown("frmSearch").Close()
                  frm.cboSearch.Text = "Accounts"

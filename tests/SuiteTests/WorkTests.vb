@@ -32,11 +32,8 @@ Public Class WorkTests
         Dim strID As String = Query("select id from activities where reference='Quarterly review'").Rows(0)(0).ToString()
         Assert.Equal("Figures for the quarter", Query("select description from activities where id=" & strID).Rows(0)(0))
 
-        ClickTool("Accounts")
+        OpenAccount("Linkwell Ltd")
         OnUI(Sub()
-                 Forms.frmAccounts.cboFilter.SelectedIndex = Forms.frmAccounts.cboFilter.Items.Count - 1
-                 SelectRow(Forms.frmAccounts.lvwAccounts, "Linkwell Ltd")
-                 Raise(Forms.frmAccounts.lvwAccounts, "OnDoubleClick", EventArgs.Empty)
                  Click(Forms.frmAccountsEdit.cmdLinkAct)
                  SelectRow(Forms.frmActivitiesLink.lvwActivities, "Quarterly review")
                  Click(Forms.frmActivitiesLink.cmdLink)
