@@ -131,6 +131,7 @@ End Class
 Friend Class Store
     Friend ReadOnly DefaultFolders As New Dictionary(Of Integer, MAPIFolder) From {
         {3, New MAPIFolder("Deleted Items", OlItemType.olMailItem)},
+        {4, New MAPIFolder("Outbox", OlItemType.olMailItem)},
         {5, New MAPIFolder("Sent Items", OlItemType.olMailItem)},
         {6, New MAPIFolder("Inbox", OlItemType.olMailItem)},
         {9, New MAPIFolder("Calendar", OlItemType.olAppointmentItem)},
