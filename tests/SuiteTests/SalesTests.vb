@@ -70,6 +70,7 @@ Public Class SalesTests
 
     <Fact>
     Public Sub AccountIsAddedWithAProductAndAContact()
+        Exec("insert into contacts (firstname, lastname, userid, assignedto, customerid, isactive, deleted) values ('Linus', 'Link', 1, 1, 0, 1, 0)")
         Exec("insert into products (name, deleted) values ('Widget Pro', 0)")
         Exec("insert into products_price (productid, description, salesprice, salescurrency, isactive) select max(id), 'Widget Pro licence', '99', 'USD', 1 from products")
         ClickTool("Accounts")
@@ -93,10 +94,15 @@ Public Class SalesTests
                  Forms.frmContactsEdit.txtLastName.Text = "Mill"
                  Click(Forms.frmContactsEdit.cmdUpdate)
                  Assert.Contains(Rows(Forms.frmAccountsEdit.lvwContacts), Function(r) r.Contains("Ada"))
+                 Click(Forms.frmAccountsEdit.cmdLinkContact)
+                 SelectRow(Forms.frmContactsLink.lvwContacts, "Linus")
+                 Click(Forms.frmContactsLink.cmdLink)
+                 Assert.Contains(Rows(Forms.frmAccountsEdit.lvwContacts), Function(r) r.Contains("Linus"))
              End Sub)
     End Sub
     <Fact>
     Public Sub ContactIsKeyContactOfALeadPromotedToAnOpportunityAndThenToAnAccount()
+        Exec("insert into leads (name, country, isactive, deleted, assignedto) values ('Dock Supplies', '', 1, 0, 1)")
         ClickTool("Contacts")
         OnUI(Sub()
                  Click(Forms.frmContacts.cmdAdd)
@@ -128,6 +134,10 @@ Public Class SalesTests
                  Assert.Contains(Rows(frmView.lvwOpp), Function(r) r.Contains("Harbour Freight"))
                  SelectRow(frmView.lvwOpp, "Harbour Freight")
                  Raise(frmView.lvwOpp, "OnDoubleClick", EventArgs.Empty)
+                 Click(Forms.frmSalesOppEdit.cmdLinkLead)
+                 SelectRow(Forms.frmSalesLeadLink.lvwLeads, "Dock Supplies")
+                 Click(Forms.frmSalesLeadLink.cmdLink)
+                 Assert.Contains(Rows(Forms.frmSalesOppEdit.lvwLeads), Function(r) r.Contains("Dock Supplies"))
                  MenuItem("Promote to Account", Forms.frmSalesOppEdit).PerformClick()
                  Click(Forms.frmSalesOppPromote.cmdPromote)
              End Sub)
