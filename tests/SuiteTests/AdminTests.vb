@@ -34,7 +34,7 @@ Public Class AdminTests
                  Click(frmGroup.cmdAdd)
                  Assert.Contains(Rows(frmGroup.lvwGroupUsers), Function(r) r.Contains("jvella"))
                  frmGroup.tabDetail.Tabs(1).Selected = True
-                 frmGroup.lvwCat.Items(0).Selected = True
+                 SelectRow(frmGroup.lvwCat, "Accounts")
                  Raise(frmGroup.lvwCat, "OnClick", EventArgs.Empty)
                  For Each item As ListViewItem In frmGroup.lvwCatItems.Items
                      item.Checked = True
@@ -44,7 +44,11 @@ Public Class AdminTests
              End Sub)
         ClickTool("Log Out")
         Login("jvella", "secret1")
-        OnUI(Sub() Assert.Equal(intUserID, Main.intCurrentUserID))
+        OnUI(Sub()
+                 Assert.Equal(intUserID, Main.intCurrentUserID)
+                 Assert.Equal(1, Main.ItemPermission(10))
+                 Assert.Equal(0, Main.ItemPermission(7))
+             End Sub)
         ClickTool("User Options")
         Dim strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "suite_files") & "/"
         OnUI(Sub()
@@ -52,7 +56,9 @@ Public Class AdminTests
                  Click(Forms.frmAdminUserOptions.cmdUpdate)
                  Assert.Equal(strDir, Main.strTempFilePath)
              End Sub)
-        Assert.Equal(strDir, Query("select tempdirpath from users_options where userid=" & intUserID).Rows(0)(0))
+        ClickTool("Log Out")
+        Login("jvella", "secret1")
+        OnUI(Sub() Assert.Equal(strDir, Main.strTempFilePath))
         ClickTool("Log Out")
         Login("admin", "admin")
         OnUI(Sub() Assert.Equal(1, Main.intCurrentUserID))
@@ -146,13 +152,14 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub AttachmentIsAddedExtractedAndDeletedAndTheAccountAssigned()
+    Public Sub AttachmentIsAddedExtractedAndDeletedAndTwoAccountsAreAssigned()
         Dim strDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "suite_attach") & "/"
         IO.Directory.CreateDirectory(strDir)
         Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "terms.txt")
         IO.File.WriteAllText(strFile, "Net 30 days")
         IO.File.Delete(strDir & "terms.txt")
-        Exec("insert into customers (customername, catid, isactive, ispartner, deleted, assignedto) values ('Paperwork Ltd', 0, 1, 0, 0, 0)")
+        Exec("insert into customers (customername, catid, isactive, ispartner, deleted, assignedto) values ('Paperwork Ltd', 0, 1, 0, 0, 0), ('Paperclip Ltd', 0, 1, 0, 0, 0)")
+        Exec("insert into users (usernames, passwords, isactive, firstname, deleted) values ('helper', 'x', 1, 'Helper', 0)")
         OpenAccount("Paperwork Ltd")
         OnUI(Sub()
                  Main.strTempFilePath = strDir
@@ -176,35 +183,178 @@ Public Class AdminTests
                  Click(frmAccount.cmdDeleteAttach)
                  Assert.Empty(frmAccount.lvwAttach.Items)
                  frmAccount.Close()
-                 SelectRow(Forms.frmAccounts.lvwAccounts, "Paperwork Ltd")
+                 SelectRow(Forms.frmAccounts.lvwAccounts, "Paperwork Ltd", "Paperclip Ltd")
                  Click(Forms.frmAccounts.cmdAssign)
+                 Forms.frmAssignTo.cboAssign.Text = "helper"
                  Click(Forms.frmAssignTo.cmdOK)
              End Sub)
-        Assert.Equal(1, CInt(Query("select assignedto from customers where customername='Paperwork Ltd'").Rows(0)(0)))
+        Assert.Equal(2, CInt(Query("select count(*) from customers c join users u on c.assignedto = u.id where u.usernames='helper' and c.customername like 'Paper%'").Rows(0)(0)))
     End Sub
 
     <Fact>
-    Public Sub CsvFileIsValidatedAndImportedIntoContacts()
-        Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "contacts.csv")
+    Public Sub CsvFileOfThreeAccountsIsValidatedAndImported()
+        Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "accounts.csv")
         IO.File.WriteAllLines(strFile, New String() {
-            "title,first,last,phone,mobile,fax,email,address,zip,notes",
-            "Ms,Carmen,Vella,21000000,79000000,,carmen@localhost,1 Main St,SLM1000,",
-            "Mr,Joseph,Camilleri,21000001,79000001,,joseph@localhost,2 Main St,MST2000,"})
+            "number,name,address,zip,shipaddress,shipzip,town,country,phone,fax,mobile,email,type,size",
+            "A1,Harbour Bakery,1 Quay,VLT1000,,,Valletta,Malta,21000010,,,bakery@localhost,Retail,12",
+            "A2,Citadel Books,2 Gate,VCT1000,,,Victoria,Malta,21000011,,,books@localhost,Retail,4",
+            "A3,Marsa Motors,3 Road,MRS1000,,,Marsa,Malta,21000012,,,motors@localhost,Trade,30"})
         ClickTool("Import CSV File")
         OnUI(Sub()
                  Dim frm As frmImportCSV = Forms.frmImportCSV
                  frm.txtFilePath.Text = strFile
                  frm.cboDelimiter.Text = ","
                  frm.chkFirstLineHeader.Checked = True
-                 frm.cboImportInto.Text = "Accounts"
-                 Click(frm.cmdImport)
-                 Assert.Equal("10 Columns found. Accounts must have 14 Columns.", frm.lblImportStatus.Text)
                  frm.cboImportInto.Text = "Contacts"
+                 Click(frm.cmdImport)
+                 Assert.Equal("14 Columns found. Contacts must have 10 Columns.", frm.lblImportStatus.Text)
+                 frm.cboImportInto.Text = "Accounts"
                  Click(frm.cmdValidate)
-                 Assert.Equal("10 Field Columns Found. 2 Row(s) of Data Found.", frm.lblValidateStatus.Text)
+                 Assert.Equal("14 Field Columns Found. 3 Row(s) of Data Found.", frm.lblValidateStatus.Text)
                  Click(frm.cmdImport)
              End Sub)
-        Assert.Equal(1, Query("select count(*) from contacts where firstname='Carmen' and lastname='Vella'").Rows(0)(0))
-        Assert.Equal(1, Query("select count(*) from contacts where firstname='Joseph' and email='joseph@localhost' and zipcode='MST2000'").Rows(0)(0))
+        Assert.Equal(3, CInt(Query("select count(*) from customers where customername in ('Harbour Bakery', 'Citadel Books', 'Marsa Motors') and country='Malta'").Rows(0)(0)))
+        Assert.Equal("books@localhost", Query("select email from customers where customername='Citadel Books'").Rows(0)(0))
+    End Sub
+    <Fact>
+    Public Sub CurrencyAndListValueAreAddedEditedAndRemoved()
+        ClickTool("Setup Currency")
+        OnUI(Sub()
+                 Dim frm As frmAdminCurrency = Forms.frmAdminCurrency
+                 Click(frm.cmdAdd)
+                 Forms.frmAdminCurrencyEdit.txtName.Text = "Scudo"
+                 Forms.frmAdminCurrencyEdit.chkActive.Checked = True
+                 Click(Forms.frmAdminCurrencyEdit.cmdUpdate)
+                 Forms.frmAdminCurrencyEdit.Close()
+                 SelectRow(frm.lvwCurrency, "Scudo")
+                 Raise(frm.lvwCurrency, "OnDoubleClick", EventArgs.Empty)
+                 Forms.frmAdminCurrencyEdit.txtName.Text = "Scudo Maltese"
+                 Click(Forms.frmAdminCurrencyEdit.cmdUpdate)
+                 Forms.frmAdminCurrencyEdit.Close()
+                 SelectRow(frm.lvwCurrency, "Scudo Maltese")
+                 Raise(frm.lvwCurrency, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                 Click(frm.cmdDelete)
+             End Sub)
+        Assert.Equal(0, CInt(Query("select isactive from currency_types where currency_name='Scudo Maltese'").Rows(0)(0)))
+        ClickTool("Setup List Values")
+        OnUI(Sub()
+                 Dim frm As frmAdminListValues = Forms.frmAdminListValues
+                 Dim nodeCategories As TreeNode = frm.tvwListValues.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) CStr(n.Tag) = "customers_cat")
+                 Raise(frm.tvwListValues, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(nodeCategories, MouseButtons.Left, 1, 0, 0))
+                 Click(frm.cmdAdd)
+                 Forms.frmAdminListValuesEdit.txtValue.Text = "Wholesale"
+                 Click(Forms.frmAdminListValuesEdit.cmdUpdate)
+                 Forms.frmAdminListValuesEdit.Close()
+                 SelectRow(frm.lvwListValues, "Wholesale")
+                 Click(frm.cmdEdit)
+                 Forms.frmAdminListValuesEdit.txtValue.Text = "Wholesale trade"
+                 Click(Forms.frmAdminListValuesEdit.cmdUpdate)
+                 Forms.frmAdminListValuesEdit.Close()
+                 Assert.Contains(Rows(frm.lvwListValues), Function(r) r.Contains("Wholesale trade"))
+                 SelectRow(frm.lvwListValues, "Wholesale trade")
+                 Click(frm.cmdDelete)
+                 Assert.DoesNotContain(Rows(frm.lvwListValues), Function(r) r.Contains("Wholesale"))
+             End Sub)
+    End Sub
+    ''' <summary>The node of the tree, at any depth, whose Tag is the text.</summary>
+    Private Shared Function NodeTagged(ByVal tvw As TreeView, ByVal strTag As String) As TreeNode
+        Dim pending As New Queue(Of TreeNode)(tvw.Nodes.Cast(Of TreeNode)())
+        Do While pending.Count > 0
+            Dim node As TreeNode = pending.Dequeue()
+            If CStr(node.Tag) = strTag Then Return node
+            For Each child As TreeNode In node.Nodes
+                pending.Enqueue(child)
+            Next
+        Loop
+        Return Nothing
+    End Function
+
+    Private Shared Sub ClickNode(ByVal tvw As TreeView, ByVal node As TreeNode)
+        Raise(tvw, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub DuplicateFieldCustomFieldAndFolderRestrictionTakeEffect()
+        ClickTool("Duplicate Fields")
+        OnUI(Sub()
+                 Dim frm As frmAdminDuplicateFields = Forms.frmAdminDuplicateFields
+                 ClickNode(frm.tvwModules, NodeTagged(frm.tvwModules, "customers"))
+                 Click(frm.cmdAdd)
+                 Forms.frmAdminDuplicateFieldsEdit.cboField.SelectedValue = "customers.customername"
+                 Forms.frmAdminDuplicateFieldsEdit.chkCheck.Checked = True
+                 Click(Forms.frmAdminDuplicateFieldsEdit.cmdUpdate)
+                 Forms.frmAdminDuplicateFieldsEdit.Close()
+                 Assert.Contains(Rows(frm.lvwDuplicateFields), Function(r) r.Contains("Account Name"))
+             End Sub)
+        Exec("insert into customers (customername, catid, isactive, ispartner, deleted, assignedto) values ('Twin Ltd', 0, 1, 0, 0, 1)")
+        ClickTool("Accounts")
+        OnUI(Sub()
+                 Click(Forms.frmAccounts.cmdAdd)
+                 Forms.frmAccountsEdit.txtName.Text = "Twin Ltd"
+                 Click(Forms.frmAccountsEdit.cmdUpdate)
+             End Sub)
+        Assert.StartsWith("Duplicate values have been found in the following field(s): ", LastMessage())
+        ClickTool("Duplicate Fields")
+        OnUI(Sub()
+                 Dim frm As frmAdminDuplicateFields = Forms.frmAdminDuplicateFields
+                 SelectRow(frm.lvwDuplicateFields, "Account Name")
+                 Click(frm.cmdDelete)
+                 Assert.Empty(frm.lvwDuplicateFields.Items)
+             End Sub)
+
+        ClickTool("Custom Fields")
+        OnUI(Sub()
+                 Dim frm As frmAdminCustomFields = Forms.frmAdminCustomFields
+                 ClickNode(frm.tvwCustomFields, NodeTagged(frm.tvwCustomFields, "customers_cusfields"))
+                 Click(frm.cmdAdd)
+                 Dim frmField As frmAdminCustomFieldsEdit = Forms.frmAdminCustomFieldsEdit
+                 frmField.cboFieldType.Text = "LIST"
+                 frmField.txtFieldLabel.Text = "Region"
+                 Click(frmField.cmdUpdate)
+                 Click(frmField.cmdListItems)
+                 Click(Forms.frmAdminCustomFieldsListValues.cmdAdd)
+                 Forms.frmAdminCustomFieldsListValuesEdit.txtValue.Text = "North"
+                 Click(Forms.frmAdminCustomFieldsListValuesEdit.cmdUpdate)
+                 Assert.Contains(Rows(Forms.frmAdminCustomFieldsListValues.lvwListValues), Function(r) r.Contains("North"))
+                 frmField.txtFieldLabel.Text = "Sales Region"
+                 Click(frmField.cmdUpdate)
+                 Assert.Contains(Rows(frm.lvwCustomFields), Function(r) r.Contains("Sales Region"))
+                 SelectRow(frm.lvwCustomFields, "Sales Region")
+                 Click(frm.cmdDelete)
+                 Assert.DoesNotContain(Rows(frm.lvwCustomFields), Function(r) r.Contains("Sales Region"))
+             End Sub)
+
+        Exec("insert into products (name, deleted) values ('Folder Product', 0)")
+        Exec("insert into supportcases (statusid, productid, summary, assignedto, createdby, foundby, deleted) select 1, max(id), 'Open paper jam', 1, 1, 1, 0 from products")
+        Exec("insert into supportcases (statusid, productid, summary, assignedto, createdby, foundby, deleted) select 3, max(id), 'Closed paper jam', 1, 1, 1, 0 from products")
+        ClickTool("Setup Folders")
+        OnUI(Sub()
+                 Dim frm As frmAdminFolders = Forms.frmAdminFolders
+                 ClickNode(frm.tvwFolders, NodeTagged(frm.tvwFolders, "supportcase_folders"))
+                 Click(frm.cmdAdd)
+                 Forms.frmAdminFoldersEdit.txtFolderName.Text = "Open cases"
+                 Click(Forms.frmAdminFoldersEdit.cmdUpdate)
+                 Click(Forms.frmAdminFoldersEdit.cmdAdd)
+                 Forms.frmAdminFoldersRestrictions.cboRestriction.Text = "Status"
+                 Forms.frmAdminFoldersRestrictions.cboValue.Text = "Open"
+                 Click(Forms.frmAdminFoldersRestrictions.cmdUpdate)
+                 Assert.Equal(1, Forms.frmAdminFoldersEdit.lvwRestrictions.Items.Count)
+                 Forms.frmAdminFoldersEdit.Close()
+                 If SalesTests.Shown("frmSupportCases") IsNot Nothing Then Forms.frmSupportCases.Close()
+             End Sub)
+        ClickTool("Cases")
+        OnUI(Sub()
+                 Dim tvw As TreeView = Forms.frmSupportCases.tvwTreeview
+                 ClickNode(tvw, tvw.Nodes(0).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Open cases"))
+                 Assert.Contains(Rows(Forms.frmSupportCases.lvwSupportCases), Function(r) r.Contains("Open paper jam"))
+                 Assert.DoesNotContain(Rows(Forms.frmSupportCases.lvwSupportCases), Function(r) r.Contains("Closed paper jam"))
+             End Sub)
+        ClickTool("Setup Folders")
+        OnUI(Sub()
+                 Dim frm As frmAdminFolders = Forms.frmAdminFolders
+                 SelectRow(frm.lvwFolders, "Open cases")
+                 Click(frm.cmdDelete)
+                 Assert.DoesNotContain(Rows(frm.lvwFolders), Function(r) r.Contains("Open cases"))
+             End Sub)
     End Sub
 End Class
