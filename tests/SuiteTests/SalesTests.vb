@@ -69,10 +69,12 @@ Public Class SalesTests
     End Sub
 
     <Fact>
-    Public Sub AccountIsAddedWithAProductAndAContact()
+    Public Sub AccountWithTwoProductsAndContactsIsEditedFoundAndDeleted()
         Exec("insert into contacts (firstname, lastname, userid, assignedto, customerid, isactive, deleted) values ('Linus', 'Link', 1, 1, 0, 1, 0)")
-        Exec("insert into products (name, deleted) values ('Widget Pro', 0)")
-        Exec("insert into products_price (productid, description, salesprice, salescurrency, isactive) select max(id), 'Widget Pro licence', '99', 'USD', 1 from products")
+        For Each strProduct As String In New String() {"Widget Pro", "Widget Lite"}
+            Exec("insert into products (name, deleted) values ('" & strProduct & "', 0)")
+            Exec("insert into products_price (productid, description, salesprice, salescurrency, isactive) select max(id), '" & strProduct & " licence', '99', 'USD', 1 from products")
+        Next
         ClickTool("Accounts")
         OnUI(Sub() Click(Forms.frmAccounts.cmdAdd))
         OnUI(Sub()
@@ -84,11 +86,14 @@ Public Class SalesTests
                  SelectRow(Forms.frmAccounts.lvwAccounts, "Northwind Mills")
                  Raise(Forms.frmAccounts.lvwAccounts, "OnDoubleClick", EventArgs.Empty)
                  Click(Forms.frmAccountsEdit.cmdAddProduct)
-                 Dim frmProduct As frmAccountsProductsEdit = Forms.frmAccountsProductsEdit
-                 frmProduct.cboProduct.Text = "Widget Pro"
-                 frmProduct.cboProductItem.Text = "Widget Pro licence"
-                 Click(frmProduct.cmdUpdate)
-                 Assert.Contains(Rows(Forms.frmAccountsEdit.lvwProducts), Function(r) r.Contains("Widget Pro"))
+                 For Each strProduct As String In New String() {"Widget Pro", "Widget Lite"}
+                     If strProduct = "Widget Lite" Then Click(Forms.frmAccountsEdit.cmdAddProduct)
+                     Dim frmProduct As frmAccountsProductsEdit = Forms.frmAccountsProductsEdit
+                     frmProduct.cboProduct.Text = strProduct
+                     frmProduct.cboProductItem.Text = strProduct & " licence"
+                     Click(frmProduct.cmdUpdate)
+                     Assert.Contains(Rows(Forms.frmAccountsEdit.lvwProducts), Function(r) r.Contains(strProduct))
+                 Next
                  Click(Forms.frmAccountsEdit.cmdAddContact)
                  Forms.frmContactsEdit.txtFirstName.Text = "Ada"
                  Forms.frmContactsEdit.txtLastName.Text = "Mill"
@@ -98,6 +103,23 @@ Public Class SalesTests
                  SelectRow(Forms.frmContactsLink.lvwContacts, "Linus")
                  Click(Forms.frmContactsLink.cmdLink)
                  Assert.Contains(Rows(Forms.frmAccountsEdit.lvwContacts), Function(r) r.Contains("Linus"))
+                 Forms.frmAccountsEdit.txtPhone.Text = "21234567"
+                 Click(Forms.frmAccountsEdit.cmdUpdate)
+             End Sub)
+        Assert.Equal("21234567", Query("select phone from customers where customername='Northwind Mills'").Rows(0)(0))
+        ClickTool("Search")
+        OnUI(Sub()
+                 Forms.frmSearch.txtSearch.Text = "Northwind"
+                 Forms.frmSearch.tabSearchOptions.Tabs(4).Selected = True
+                 Forms.frmSearch.chkACCName.Checked = True
+                 Click(Forms.frmSearch.cmdQLSearch)
+                 Assert.Contains(Rows(Forms.frmSearch.lvwResults), Function(r) r.Contains("Northwind Mills"))
+             End Sub)
+        ClickTool("Accounts")
+        OnUI(Sub()
+                 SelectRow(Forms.frmAccounts.lvwAccounts, "Northwind Mills")
+                 Click(Forms.frmAccounts.cmdDelete)
+                 Assert.DoesNotContain(Rows(Forms.frmAccounts.lvwAccounts), Function(r) r.Contains("Northwind Mills"))
              End Sub)
     End Sub
     <Fact>
@@ -142,6 +164,13 @@ Public Class SalesTests
                  Click(Forms.frmSalesOppPromote.cmdPromote)
              End Sub)
         Assert.Equal(1, Query("select count(*) from customers where customername='Harbour Freight'").Rows(0)(0))
+        ClickTool("Contacts")
+        OnUI(Sub()
+                 Click(Forms.frmContacts.cmdRefresh)
+                 SelectRow(Forms.frmContacts.lvwContacts, "Grace")
+                 Click(Forms.frmContacts.cmdDelete)
+                 Assert.DoesNotContain(Rows(Forms.frmContacts.lvwContacts), Function(r) r.Contains("Grace"))
+             End Sub)
     End Sub
     <Fact>
     Public Sub FunnelAndDashboardChartTheOpenSalesItems()

@@ -8,7 +8,7 @@ Public Class WorkTests
     End Sub
 
     <Fact>
-    Public Sub ActivityIsAddedEditedLinkedAndMovedOnTheCalendar()
+    Public Sub ActivityIsAddedEditedLinkedMovedOnTheCalendarCompletedAndDeleted()
         Exec("insert into customers (customername, catid, isactive, ispartner, deleted, assignedto) values ('Linkwell Ltd', 0, 1, 0, 0, 1)")
         ClickTool("Activities")
         OnUI(Sub()
@@ -43,6 +43,7 @@ Public Class WorkTests
 
         ClickTool("Calendar")
         OnUI(Sub()
+                 Forms.frmActivitiesCalendar.mnuRefresh.PerformClick()
                  Dim calendar = Forms.frmActivitiesCalendar.CalendarInfoShare
                  Dim appt = Enumerable.Range(0, calendar.Appointments.Count).Select(Function(i) calendar.Appointments(i)).First(Function(a) CStr(a.Tag) = "ACT" & strID)
                  Assert.Equal(Today.AddHours(10.5), appt.StartDateTime)
@@ -50,10 +51,27 @@ Public Class WorkTests
              End Sub)
         Dim tomorrow As Date = Today.AddDays(1)
         Assert.Equal(tomorrow.Day & "/" & tomorrow.Month & "/" & tomorrow.Year, Query("select datedue from activities where id=" & strID).Rows(0)(0))
+
+        ClickTool("Activities")
+        OnUI(Sub()
+                 Dim lvw As ListView = Forms.frmActivities.lvwActivities
+                 Forms.frmActivities.cboFilter.Text = "All Activities"
+                 SelectRow(lvw, "Quarterly review")
+                 Raise(lvw, "OnDoubleClick", EventArgs.Empty)
+                 Forms.frmActivitiesEdit.chkCompleted.Checked = True
+                 Click(Forms.frmActivitiesEdit.cmdUpdate)
+                 Click(Forms.frmActivities.cmdRefresh)
+                 SelectRow(lvw, "Quarterly review")
+                 Click(Forms.frmActivities.cmdDelete)
+                 Assert.DoesNotContain(Rows(lvw), Function(r) r.Contains("Quarterly review"))
+             End Sub)
+        Dim row As DataRow = Query("select completed, deleted from activities where id=" & strID).Rows(0)
+        Assert.Equal(1, CInt(row("completed")))
+        Assert.Equal(1, CInt(row("deleted")))
     End Sub
 
     <Fact>
-    Public Sub ToDoIsAddedEditedAndShownOnTheCalendar()
+    Public Sub ToDoIsAddedEditedShownOnTheCalendarCompletedAndDeleted()
         ClickTool("To Do")
         OnUI(Sub()
                  Click(Forms.frmToDo.cmdAdd)
@@ -75,5 +93,20 @@ Public Class WorkTests
                  Dim calendar = Forms.frmActivitiesCalendar.CalendarInfoShare
                  Assert.Contains(Enumerable.Range(0, calendar.Appointments.Count).Select(Function(i) CStr(calendar.Appointments(i).Tag)), Function(t) t = "TOD" & strID)
              End Sub)
+        ClickTool("To Do")
+        OnUI(Sub()
+                 Dim lvw As ListView = Forms.frmToDo.lvwToDo
+                 Forms.frmToDo.cboFilter.Text = "All To Do"
+                 SelectRow(lvw, "Renew certificates")
+                 Raise(lvw, "OnDoubleClick", EventArgs.Empty)
+                 Forms.frmToDoEdit.chkCompleted.Checked = True
+                 Click(Forms.frmToDoEdit.cmdUpdate)
+                 SelectRow(lvw, "Renew certificates")
+                 Click(Forms.frmToDo.cmdDelete)
+                 Assert.DoesNotContain(Rows(lvw), Function(r) r.Contains("Renew certificates"))
+             End Sub)
+        Dim row As DataRow = Query("select completed, deleted from todo_list where id=" & strID).Rows(0)
+        Assert.Equal(1, CInt(row("completed")))
+        Assert.Equal(1, CInt(row("deleted")))
     End Sub
 End Class
