@@ -21,11 +21,6 @@ Public Class frmLogin
     Private Sub cmdLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogin.Click
         Dim strResult As String
 
-        If txtUsername.Text = "" Then
-            MsgBox("Please enter your username.", MsgBoxStyle.Information, "Log In")
-            Exit Sub
-        End If
-
         ' The channel can be registered only once, so the server is reached through the objects
         ' of the first successful Init from then on.
         If frmMain.intInitSuccess = 0 Then

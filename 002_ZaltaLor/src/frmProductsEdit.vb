@@ -24,10 +24,7 @@ Public Class frmProductsEdit
     End Sub
 
     Private Sub cmdAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddItem.Click
-        If Me.Tag = 0 Or Me.Tag Is Nothing Then
-            lblStatus.Text = "Save the product before adding items."
-            Exit Sub
-        End If
+        If Me.Tag = 0 Or Me.Tag Is Nothing Then Exit Sub
         If frmMain.intEditViewMDI = 1 Then frmProductItemsEdit.MdiParent = frmMain
         frmProductItemsEdit.objProductItemListView = lvwItems
         frmProductItemsEdit.intItemsProductID = Me.Tag
@@ -75,14 +72,12 @@ Public Class frmProductsEdit
             End If
             ' The product stays open after its first save so that its items can be added.
             Me.Tag = intResult
-            lblStatus.Text = "Product saved. Items can now be added."
         Else
             intResult = frmMain.Products.UpdateProduct(Me.Tag, txtName.Text, txtDescription.Text, txtNotes.Text, txtURL.Text, txtCompany.Text, 0)
             If intResult = 0 Then
                 MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
                 Exit Sub
             End If
-            lblStatus.Text = "Product saved."
         End If
 
         If objProductListView IsNot Nothing Then
