@@ -380,7 +380,7 @@ Public Module modServer
         properties("port") = 0
         properties("name") = "FenneToINIT"
         Channel = New System.Runtime.Remoting.Channels.Tcp.TcpChannel(properties, providerClient, providerServer)
-        System.Runtime.Remoting.Channels.ChannelServices.RegisterChannel(Channel, True)
+        System.Runtime.Remoting.Channels.ChannelServices.RegisterChannel(Channel, False)
 
         friendlyUrl = "tcp://" + strServerIP + ":" + strServerPort
 

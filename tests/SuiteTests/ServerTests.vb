@@ -106,6 +106,14 @@ Public Class ServerTests
              End Sub)
     End Sub
 
+    ''' <summary>What StartupServer does after the licence check: host the services, then Init.</summary>
+    <Fact>
+    Public Sub StartUpAfterTheLicenceCheckConnectsToItsOwnServices()
+        HostServices()
+        Assert.False(CStr(GetType(modServer).GetMethod("Init", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)) > "")
+        Assert.NotNull(Runtime.Remoting.Channels.ChannelServices.GetChannel("FenneToINIT"))
+    End Sub
+
     <Fact>
     Public Sub AboutRefusesAKey()
         OnUI(Sub()
