@@ -91,6 +91,7 @@ Public Class frmAdminFoldersEdit
                 MsgBox("Item creation error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical Or MsgBoxStyle.OkOnly, "DorvoTor Error")
             Else
                 Me.Tag = lngFolderID
+                Me.intEditFolderItemID = lngFolderID
             End If
         Else
             lngFolderID = frmMain.AdminCustom.UpdateAdminFolder(Me.strFolderItemDBTable, CInt(Me.Tag), 0, Me.txtFolderName.Text, Me.txtCustomQuery.Text, intUsername, intOrderValue, intCustomQuery)

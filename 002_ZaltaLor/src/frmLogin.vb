@@ -21,13 +21,14 @@ Public Class frmLogin
     Private Sub cmdLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLogin.Click
         Dim strResult As String
 
-        ' The channel can be registered only once, so the server is reached through the objects
-        ' of the first successful Init from then on.
-        If frmMain.intInitSuccess = 0 Then
-            LoadDatFile()
-            frmMain.Init()
-            If frmMain.intInitSuccess = 0 Then Exit Sub
+        ' Each log in reaches the address that Server Setup saved last. Init registers the channel
+        ' again, so the one of an earlier log in is let go first.
+        LoadDatFile()
+        If System.Runtime.Remoting.Channels.ChannelServices.GetChannel("ZaltaLor") IsNot Nothing Then
+            System.Runtime.Remoting.Channels.ChannelServices.UnregisterChannel(frmMain.Channel)
         End If
+        frmMain.Init()
+        If frmMain.intInitSuccess = 0 Then Exit Sub
 
         Try
             Cursor.Current = Cursors.WaitCursor

@@ -224,8 +224,13 @@ Partial Public Class frmSalesView
     ''' <summary>Fills the shown detail tab for the selected lead or opportunity.</summary>
     Private Sub RefreshDetail()
         If intLoading = 0 Then Exit Sub
-        Dim intID As Integer = 0
-        If CurrentList.SelectedItems.Count > 0 Then intID = CurrentList.SelectedItems(0).Text
+        ' With nothing selected the lists stay empty: the services' queries for id 0 match the
+        ' links of the other kind.
+        For Each objList As ListView In New ListView() {lvwLeadActivities, lvwOppActivities, lvwOppContacts, lvwOppLeads}
+            objList.Items.Clear()
+        Next
+        If CurrentList.SelectedItems.Count = 0 Then Exit Sub
+        Dim intID As Integer = CurrentList.SelectedItems(0).Text
         Select Case CStr(tabDetailView.SelectedTab.Tag)
             Case "tabLeadActivities"
                 LeadActivitiesListRefresh(lvwLeadActivities, intID)

@@ -336,9 +336,13 @@ Public Class AdminTests
                  Click(Forms.frmAdminFoldersEdit.cmdUpdate)
                  Click(Forms.frmAdminFoldersEdit.cmdAdd)
                  Forms.frmAdminFoldersRestrictions.cboRestriction.Text = "Status"
-                 Forms.frmAdminFoldersRestrictions.cboValue.Text = "Open"
+                 Forms.frmAdminFoldersRestrictions.cboValue.Text = "Closed"
                  Click(Forms.frmAdminFoldersRestrictions.cmdUpdate)
                  Assert.Equal(1, Forms.frmAdminFoldersEdit.lvwRestrictions.Items.Count)
+                 Forms.frmAdminFoldersEdit.lvwRestrictions.Items(0).Selected = True
+                 Click(Forms.frmAdminFoldersEdit.cmdEdit)
+                 Forms.frmAdminFoldersRestrictions.cboValue.Text = "Open"
+                 Click(Forms.frmAdminFoldersRestrictions.cmdUpdate)
                  Forms.frmAdminFoldersEdit.Close()
                  If SalesTests.Shown("frmSupportCases") IsNot Nothing Then Forms.frmSupportCases.Close()
              End Sub)

@@ -9,6 +9,7 @@ Public Class ClientTests
     <Fact>
     Public Sub LoginRefusesAWrongPasswordAndLetsTheAdministratorIn()
         Assert.Contains("127.0.0.1", IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(frmMain).Assembly.Location), "connect.dat")))
+        Assert.Contains(Messages, Function(m) m.StartsWith("Unable to reach the DorvoTor Server"))
         ClickTool("Log Out")
         OnUI(Sub()
                  Assert.Equal(0, Main.intCurrentUserID)

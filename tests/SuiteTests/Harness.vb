@@ -267,19 +267,22 @@ Friend Module Client
 
     ''' <summary>
     ''' Starts the client as its program does (frmMain, whose Shown opens the login), saves the
-    ''' server setup through the login's link and logs the default administrator in.
+    ''' server setup through the login's link and logs the default administrator in: first with a
+    ''' port that nothing listens on, then with the server's.
     ''' </summary>
     Public Sub LoginClient()
         HostServices()
         If bLoggedIn Then Return
         OnUI(Sub() Main.Show())
-        WhenShown("frmConnection", Sub(frm)
-                                       CType(frm, ZaltaLor.frmConnection).txtIP.Text = "127.0.0.1"
-                                       CType(frm, ZaltaLor.frmConnection).txtPort.Text = ServerPort
-                                       Click(CType(frm, ZaltaLor.frmConnection).cmdSave)
-                                   End Sub)
-        OnUI(Sub() Click(Forms.frmLogin.lblServerSetup))
-        Login("admin", "admin")
+        For Each strPort As String In New String() {"18119", ServerPort}
+            WhenShown("frmConnection", Sub(frm)
+                                           CType(frm, ZaltaLor.frmConnection).txtIP.Text = "127.0.0.1"
+                                           CType(frm, ZaltaLor.frmConnection).txtPort.Text = strPort
+                                           Click(CType(frm, ZaltaLor.frmConnection).cmdSave)
+                                       End Sub)
+            OnUI(Sub() Click(Forms.frmLogin.lblServerSetup))
+            Login("admin", "admin")
+        Next
         bLoggedIn = True
     End Sub
 

@@ -125,6 +125,8 @@ Public Class SalesTests
     <Fact>
     Public Sub ContactIsKeyContactOfALeadPromotedToAnOpportunityAndThenToAnAccount()
         Exec("insert into leads (name, country, isactive, deleted, assignedto) values ('Dock Supplies', '', 1, 0, 1)")
+        Exec("insert into activities (typeid, userid, reference, completed, deleted) values (1, 1, 'Dock Supplies call', 0, 0)")
+        Exec("insert into activities_linked (activityid, leadid, oppertunityid) select max(id), (select max(id) from leads), 0 from activities")
         ClickTool("Contacts")
         OnUI(Sub()
                  Click(Forms.frmContacts.cmdAdd)
@@ -152,7 +154,9 @@ Public Class SalesTests
                  MenuItem("Promote To Opp", Forms.frmSalesLeadEdit).PerformClick()
                  frmView.tabSalesView.Tabs(1).Selected = True
                  Assert.True(frmView.tabDetailView.Tabs("tabOppContacts").Visible)
+                 frmView.tabDetailView.Tabs("tabOppActivities").Selected = True
                  Click(frmView.cmdRefresh)
+                 Assert.Equal(0, frmView.lvwOppActivities.Items.Count)
                  Assert.Contains(Rows(frmView.lvwOpp), Function(r) r.Contains("Harbour Freight"))
                  SelectRow(frmView.lvwOpp, "Harbour Freight")
                  Raise(frmView.lvwOpp, "OnDoubleClick", EventArgs.Empty)
