@@ -105,6 +105,7 @@ Public Class Common
             username = sr.ReadLine
             extra = sr.ReadLine
             encryptPW = sr.ReadToEnd
+            sr.Close()
 
             Me.strConnectionString = Decrypt(encryptDB)
         Catch ex As Exception

@@ -125,7 +125,7 @@ Public Class SalesTests
     <Fact>
     Public Sub ContactIsKeyContactOfALeadPromotedToAnOpportunityAndThenToAnAccount()
         Exec("insert into leads (name, country, isactive, deleted, assignedto) values ('Dock Supplies', '', 1, 0, 1)")
-        Exec("insert into activities (typeid, userid, reference, completed, deleted) values (1, 1, 'Dock Supplies call', 0, 0)")
+        Exec("insert into activities (typeid, userid, reference, datedue, timedue, duration, isprivate, completed, deleted) values (1, 1, 'Dock Supplies call', '" & Today.ToString("d/M/yyyy") & "', '11:00 AM', 30, 0, 0, 0)")
         Exec("insert into activities_linked (activityid, leadid, oppertunityid) select max(id), (select max(id) from leads), 0 from activities")
         ClickTool("Contacts")
         OnUI(Sub()
