@@ -161,6 +161,7 @@ Public Class AdminTests
         Exec("insert into customers (customername, catid, isactive, ispartner, deleted, assignedto) values ('Paperwork Ltd', 0, 1, 0, 0, 0), ('Paperclip Ltd', 0, 1, 0, 0, 0)")
         Exec("insert into users (usernames, passwords, isactive, firstname, deleted) values ('helper', 'x', 1, 'Helper', 0)")
         OpenAccount("Paperwork Ltd")
+        Dim frmViewer As frmAttachProgressViewer = Nothing
         OnUI(Sub()
                  Main.strTempFilePath = strDir
                  Dim frmAccount As frmAccountsEdit = Forms.frmAccountsEdit
@@ -171,11 +172,17 @@ Public Class AdminTests
                  Assert.Contains(Rows(frmAccount.lvwAttach), Function(r) r.Contains("terms.txt"))
                  SelectRow(frmAccount.lvwAttach, "terms.txt")
                  Click(frmAccount.cmdAttachExtract)
+                 frmViewer = Forms.frmAttachProgressViewer
              End Sub)
-        For intWait As Integer = 1 To 50
-            If IO.File.Exists(strDir & "terms.txt") Then Exit For
+        ' The viewer's worker writes the file and shows, refreshes and closes the viewer itself;
+        ' the next step waits until it has finished.
+        Dim bDone As Boolean = False
+        For intWait As Integer = 1 To 100
+            OnUI(Sub() bDone = Not frmViewer.BackgroundWorkerDownload.IsBusy AndAlso Not frmViewer.Visible)
+            If bDone Then Exit For
             Threading.Thread.Sleep(100)
         Next
+        Assert.True(bDone)
         Assert.Equal("Net 30 days", IO.File.ReadAllText(strDir & "terms.txt"))
         OnUI(Sub()
                  Dim frmAccount As frmAccountsEdit = Forms.frmAccountsEdit
