@@ -55,6 +55,10 @@ Partial Class frmAttachProgressViewer
         Me.lblSize.TabIndex = 2
         Me.lblSize.Text = "00000 bytes"
         '
+        'BackgroundWorkerDownload
+        '
+        Me.BackgroundWorkerDownload.WorkerReportsProgress = True
+        '
         'pbrProgress
         '
         Me.pbrProgress.Location = New System.Drawing.Point(15, 12)

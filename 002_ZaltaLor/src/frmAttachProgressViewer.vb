@@ -17,10 +17,24 @@ Public Class frmAttachProgressViewer
     End Sub
 
     Public Sub ProgressUpdate(ByVal intMax As Integer, ByVal intProgress As Integer)
+        ' Called by the download worker: the viewer is shown and drawn on its own thread.
+        BackgroundWorkerDownload.ReportProgress(intProgress)
+    End Sub
+
+    Private Sub BackgroundWorkerDownload_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles BackgroundWorkerDownload.ProgressChanged
+        If Not Me.Visible Then
+            Me.Show()
+            Me.Focus()
+            ProgressStart(strAttachName, intAttachSize, 100)
+        End If
         ' The bar always runs 0 to 100, and the steps are fixed percentages, not bytes written.
         If pbrProgress.Maximum = 0 Then pbrProgress.Maximum = 100
-        pbrProgress.Value = intProgress
+        pbrProgress.Value = e.ProgressPercentage
         Me.Refresh()
+    End Sub
+
+    Private Sub BackgroundWorkerDownload_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerDownload.RunWorkerCompleted
+        Me.Close()
     End Sub
 
     Private Sub BackgroundWorkerDownload_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerDownload.DoWork
@@ -31,9 +45,6 @@ Public Class frmAttachProgressViewer
         Dim proCallJob As Process
 
         Try
-            Me.Show()
-            Me.Focus()
-            ProgressStart(strAttachName, intAttachSize, 100)
             ProgressUpdate(0, 20)
             ProgressUpdate(0, 30)
             For Each drAttach In dsAttach.Tables("attachmentfile").Rows
@@ -77,13 +88,10 @@ Public Class frmAttachProgressViewer
 
             ProgressUpdate(0, 100)
 
-            Me.Close()
-
         Catch ex As Exception
             ' An invalid name or write error stops the loop, and files already written are kept.
             dsAttach.Clear()
             dsAttach = Nothing
-            Me.Close()
         End Try
 
     End Sub

@@ -49,19 +49,27 @@ Public Module Harness
 
     Private Sub StartUI()
         Dim evReady As New ManualResetEvent(False)
+        Dim exStart As Exception = Nothing
         Dim thrUI As New Thread(Sub()
-                                    objUI = New Control()
-                                    Dim hwnd As IntPtr = objUI.Handle
-                                    Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
-                                    AddHandler tmrAnswer.Tick, AddressOf AnswerMessageBoxes
-                                    tmrAnswer.Start()
+                                    Try
+                                        objUI = New Control()
+                                        Dim hwnd As IntPtr = objUI.Handle
+                                        Dim tmrAnswer As New System.Windows.Forms.Timer With {.Interval = 100}
+                                        AddHandler tmrAnswer.Tick, AddressOf AnswerMessageBoxes
+                                        tmrAnswer.Start()
+                                    Catch ex As Exception
+                                        ' The test host ends a thread quietly on an unhandled exception.
+                                        exStart = ex
+                                        objUI = Nothing
+                                    End Try
                                     evReady.Set()
-                                    Application.Run()
+                                    If exStart Is Nothing Then Application.Run()
                                 End Sub)
         thrUI.SetApartmentState(ApartmentState.STA)
         thrUI.IsBackground = True
         thrUI.Start()
         evReady.WaitOne()
+        If exStart IsNot Nothing Then Throw New Exception("The UI thread did not start: " & exStart.ToString(), exStart)
         ' The message loop ends before the test domain unloads, so that no paint is cut off
         ' holding the windowing system's lock that the finalizers then wait for.
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
