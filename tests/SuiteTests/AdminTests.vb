@@ -174,8 +174,8 @@ Public Class AdminTests
                  Click(frmAccount.cmdAttachExtract)
                  frmViewer = Forms.frmAttachProgressViewer
              End Sub)
-        ' The viewer's worker writes the file and shows, refreshes and closes the viewer itself;
-        ' the next step waits until it has finished.
+        ' The viewer's worker writes the file, and the viewer closes when the worker has finished;
+        ' the next step waits for both.
         Dim bDone As Boolean = False
         For intWait As Integer = 1 To 100
             OnUI(Sub() bDone = Not frmViewer.BackgroundWorkerDownload.IsBusy AndAlso Not frmViewer.Visible)
