@@ -76,6 +76,7 @@ Partial Public Class frmAccountsEdit
                 intResult = frmMain.Accounts.AddAccount(txtAccountNumber.Text, intCategory, txtName.Text, txtBussAddress.Text, txtShipAddress.Text, txtTown.Text, cboCountry.Text, txtPhone.Text, txtFax.Text, txtMobile.Text, txtEMail.Text, txtBussType.Text, intBussSize, intActive, intPartner, 0, 0, intAccContactID, txtZIPCode.Text, txtShipZipCode.Text, intAccCaseID, intAssign, txtState.Text, txtShipState.Text)
                 If intResult = 0 Then
                     MsgBox("Item creation error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                    Exit Sub
                 Else
                     ' Storing the new ID makes the Tag tests in the other handlers treat the form
                     ' as editing this account.
@@ -91,9 +92,10 @@ Partial Public Class frmAccountsEdit
                 intResult = frmMain.Accounts.UpdateAccount(Me.Tag, txtAccountNumber.Text, intCategory, txtName.Text, txtBussAddress.Text, txtShipAddress.Text, txtTown.Text, cboCountry.Text, txtPhone.Text, txtFax.Text, txtMobile.Text, txtEMail.Text, txtBussType.Text, intBussSize, intActive, intPartner, 0, 0, strCustomFields, txtZIPCode.Text, txtShipZipCode.Text, intAssign, txtState.Text, txtShipState.Text)
                 If intResult = 0 Then
                     MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                    Exit Sub
                 End If
             End If
-            ' The form closes after a save whether or not the save succeeded. The list refresh
+            ' The form closes after a successful save. The list refresh
             ' depends on where the form was opened from: a contact first, then a support case, and
             ' otherwise the general account list with its group-by and filter.
             If objAccountsListView Is Nothing Then
@@ -119,7 +121,7 @@ Partial Public Class frmAccountsEdit
     ''' Moves to the next row of the list that opened this form. With nothing selected, it finds the
     ''' row whose first column equals the current account ID and selects the row after it. Otherwise
     ''' it moves the first selected row down by one. On the last row the index past the end throws,
-    ''' and the empty Catch swallows it, so the click changes nothing.
+    ''' and the Catch ignores it, so the click changes nothing. Other errors are shown to the user.
     ''' </summary>
     Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
         Try
@@ -136,10 +138,11 @@ Partial Public Class frmAccountsEdit
                 For intCounter = 0 To objAccountsListView.Items.Count - 1
                     'This code will increment selected item
                     If objAccountsListView.Items(intCounter).Selected = True Then
-                        ' Clearing the current row first keeps SelectedItems(0) pointing at the
-                        ' row just selected, which is the one loaded below.
-                        objAccountsListView.Items(intCounter).Selected = False
+                        ' Selecting the next row before clearing the current one keeps the current
+                        ' row selected when there is no next row. SelectedItems(0) then points at
+                        ' the row just selected, which is the one loaded below.
                         objAccountsListView.Items(intCounter + 1).Selected = True
+                        objAccountsListView.Items(intCounter).Selected = False
                         Exit For
                     End If
                 Next
@@ -180,13 +183,16 @@ Partial Public Class frmAccountsEdit
                     LoadAccountsCustomFieldsData(Me.Tag)
             End Select
         Catch exError As Exception
+            If Not TypeOf exError Is System.ArgumentOutOfRangeException Then
+                MsgBox(exError.Message, MsgBoxStyle.Critical, "DorvoTor Error")
+            End If
         End Try
     End Sub
 
     ''' <summary>
-    ''' Mirror of cmdNext_Click. On the first row the index -1 throws and is swallowed by the empty
-    ''' Catch. If no row matches the current ID, SelectedItems(0) throws and is swallowed the same
-    ''' way.
+    ''' Mirror of cmdNext_Click. On the first row the index -1 throws and is ignored by the
+    ''' Catch. If no row matches the current ID, SelectedItems(0) throws and is ignored the same
+    ''' way. Other errors are shown to the user.
     ''' </summary>
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
         Try
@@ -203,8 +209,8 @@ Partial Public Class frmAccountsEdit
                 For intCounter = 0 To objAccountsListView.Items.Count - 1
                     'This code will decrement selected item
                     If objAccountsListView.Items(intCounter).Selected = True Then
-                        objAccountsListView.Items(intCounter).Selected = False
                         objAccountsListView.Items(intCounter - 1).Selected = True
+                        objAccountsListView.Items(intCounter).Selected = False
                         Exit For
                     End If
                 Next
@@ -243,6 +249,9 @@ Partial Public Class frmAccountsEdit
                     LoadAccountsCustomFieldsData(Me.Tag)
             End Select
         Catch exError As Exception
+            If Not TypeOf exError Is System.ArgumentOutOfRangeException Then
+                MsgBox(exError.Message, MsgBoxStyle.Critical, "DorvoTor Error")
+            End If
         End Try
     End Sub
 
