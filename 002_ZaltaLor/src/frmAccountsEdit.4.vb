@@ -234,19 +234,19 @@ Partial Public Class frmAccountsEdit
                     Exit Sub
                 End If
 
-                Dim intReturn As Integer = MsgBox("Create Opportunity From Account..?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Create Opportunity")
+                Dim intReturn As Integer = MsgBox("Create Opportunity From Account..?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Create Opportunity")
                 If intReturn = MsgBoxResult.Yes Then
                     ' The contact, address and phone fields are copied from this form's current
                     ' text, including unsaved edits.
                     Dim intOppID As Integer = frmMain.Sales.AddOpp(frmMain.intCurrentUserID, txtName.Text, txtBussAddress.Text, cboCountry.Text, txtPhone.Text, txtFax.Text, txtMobile.Text, "", txtEMail.Text, "Existing Account Opportunity.", "Created from an Existing Account.", 1, 0, 0, 0, "", "", frmMain.intCurrentUserID, frmMain.intCurrentUserID, 1, 1, 0, 0, "0", "", "", 0, 0, 0, 0, txtZIPCode.Text, txtState.Text)
-                    frmMain.Sales.LinkOpportunity(intOppID, 0, Me.Tag, 0)
-
                     If intOppID > 0 Then
+                        frmMain.Sales.LinkOpportunity(intOppID, 0, Me.Tag, 0)
                         MsgBox("The Opportunity has been created.", MsgBoxStyle.Information, "Create Opportunity")
+                        ' The form closes only when a positive ID came back.
+                        Me.Close()
+                    Else
+                        MsgBox("The Opportunity could not be created.", MsgBoxStyle.Critical, "Create Opportunity")
                     End If
-                    ' The form closes whenever the user answered Yes, whether or not a positive ID
-                    ' came back.
-                    Me.Close()
                 End If
 
             Case "Spelling"
