@@ -102,6 +102,7 @@ Public Class frmAccountsProductsEdit
       ' A zero return means the server did not create the record.
       If intNewID = 0 Then
         MsgBox("Item creation error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+        Exit Sub
       Else
         Me.Tag = intNewID
       End If
@@ -110,11 +111,12 @@ Public Class frmAccountsProductsEdit
       intUpdateStatus = frmMain.Accounts.UpdateAccountProduct(Me.Tag, intAccountProdID, cboProduct.SelectedValue, strDatePurch, strDateExpire, txtSerial.Text, txtQuoteNumber.Text, txtSalesPrice.Text, txtNotes.Text, cboCurrency.Text, cboProductItem.SelectedValue, 0)
       If intUpdateStatus = 0 Then
         MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+        Exit Sub
       End If
     End If
 
 
-    ' The list is refreshed and the form closed even when the save reported an error.
+    ' The list is refreshed and the form closed once the save has succeeded.
     AccountProductsListRefresh(objAccProductListView, "", intAccountProdID)
     Me.Close()
   End Sub
