@@ -5,6 +5,7 @@ Imports Infragistics.Shared
 
 Public Class frmActivitiesCalendar
     Dim strCalendarStartDate As Date
+    Private mIntToDoSelectedCol As Integer = -1
     Public strActivitiesGroupBy As String
     Public strToDoGroupBy As String
     ''' <summary>
@@ -177,11 +178,11 @@ Public Class frmActivitiesCalendar
                 End If
             End If
 
-            If mIntSelectedCol = e.Column Then ' sort in reverse order if the same column is clicekd
+            If mIntToDoSelectedCol = e.Column Then ' sort in reverse order if the same column is clicekd
                 SortedList.AltSort = True
-                mIntSelectedCol = -1
+                mIntToDoSelectedCol = -1
             Else
-                mIntSelectedCol = e.Column
+                mIntToDoSelectedCol = e.Column
             End If
             lvwToDo.ListViewItemSorter = SortedList
         Catch ex As Exception
@@ -549,7 +550,11 @@ Public Class frmActivitiesCalendar
 
     End Sub
     Private Sub RefreshItems()
-        ListCalendarData(Me.CalendarInfoShare, frmMain.intCurrentUserID, frmMain.intCurrentUserID)
+        If Me.intActCalendarShared = 1 Then
+            ListCalendarData(Me.CalendarInfoShare, 0, 0)
+        Else
+            ListCalendarData(Me.CalendarInfoShare, frmMain.intCurrentUserID, frmMain.intCurrentUserID)
+        End If
         ActCalStatusBarUpdate(lvwActivities, lvwToDo, lblTotalItems, lblTotalSelected)
     End Sub
     ''' <summary>
@@ -725,8 +730,8 @@ Public Class frmActivitiesCalendar
     ''' <summary>
     ''' Saves a moved appointment. The Tag holds a three-letter kind followed by the record ID, so
     ''' "ACT42" updates activity 42 and "TOD7" updates to-do 7. Any other kind falls through the
-    ''' Select and saves nothing. A short tag, a non-numeric ID or a failed update ends in the empty
-    ''' Catch without any message.
+    ''' Select and saves nothing. A short tag, a non-numeric ID or a failed update ends in the
+    ''' Catch, which shows a message that the change was not saved.
     ''' </summary>
     Private Sub AppointmentChanged(ByVal PropChangeInfo As PropChangeInfo)
         Try
@@ -762,6 +767,7 @@ Public Class frmActivitiesCalendar
                     frmMain.ToDo.UpdateToDoDateTime(CInt(strID), strSubject, strDate, strTime)
             End Select
         Catch ex As Exception
+            MsgBox("The new date and time could not be saved." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation, "Update")
         End Try
     End Sub
 End Class
