@@ -84,6 +84,7 @@ Public Class frmAdminActionPlansEdit
             ' The service returns 0 when the add fails.
             If intActionPlanID = 0 Then
                 MsgBox("Item creation error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
             Else
                 ' The new ID is kept in Tag so the plan counts as existing from here on.
                 Me.Tag = intActionPlanID
@@ -96,6 +97,7 @@ Public Class frmAdminActionPlansEdit
 
             If intActionPlanID = 0 Then
                 MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
             End If
         End If
 
