@@ -140,7 +140,7 @@ Partial Class frmAdminActionPlansItemsEdit
         'cboMinFrom
         '
         Me.cboMinFrom.FormattingEnabled = True
-        Me.cboMinFrom.Items.AddRange(New Object() {"00", "10", "15", "20", "25", "30", "35", "40", "45", "50", "55"})
+        Me.cboMinFrom.Items.AddRange(New Object() {"00", "05", "10", "15", "20", "25", "30", "35", "40", "45", "50", "55"})
         Me.cboMinFrom.Location = New System.Drawing.Point(155, 193)
         Me.cboMinFrom.MaxDropDownItems = 12
         Me.cboMinFrom.MaxLength = 2
