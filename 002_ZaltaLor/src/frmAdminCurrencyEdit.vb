@@ -26,16 +26,19 @@ Public Class frmAdminCurrencyEdit
             Else
                 For intI = 0 To objCurrencyListView.Items.Count - 1
                     If objCurrencyListView.Items(intI).Selected = True Then
-                        ' Deselect first so SelectedItems(0) below is the newly chosen item.
-                        objCurrencyListView.Items(intI).Selected = False
+                        ' Select the next item before deselecting this one, so an out-of-range index
+                        ' keeps the selection and SelectedItems(0) below is the newly chosen item.
                         objCurrencyListView.Items(intI + 1).Selected = True
+                        objCurrencyListView.Items(intI).Selected = False
                         Exit For
                     End If
                 Next
             End If
 
             LoadCurrencyForEdit(objCurrencyListView.SelectedItems(0).Text, objCurrencyListView, strCurrencyEditFilter)
+        Catch ex As ArgumentOutOfRangeException
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "DorvoTor Error")
         End Try
     End Sub
 
@@ -55,15 +58,17 @@ Public Class frmAdminCurrencyEdit
             Else
                 For intI = 0 To objCurrencyListView.Items.Count - 1
                     If objCurrencyListView.Items(intI).Selected = True Then
-                        objCurrencyListView.Items(intI).Selected = False
                         objCurrencyListView.Items(intI - 1).Selected = True
+                        objCurrencyListView.Items(intI).Selected = False
                         Exit For
                     End If
                 Next
             End If
 
             LoadCurrencyForEdit(objCurrencyListView.SelectedItems(0).Text, objCurrencyListView, strCurrencyEditFilter)
+        Catch ex As ArgumentOutOfRangeException
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "DorvoTor Error")
         End Try
     End Sub
 
