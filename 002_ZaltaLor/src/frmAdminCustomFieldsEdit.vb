@@ -152,10 +152,10 @@ Public Class frmAdminCustomFieldsEdit
                 For intIterator = 0 To (objCustomFieldListView.Items.Count - 1)
                     If objCustomFieldListView.Items(intIterator).Selected = True Then
                         'Select Previous Item
-                        'Deselect
-                        objCustomFieldListView.Items(intIterator).Selected = False
                         'Select
                         objCustomFieldListView.Items(intIterator - 1).Selected = True
+                        'Deselect
+                        objCustomFieldListView.Items(intIterator).Selected = False
                         Exit For
                     End If
                 Next
@@ -164,6 +164,7 @@ Public Class frmAdminCustomFieldsEdit
             LoadCustomFieldForEdit(objCustomFieldListView.SelectedItems(0).Text, objCustomFieldListView, strEditCustomFieldDBTable)
         Catch ex As Exception
             objException = ex
+            If Not TypeOf ex Is ArgumentOutOfRangeException Then MsgBox(objException.Message, MsgBoxStyle.Critical, "DorvoTor Error")
         End Try
 
     End Sub
@@ -192,10 +193,10 @@ Public Class frmAdminCustomFieldsEdit
                 For intIterator = 0 To (objCustomFieldListView.Items.Count - 1)
                     If objCustomFieldListView.Items(intIterator).Selected = True Then
                         'Select Next Item
-                        'Deselect
-                        objCustomFieldListView.Items(intIterator).Selected = False
                         'Select
                         objCustomFieldListView.Items(intIterator + 1).Selected = True
+                        'Deselect
+                        objCustomFieldListView.Items(intIterator).Selected = False
                         Exit For
                     End If
                 Next
@@ -204,6 +205,7 @@ Public Class frmAdminCustomFieldsEdit
             LoadCustomFieldForEdit(objCustomFieldListView.SelectedItems(0).Text, objCustomFieldListView, strEditCustomFieldDBTable)
         Catch ex As Exception
             objException = ex
+            If Not TypeOf ex Is ArgumentOutOfRangeException Then MsgBox(objException.Message, MsgBoxStyle.Critical, "DorvoTor Error")
         End Try
 
     End Sub
