@@ -36,7 +36,9 @@ Public Class frmAdminCustomFieldsListValues
         If MsgBox("Do you really want to delete the selected item(s)..?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete Item(s)") = vbYes Then
             'user confirms delete
             'delete selected items - by calling the code in the control form
-            frmMain.AdminCustom.DeleteCustomFieldsListValue(Me.strListCustomFieldDBTable, CInt(Me.lvwListValues.SelectedItems(0).Text))
+            For Each objSelectedItem As ListViewItem In Me.lvwListValues.SelectedItems
+                frmMain.AdminCustom.DeleteCustomFieldsListValue(Me.strListCustomFieldDBTable, CInt(objSelectedItem.Text))
+            Next
 
             'Reload the listview
             ListCustomFieldListValueRefresh(Me.lvwListValues, Me.strListCustomFieldDBTable, Me.intListCustomFieldID)
