@@ -33,7 +33,7 @@ Public Class frmAdminDuplicateFieldsEdit
             Else
                 For i = 0 To objDupFieldListView.Items.Count - 1
                     If objDupFieldListView.Items(i).Selected = True Then
-                        objDupFieldListView.Items(i).Selected = False
+                        If i + 1 < objDupFieldListView.Items.Count Then objDupFieldListView.Items(i).Selected = False
                         ' The old item is deselected first so that SelectedItems(0) below is the
                         ' newly chosen one.
                         objDupFieldListView.Items(i + 1).Selected = True
@@ -66,7 +66,7 @@ Public Class frmAdminDuplicateFieldsEdit
             Else
                 For i = 0 To objDupFieldListView.Items.Count - 1
                     If objDupFieldListView.Items(i).Selected = True Then
-                        objDupFieldListView.Items(i).Selected = False
+                        If i > 0 Then objDupFieldListView.Items(i).Selected = False
                         objDupFieldListView.Items(i - 1).Selected = True
                         Exit For
                     End If
