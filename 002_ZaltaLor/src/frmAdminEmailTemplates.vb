@@ -120,6 +120,10 @@ Public Class frmAdminEmailTemplates
     End Sub
 
     Private Sub RefreshItems()
+        If frmMain.ItemPermission(33) = 0 Then
+            Exit Sub
+        End If
+
         ' Refresh the E-Mail Template List
         EMailTemplateListRefresh(lvwTemplates, "")
         Call StatusBarUpdate(lvwTemplates, lblTotalItems, lblTotalSelected)
