@@ -131,7 +131,7 @@ Public Class frmAdminFolders
     End Sub
 
     ''' <summary>
-    ''' Only the first selected row is deleted, even when several are selected.
+    ''' Every selected row is deleted by its hidden ID.
     ''' </summary>
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         'Check For Permissions
@@ -153,7 +153,11 @@ Public Class frmAdminFolders
         'Confirm Items Deletion
         If MsgBox("Do you really want to delete the selected item(s)..?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete Item(s)") = MsgBoxResult.Yes Then
             'Delete Items
-            frmMain.AdminCustom.DeleteAdminFolder(strSelectedFolderDBTable, CInt(Me.lvwFolders.SelectedItems(0).Text))
+            For Each objItem As ListViewItem In Me.lvwFolders.SelectedItems
+                If objItem.Text <> "" Then
+                    frmMain.AdminCustom.DeleteAdminFolder(strSelectedFolderDBTable, CInt(objItem.Text))
+                End If
+            Next
 
             'Rebuild ListView
             Call modAdminCustom.AdminFolderListRefresh(Me.lvwFolders, strSelectedFolderDBTable)
