@@ -36,7 +36,7 @@ Public Class frmAdminFoldersCustomEdit
             End Select
             Me.Close()
         Catch ex As Exception
-            Me.Close()
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub
