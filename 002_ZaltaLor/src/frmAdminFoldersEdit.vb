@@ -128,10 +128,10 @@ Public Class frmAdminFoldersEdit
             Else
                 For intCurrentPosition = 0 To Me.objFoldersListView.Items.Count - 1
                     If Me.objFoldersListView.Items(intCurrentPosition).Selected = True Then
-                        ' The current row must be deselected first, otherwise SelectedItems(0)
-                        ' below could still return the old row.
-                        Me.objFoldersListView.Items(intCurrentPosition).Selected = False
+                        ' The current row must be deselected before the load below, otherwise
+                        ' SelectedItems(0) could still return the old row.
                         Me.objFoldersListView.Items(intCurrentPosition - 1).Selected = True
+                        Me.objFoldersListView.Items(intCurrentPosition).Selected = False
                         Exit For
                     End If
                 Next
@@ -220,7 +220,7 @@ Public Class frmAdminFoldersEdit
             Exit Sub
         End If
 
-        modAdminCustom.LoadAdminFolderRestForEdit(CInt(Me.lvwRestrictions.SelectedItems(0).Text), Me.intEditFolderItemID, Me.lvwRestrictions, Me.strFolderItemDBTable, Me.cboFolderUser)
+        modAdminCustom.LoadAdminFolderRestForEdit(CInt(Me.lvwRestrictions.SelectedItems(0).Text), CInt(Me.Tag), Me.lvwRestrictions, Me.strFolderItemDBTable, Me.cboFolderUser)
     End Sub
 
     Private Sub lvwRestrictions_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwRestrictions.DoubleClick
