@@ -41,8 +41,8 @@ Public Class frmAdminListValueConflict
             Case Else
                 strRes = "Error - No List Value Table Selected."
         End Select
-        ' Runs after the update step, so records are repointed before the old value is deleted.
-        frmMain.AdminCustom.DeleteLisValues(strDBTableUpdateItems, intOldID)
+        ' Runs only when the update step succeeds, so records are repointed before the old value is deleted.
+        If strRes = "" Then frmMain.AdminCustom.DeleteLisValues(strDBTableUpdateItems, intOldID)
         ' A non-empty result is shown as an error.
         If strRes > "" Then
             MsgBox(strRes, MsgBoxStyle.Exclamation, "Error")
