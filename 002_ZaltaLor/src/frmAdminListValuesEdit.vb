@@ -28,8 +28,8 @@ Public Class frmAdminListValuesEdit
             MsgBox(strValueRequiredErrorMessage, MsgBoxStyle.Information, "Required Fields")
             Exit Sub
         End If
-        ' Order text that is not numeric is saved as 0; CInt rounds decimals, so "2.5" becomes 2.
-        If IsNumeric(Me.txtOrderValue.Text) Then
+        ' Order text that is not numeric, or is outside the integer range, is saved as 0; CInt rounds decimals, so "2.5" becomes 2.
+        If IsNumeric(Me.txtOrderValue.Text) AndAlso CDbl(Me.txtOrderValue.Text) >= Integer.MinValue AndAlso CDbl(Me.txtOrderValue.Text) <= Integer.MaxValue Then
             intOrderValue = CInt(Me.txtOrderValue.Text)
         Else
             intOrderValue = 0
@@ -76,9 +76,10 @@ Public Class frmAdminListValuesEdit
             Else
                 For i As Integer = 0 To objListValuesListView.Items.Count - 1
                     If objListValuesListView.Items(i).Selected Then
-                        ' Deselect first so the neighbour becomes the selected item read below.
-                        objListValuesListView.Items(i).Selected = False
+                        ' Select the neighbour before deselecting, so it becomes the selected item read below
+                        ' and a missing neighbour leaves the current row selected.
                         objListValuesListView.Items(i - 1).Selected = True
+                        objListValuesListView.Items(i).Selected = False
                         Exit For
                     End If
                 Next
@@ -105,8 +106,8 @@ Public Class frmAdminListValuesEdit
             Else
                 For i As Integer = 0 To objListValuesListView.Items.Count - 1
                     If objListValuesListView.Items(i).Selected Then
-                        objListValuesListView.Items(i).Selected = False
                         objListValuesListView.Items(i + 1).Selected = True
+                        objListValuesListView.Items(i).Selected = False
                         Exit For
                     End If
                 Next
