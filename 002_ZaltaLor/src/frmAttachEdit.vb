@@ -49,6 +49,7 @@ Public Class frmAttachEdit
             pbrProgress.Refresh()
 
             Dim fStream As IO.FileStream = New IO.FileStream(txtFileName.Text, IO.FileMode.Open, IO.FileAccess.Read)
+            Try
             pbrProgress.Value = 10
             pbrProgress.Refresh()
             Dim bReader As IO.BinaryReader = New IO.BinaryReader(fStream)
@@ -66,6 +67,9 @@ Public Class frmAttachEdit
             bAttachment = Nothing
             fStream = Nothing
             bReader = Nothing
+            Finally
+                If fStream IsNot Nothing Then fStream.Close()
+            End Try
             pbrProgress.Value = 100
             pbrProgress.Refresh()
         Else 'Update text only
