@@ -96,7 +96,7 @@ Partial Class frmEMailSend
         Me.cmdCC.Name = "cmdCC"
         Me.cmdCC.Size = New System.Drawing.Size(69, 23)
         Me.cmdCC.TabIndex = 30
-        Me.cmdCC.Text = "To..."
+        Me.cmdCC.Text = "CC..."
         Me.cmdCC.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdCC.UseVisualStyleBackColor = False
         '
@@ -110,7 +110,7 @@ Partial Class frmEMailSend
         Me.cmdBCC.Name = "cmdBCC"
         Me.cmdBCC.Size = New System.Drawing.Size(69, 23)
         Me.cmdBCC.TabIndex = 31
-        Me.cmdBCC.Text = "To..."
+        Me.cmdBCC.Text = "BCC..."
         Me.cmdBCC.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.cmdBCC.UseVisualStyleBackColor = False
         '
