@@ -85,13 +85,13 @@ Public Class frmEMailSend
                 objSafeMail.Item = objItem
 
                 objSafeMail.Recipients.Add(txtTo.Text)
-                ' CC and BCC use the same Add call as To, with no recipient type set.
+                ' CC and BCC set their recipient type on the added recipient.
                 If txtCC.Text > "" Then
-                    objSafeMail.Recipients.Add(txtCC.Text)
+                    objSafeMail.Recipients.Add(txtCC.Text).Type = Outlook.OlMailRecipientType.olCC
                 End If
 
                 If txtBCC.Text > "" Then
-                    objSafeMail.Recipients.Add(txtBCC.Text)
+                    objSafeMail.Recipients.Add(txtBCC.Text).Type = Outlook.OlMailRecipientType.olBCC
                 End If
 
                 objSafeMail.Recipients.ResolveAll()
@@ -121,10 +121,9 @@ Public Class frmEMailSend
                 Exit Sub
             End If
 
-            ' This relies on the current culture's time format, and without an "AM" marker the
-            ' result is "PM".
-            strAM = Now.ToString
-            If strAM.Contains("AM") Then
+            ' This uses the hour of the day, so hours before 12 give "AM" and the rest give
+            ' "PM".
+            If Now.Hour < 12 Then
                 strAM = "AM"
             Else : strAM = "PM"
             End If
@@ -162,7 +161,7 @@ Public Class frmEMailSend
 
             ' The date is day/month/year, not zero-padded.
             strActivityDate = Now.Day & "/" & Now.Month & "/" & Now.Year
-            strActivityTime = strActivityHour & ":" & Now.Minute.ToString & ":00 " & strAM
+            strActivityTime = strActivityHour & ":" & Now.Minute.ToString("00") & ":00 " & strAM
 
             intActivityType = 1
             intActivityStatus = 0
@@ -171,6 +170,7 @@ Public Class frmEMailSend
 
             Me.Close()
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Send Message")
             Close()
         End Try
 

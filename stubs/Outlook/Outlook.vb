@@ -11,6 +11,12 @@ Public Enum OlItemType
     olTaskItem = 3
 End Enum
 
+Public Enum OlMailRecipientType
+    olTo = 1
+    olCC = 2
+    olBCC = 3
+End Enum
+
 ''' <summary>What every Outlook item has: its entry id and the folder that holds it.</summary>
 Public MustInherit Class OutlookItem
     Private Shared intLastID As Integer
@@ -46,6 +52,7 @@ Public Class MailItem
 
     Public Property [To] As String = ""
     Public Property CC As String = ""
+    Public Property BCC As String = ""
     Public Property SenderName As String = ""
     Public Property SenderEmailAddress As String = ""
     Public Property ReceivedByName As String = ""

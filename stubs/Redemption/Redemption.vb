@@ -34,20 +34,28 @@ Public Class SafeCurrentUser
     End Sub
 End Class
 
-Public Class SafeRecipients
-    Private ReadOnly addresses As New List(Of String)
+''' <summary>One address; its Type says whether it goes to To, CC or BCC.</summary>
+Public Class SafeRecipient
+    Public Property Address As String
+    Public Property Type As OlMailRecipientType = OlMailRecipientType.olTo
+End Class
 
-    Public Sub Add(ByVal strAddress As String)
-        addresses.Add(strAddress)
-    End Sub
+Public Class SafeRecipients
+    Private ReadOnly recipients As New List(Of SafeRecipient)
+
+    Public Function Add(ByVal strAddress As String) As SafeRecipient
+        Add = New SafeRecipient With {.Address = strAddress}
+        recipients.Add(Add)
+    End Function
 
     ''' <summary>Every recipient here is an address, so each one resolves.</summary>
     Public Function ResolveAll() As Boolean
         Return True
     End Function
 
-    Public Overrides Function ToString() As String
-        Return String.Join("; ", addresses)
+    ''' <summary>The addresses of one type, joined as Outlook shows them.</summary>
+    Friend Function Addresses(ByVal olType As OlMailRecipientType) As String
+        Return String.Join("; ", recipients.Where(Function(r) r.Type = olType).Select(Function(r) r.Address))
     End Function
 End Class
 
@@ -106,7 +114,9 @@ Public Class SafeMailItem
 
     ''' <summary>Sends the mail: it is addressed to the recipients and filed in Sent Items.</summary>
     Public Sub Send()
-        Mail.To = Recipients.ToString()
+        Mail.To = Recipients.Addresses(OlMailRecipientType.olTo)
+        Mail.CC = Recipients.Addresses(OlMailRecipientType.olCC)
+        Mail.BCC = Recipients.Addresses(OlMailRecipientType.olBCC)
         Mail.SentOn = Date.Now
         Mail.UnRead = False
         Mail.Move(New Microsoft.Office.Interop.Outlook.Application().GetNamespace("MAPI").GetDefaultFolder(rdoDefaultFolders.olFolderSentMail))
