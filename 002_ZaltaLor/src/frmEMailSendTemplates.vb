@@ -147,8 +147,8 @@ Public Class frmEMailSendTemplates
             Else
                 frmMain.AdminCustom.DeleteEMailTemplate(Me.lvwTemplates.SelectedItems(0).Text, 0)
             End If
-            ' Reloads with the own-templates filter, whatever the combo shows.
-            modAdminCustom.EMailTemplateListRefresh(Me.lvwTemplates, " Where userid=" & frmMain.intCurrentUserID)
+            ' Reloads with the filter the combo shows.
+            Me.cboFilter_SelectedValueChanged(sender, e)
         End If
     End Sub
 
