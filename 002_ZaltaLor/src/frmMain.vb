@@ -244,10 +244,10 @@ Public Class frmMain
             Exit Function
         End If
         'GET SECURITY IF NULL
-        If dtsSecurity Is Nothing Then
-            dtsSecurity = Users.RequestUserSecurity(intCurrentUserID)
-        End If
         Try
+            If dtsSecurity Is Nothing Then
+                dtsSecurity = Users.RequestUserSecurity(intCurrentUserID)
+            End If
             Cursor.Current = Cursors.WaitCursor
             Dim SecurityRow As DataRow
             For Each SecurityRow In dtsSecurity.Tables("usersecurity").Rows
