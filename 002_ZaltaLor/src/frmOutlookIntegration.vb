@@ -173,7 +173,7 @@ Public Class frmOutlookIntegration
         lblTo.Text = "To:"
         lblcc.Text = "Cc:"
         txtBody.Text = ""
-        If tvwTreeview.SelectedNode.Tag = "" Then Exit Sub
+        If tvwTreeview.SelectedNode Is Nothing OrElse tvwTreeview.SelectedNode.Tag = "" Then Exit Sub
         ' Refresh reloads only the item list. Subfolders under the node are not reloaded.
         modOutlook.LoadFolderInfo(tvwTreeview.SelectedNode.Tag, lvwItems, pbMailProgress)
     End Sub
