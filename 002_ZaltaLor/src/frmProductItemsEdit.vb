@@ -67,10 +67,10 @@ Public Class frmProductItemsEdit
             Else
                 For intListViewLoop = 0 To objProductItemListView.Items.Count - 1
                     If objProductItemListView.Items(intListViewLoop).Selected = True Then
-                        ' The current row is deselected before its neighbour is selected, so
+                        ' The neighbour is selected before the current row is deselected, so
                         ' SelectedItems.Item(0) below returns the new row.
-                        objProductItemListView.Items(intListViewLoop).Selected = False
                         objProductItemListView.Items(intListViewLoop + 1).Selected = True
+                        objProductItemListView.Items(intListViewLoop).Selected = False
                         Exit For
                     End If
                 Next intListViewLoop
@@ -104,8 +104,8 @@ Public Class frmProductItemsEdit
             Else
                 For intListViewLoop = 0 To objProductItemListView.Items.Count - 1
                     If objProductItemListView.Items(intListViewLoop).Selected = True Then
-                        objProductItemListView.Items(intListViewLoop).Selected = False
                         objProductItemListView.Items(intListViewLoop - 1).Selected = True
+                        objProductItemListView.Items(intListViewLoop).Selected = False
                         Exit For
                     End If
                 Next intListViewLoop
@@ -172,8 +172,9 @@ Public Class frmProductItemsEdit
             intNewID = frmMain.Products.AddProductItem(cboProduct.SelectedValue, txtDescription.Text, txtItemPrice.Text, txtSalesPrice.Text, cboCurrency.Text, txtDiscountAllowed.Text, intActive, frmMain.intCurrentUserID)
             'Check for errors
             If intNewID = 0 Then
-                ' After this message the list is still refreshed and the form still closes.
+                ' After this message the form stays open so the user can try again.
                 MsgBox("Item creation error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
             Else
                 'Set the tag so it doesn't add a new record when saved again
                 Me.Tag = intNewID
@@ -184,6 +185,7 @@ Public Class frmProductItemsEdit
             'Check for errors
             If intNewID = 0 Then
                 MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
             End If
         End If
         'Refresh the listview
