@@ -359,9 +359,12 @@ Public Class frmReportsEdit
                                 frmMain.intCurrentUserID, _
                                 intFilterActiveOnly)
 
-            ' A result of 0 means the update failed. The list refresh and close below still run
-            ' after this message.
-            If intResult = 0 Then MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+            ' A result of 0 means the update failed. The form then stays open after this message
+            ' so the edits are kept.
+            If intResult = 0 Then
+                MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
+            End If
         End If
 
         ' The form may be opened without a report list to refresh. The refresh shows only rows
