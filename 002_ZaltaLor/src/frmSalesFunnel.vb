@@ -26,13 +26,14 @@ Public Class frmSalesFunnel
 
             Me.chartSalesFunnel.DataSource = dtSalesFunnel
             Me.chartSalesFunnel.DataBind()
+            Me.chartSalesFunnel.Visible = True
 
             dtSalesFunnel = Nothing
 
         Catch ex As Exception
-            ' Any load failure hides the chart. Nothing here makes it visible again on a later
-            ' successful load.
+            ' Any load failure hides the chart until a later successful load shows it again.
             Me.chartSalesFunnel.Visible = False
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Exit Sub
         End Try
