@@ -42,7 +42,7 @@ Partial Public Class frmSalesLeadEdit
 
                 If Me.Tag = 0 Or Me.Tag Is Nothing Then Exit Sub
 
-                If MsgBox("Promote Lead To Opportunity..?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Promote Lead") = vbYes Then
+                If MsgBox("Promote Lead To Opportunity..?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Promote Lead") = vbYes Then
 
                     ' Attempt to dump the record into sales table
                     strResult = frmMain.Sales.PromoteLeadToOpp(Me.Tag, txtLeadName.Text, cboAssign.SelectedValue)
