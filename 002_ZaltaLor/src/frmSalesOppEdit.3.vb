@@ -115,10 +115,11 @@ Partial Public Class frmSalesOppEdit
                                 txtClosePer.Text, txtRanking.Text, strSaleValue, _
                                 cboSaleCurrency.Text, strSuspended, 0, intOppLeadID, intOppContactID, intOppAccountID, txtZIPCode.Text, txtState.Text)
 
-            ' A returned ID of 0 means the add did not happen. Tag then stays unsaved, but the
-            ' code below still refreshes the list and closes the form.
+            ' A returned ID of 0 means the add did not happen. Tag then stays unsaved, and the
+            ' form stays open so the entered values are kept.
             If intNewOppID = 0 Then
                 MsgBox("Item creation error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
             Else
                 ' Storing the new ID in Tag marks the form as saved. Every attachment, activity,
                 ' contact and lead handler tests Tag before it does anything.
@@ -141,9 +142,10 @@ Partial Public Class frmSalesOppEdit
                                        txtReason.Text, frmMain.intCurrentUserID, cboQualified.SelectedValue, 1, cboStatus.SelectedValue, _
                                        txtClosePer.Text, txtRanking.Text, strSaleValue, _
                                        cboSaleCurrency.Text, strSuspended, 0, strError, txtZIPCode.Text, txtState.Text)
-            ' UpdateOpp also returns 0 when it fails. The form closes afterwards either way.
+            ' UpdateOpp also returns 0 when it fails. The form then stays open.
             If intNewOppID = 0 Then
                 MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
             End If
         End If
 
@@ -260,9 +262,11 @@ Partial Public Class frmSalesOppEdit
         If lvwAttach.SelectedItems.Count = 0 Then Exit Sub
         'ask the user for confirmation
         If MsgBox("Do you really want to delete the selected item(s)..?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Delete Item(s)") = vbYes Then
-            ' Only the first selected attachment is deleted. The list is then reloaded from the
+            ' Every selected attachment is deleted. The list is then reloaded from the
             ' table so it matches what is stored.
-            frmMain.AdminCustom.DeleteAttachment("oppertunities_attach", lvwAttach.SelectedItems(0).Text)
+            For Each objAttachItem As ListViewItem In lvwAttach.SelectedItems
+                frmMain.AdminCustom.DeleteAttachment("oppertunities_attach", objAttachItem.Text)
+            Next
             ListAttachments("oppertunities_attach", Me.Tag, lvwAttach)
         End If
     End Sub
