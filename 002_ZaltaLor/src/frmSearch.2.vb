@@ -392,54 +392,54 @@ Partial Public Class frmSearch
 
         End If
         If frmMain.ItemPermission(41) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(1).TabPage.Controls
                 c.Enabled = False
             Next
         End If
 
         If frmMain.ItemPermission(46) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(2).TabPage.Controls
                 c.Enabled = False
             Next
         End If
 
         If frmMain.ItemPermission(47) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(3).TabPage.Controls
                 c.Enabled = False
             Next
         End If
 
         If frmMain.ItemPermission(42) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(4).TabPage.Controls
                 c.Enabled = False
             Next
         End If
 
         If frmMain.ItemPermission(43) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(5).TabPage.Controls
                 c.Enabled = False
             Next
         End If
         If frmMain.ItemPermission(45) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(6).TabPage.Controls
                 c.Enabled = False
             Next
         End If
 
         If frmMain.ItemPermission(44) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(7).TabPage.Controls
                 c.Enabled = False
             Next
 
 
         End If
         If frmMain.ItemPermission(69) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(8).TabPage.Controls
                 c.Enabled = False
             Next
         End If
         If frmMain.ItemPermission(39) <> 1 Then
-            For Each c In tabSearchOptions.Tabs(0).TabPage.Controls
+            For Each c In tabSearchOptions.Tabs(9).TabPage.Controls
                 c.Enabled = False
             Next
 
