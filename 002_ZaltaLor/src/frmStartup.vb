@@ -270,6 +270,7 @@ Public Class frmStartup
                     frmMain.ToDo.UpdateToDoDateTime(CInt(strTempID), strSubject, strStartDate, strStartTime)
             End Select
         Catch ex As Exception
+            MessageBox.Show("The appointment change could not be saved: " & ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
