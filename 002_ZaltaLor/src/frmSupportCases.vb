@@ -11,6 +11,16 @@ Public Class frmSupportCases
     Dim str2 As String
     Dim str3 As String
     Dim str4 As String
+    Private booPreviewPending As Boolean
+
+    Private Sub StartPreview()
+        If Me.BackgroundWorkerDetails.IsBusy Then
+            booPreviewPending = True
+        Else
+            dsDetails = frmMain.CustomerService.GetSupportCasePreview(lvwSupportCases.SelectedItems(0).Text)
+            Me.BackgroundWorkerDetails.RunWorkerAsync()
+        End If
+    End Sub
 
     Private Sub frmSupportCases_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.BackColor = Color.White
@@ -135,10 +145,14 @@ Public Class frmSupportCases
     End Sub
     ''' <summary>
     ''' Only the last row's values are kept when the preview table has several rows. If anything
-    ''' throws, the error is swallowed and str1 to str4 keep the previous case's text.
+    ''' throws, the error is swallowed and any of str1 to str4 not yet read stay empty.
     ''' </summary>
     Private Sub BackgroundWorkerDetails_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerDetails.DoWork
         'Worker for show the background preview
+        str1 = ""
+        str2 = ""
+        str3 = ""
+        str4 = ""
         Try
             For Each dr As DataRow In dsDetails.Tables("supportcasepreview").Rows
                 str1 = dr.Item("summary").ToString
@@ -166,6 +180,11 @@ Public Class frmSupportCases
             Me.txtWorkaround.RichText = str4
         Catch ex As Exception
         End Try
+
+        If booPreviewPending Then
+            booPreviewPending = False
+            If lvwSupportCases.SelectedItems.Count > 0 Then StartPreview()
+        End If
 
     End Sub
     Private Sub mnuEditDetails_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEditDetails.Click
@@ -204,8 +223,7 @@ Public Class frmSupportCases
         If lvwSupportCases.SelectedItems.Count > 0 Then
             ' The preview is fetched on the UI thread. The worker only copies fields out of the
             ' returned DataSet.
-            dsDetails = frmMain.CustomerService.GetSupportCasePreview(lvwSupportCases.SelectedItems(0).Text)
-            Me.BackgroundWorkerDetails.RunWorkerAsync()
+            StartPreview()
 
             'When all loaded refresh the status bar
             StatusBarUpdate(lvwSupportCases, lblTotalItems, lblTotalSelected)
@@ -270,8 +288,7 @@ Public Class frmSupportCases
         If lvwSupportCases.SelectedItems.Count > 0 Then
             ' Keyboard selection loads the same preview as a mouse click. When nothing is
             ' selected, the boxes are left as they are.
-            dsDetails = frmMain.CustomerService.GetSupportCasePreview(lvwSupportCases.SelectedItems(0).Text)
-            Me.BackgroundWorkerDetails.RunWorkerAsync()
+            StartPreview()
 
             'When all loaded refresh the status bar
             StatusBarUpdate(lvwSupportCases, lblTotalItems, lblTotalSelected)
