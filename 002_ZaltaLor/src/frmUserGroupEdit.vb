@@ -80,8 +80,8 @@ Public Class frmUserGroupEdit
         Dim strValidate As String
         Dim lngItemID As Integer
         strValidate = ""
-        ' Only an empty name or a single space is rejected. Longer runs of blanks pass.
-        If txtName.Text = "" Or txtName.Text = " " Then strValidate = "Group Name" & vbCrLf
+        ' A name that is empty or made only of blanks is rejected.
+        If txtName.Text.Trim = "" Then strValidate = "Group Name" & vbCrLf
         If strValidate > "" Then
             strValidate = "Required fields: " & strValidate
             lblStatus.Text = strValidate
@@ -154,11 +154,11 @@ Public Class frmUserGroupEdit
         Try
 
             ' With nothing selected in the caller's list, the row whose Text equals the current
-            ' group ID is the starting point. On the first row, index -1 throws and the empty
-            ' Catch leaves the current group shown.
+            ' group ID is the starting point. On the first row, the current group stays shown.
             If objGroupsListView.SelectedItems.Count = 0 Then
                 For intRecTrack = 0 To objGroupsListView.Items.Count - 1
                     If objGroupsListView.Items.Item(intRecTrack).Text = Me.Tag Then
+                        If intRecTrack = 0 Then Exit Sub
                         objGroupsListView.Items(intRecTrack - 1).Selected = True
                         Exit For
                     End If
@@ -166,6 +166,7 @@ Public Class frmUserGroupEdit
             Else
                 For intRecTrack = 0 To objGroupsListView.Items.Count - 1
                     If objGroupsListView.Items(intRecTrack).Selected = True Then
+                        If intRecTrack = 0 Then Exit Sub
                         objGroupsListView.Items(intRecTrack).Selected = False
                         objGroupsListView.Items(intRecTrack - 1).Selected = True
                         Exit For
@@ -188,7 +189,7 @@ Public Class frmUserGroupEdit
             End Select
 
         Catch ex As Exception
-
+            MsgBox("Unable to load the group. " & ex.Message, MsgBoxStyle.Critical, "DorvoTor Error")
         End Try
     End Sub
 
@@ -196,11 +197,12 @@ Public Class frmUserGroupEdit
 
         Dim intRecTrack As Integer
         Try
-            ' Same as cmdPrev_Click, moving down one row. On the last row, the out-of-range index
-            ' is swallowed by the Catch.
+            ' Same as cmdPrev_Click, moving down one row. On the last row, the current group
+            ' stays shown.
             If objGroupsListView.SelectedItems.Count = 0 Then
                 For intRecTrack = 0 To objGroupsListView.Items.Count - 1
                     If objGroupsListView.Items.Item(intRecTrack).Text = Me.Tag Then
+                        If intRecTrack = objGroupsListView.Items.Count - 1 Then Exit Sub
                         objGroupsListView.Items(intRecTrack + 1).Selected = True
                         Exit For
                     End If
@@ -208,6 +210,7 @@ Public Class frmUserGroupEdit
             Else
                 For intRecTrack = 0 To objGroupsListView.Items.Count - 1
                     If objGroupsListView.Items(intRecTrack).Selected = True Then
+                        If intRecTrack = objGroupsListView.Items.Count - 1 Then Exit Sub
                         objGroupsListView.Items(intRecTrack).Selected = False
                         objGroupsListView.Items(intRecTrack + 1).Selected = True
                         Exit For
@@ -227,7 +230,7 @@ Public Class frmUserGroupEdit
                     UsersGroupCatListRefresh(lvwCat, "")
             End Select
         Catch ex As Exception
-
+            MsgBox("Unable to load the group. " & ex.Message, MsgBoxStyle.Critical, "DorvoTor Error")
         End Try
     End Sub
 
