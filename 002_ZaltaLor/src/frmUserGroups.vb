@@ -118,10 +118,12 @@ Public Class frmUserGroups
         If lvwUserGroups.SelectedItems.Count = 0 Then Exit Sub
 
         ' ID 1 is the Administrator group and is refused before any confirmation.
-        If lvwUserGroups.SelectedItems(0).Text = "1" Then
-            MsgBox("The Administrator Group Cannot be deleted.", MsgBoxStyle.Information, "Delete")
-            Exit Sub
-        End If
+        For Each itmSelected As ListViewItem In lvwUserGroups.SelectedItems
+            If itmSelected.Text = "1" Then
+                MsgBox("The Administrator Group Cannot be deleted.", MsgBoxStyle.Information, "Delete")
+                Exit Sub
+            End If
+        Next
 
         Dim strIDs As String
 
