@@ -236,7 +236,11 @@ Public Class frmUsers
 
         ' The administrator account has ID "1". Delete stops with a message before any
         ' confirmation is asked.
-        If lvwUsers.SelectedItems(0).Text = "1" Then
+        Dim boolAdminSelected As Boolean = False
+        For Each objSelectedItem As ListViewItem In lvwUsers.SelectedItems
+            If objSelectedItem.Text = "1" Then boolAdminSelected = True
+        Next
+        If boolAdminSelected Then
             MsgBox(Prompt:="The Administrator Cannot be deleted.", _
                    Buttons:=MsgBoxStyle.Information, _
                    Title:="Delete")
