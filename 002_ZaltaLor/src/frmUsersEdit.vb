@@ -49,11 +49,12 @@ Public Class frmUsersEdit
                                         intActive, txtFirstName.Text, txtLastName.Text, txtPhone.Text, _
                                         txtMobile.Text, txtEMail.Text, txtCompany.Text, txtAddress.Text, _
                                         txtNotes.Text, txtZIPCode.Text, txtState.Text)
-            ' A return of 0 means the server call failed. The message is shown, but the code still
-            ' goes on to refresh the list and close the form.
+            ' A return of 0 means the server call failed. The message is shown and the form
+            ' stays open so the save can be retried.
             If lngReturn = 0 Then
                 'error occurred
                 MsgBox("Item creation error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
             Else
                 ' Tag now holds the new id, so any later save from this form takes the update path
                 ' instead of adding the user again.
@@ -72,6 +73,7 @@ Public Class frmUsersEdit
             If lngReturn = 0 Then
                 'error occurred
                 MsgBox("Item update error. Please check the server error log for the complete error log.", MsgBoxStyle.Critical, "DorvoTor Error")
+                Exit Sub
             End If
         End If
         ' A form opened without a list view has nothing to refresh and just closes.
@@ -89,8 +91,8 @@ Public Class frmUsersEdit
                 'first usage after form load: select the item before the current one
                 For i = 0 To objUsersListView.Items.Count - 1
                     If objUsersListView.Items(i).Text = Me.Tag Then
-                        ' At the first item the index becomes -1. The empty Catch ends the step
-                        ' and no user is loaded.
+                        ' At the first item there is no previous user, so nothing is loaded.
+                        If i = 0 Then Exit Sub
                         objUsersListView.Items(i - 1).Selected = True
                         Exit For
                     End If
@@ -99,6 +101,7 @@ Public Class frmUsersEdit
                 'deselect item and select previous
                 For i = 0 To objUsersListView.Items.Count - 1
                     If objUsersListView.Items(i).Selected = True Then
+                        If i = 0 Then Exit Sub
                         objUsersListView.Items(i).Selected = False
                         objUsersListView.Items(i - 1).Selected = True
                         Exit For
@@ -108,6 +111,7 @@ Public Class frmUsersEdit
             ' The selected item's text is the user id.
             LoadUserForEdit(CInt(objUsersListView.SelectedItems(0).Text), objUsersListView, "", "")
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "DorvoTor Error")
 
         End Try
     End Sub
@@ -120,8 +124,8 @@ Public Class frmUsersEdit
                 'first usage after form load: select the item after the current one
                 For i = 0 To objUsersListView.Items.Count - 1
                     If objUsersListView.Items(i).Text = Me.Tag Then
-                        ' At the last item the index runs past the end. The empty Catch ends the
-                        ' step and no user is loaded.
+                        ' At the last item there is no next user, so nothing is loaded.
+                        If i = objUsersListView.Items.Count - 1 Then Exit Sub
                         objUsersListView.Items(i + 1).Selected = True
                         Exit For
                     End If
@@ -130,6 +134,7 @@ Public Class frmUsersEdit
                 'deselect item and select next
                 For i = 0 To objUsersListView.Items.Count - 1
                     If objUsersListView.Items(i).Selected = True Then
+                        If i = objUsersListView.Items.Count - 1 Then Exit Sub
                         objUsersListView.Items(i).Selected = False
                         objUsersListView.Items(i + 1).Selected = True
                         Exit For
@@ -138,7 +143,7 @@ Public Class frmUsersEdit
             End If
             LoadUserForEdit(CInt(objUsersListView.SelectedItems(0).Text), objUsersListView, "", "")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "DorvoTor Error")
         End Try
     End Sub
     Private Sub frmUsersEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
