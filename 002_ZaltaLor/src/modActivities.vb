@@ -389,11 +389,12 @@ Module modActivities
         End If
 
         Dim objActivitiesRow As DataRow
-        ' One row whose date or time does not convert ends the loop. Appointments already added
-        ' stay, the rest are skipped, and no error reaches the caller.
+        ' A row whose date or time does not convert is skipped, the other rows are still added,
+        ' and no error reaches the caller.
         Try
 
             For Each objActivitiesRow In objSet.Tables("activities").Rows
+                Try
 
                 ' Start and end are the same moment, so each appointment has zero length. The date
                 ' is cut to the short date and the time to the short time, so a timedue of 2:30:45
@@ -410,6 +411,8 @@ Module modActivities
                 End With
                 UltraCalendarInfo.Appointments.Add(objApppointement)
                 objApppointement = Nothing
+                Catch ex As Exception
+                End Try
 
             Next
 
@@ -439,6 +442,7 @@ Module modActivities
         Try
 
             For Each objTodoRow In objSet.Tables("todo").Rows
+                Try
 
                 Dim objApppointement As New Infragistics.Win.UltraWinSchedule.Appointment(CDate(FormatDateTime(CDate(objTodoRow.Item("datedue").ToString), DateFormat.ShortDate) & " " & FormatDateTime(CDate(objTodoRow.Item("timedue").ToString), DateFormat.ShortTime)), CDate(FormatDateTime(CDate(objTodoRow.Item("datedue").ToString), DateFormat.ShortDate) & " " & FormatDateTime(CDate(objTodoRow.Item("timedue").ToString), DateFormat.ShortTime)))
                 With objApppointement
@@ -450,6 +454,8 @@ Module modActivities
                 End With
                 UltraCalendarInfo.Appointments.Add(objApppointement)
                 objApppointement = Nothing
+                Catch ex As Exception
+                End Try
 
             Next
 
