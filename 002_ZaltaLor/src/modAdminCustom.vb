@@ -1040,7 +1040,11 @@ Module modAdminCustom
                 objHour.Text = "12"
                 objMin.Text = System.DateTime.Now.Minute
                 objAMPM.Text = "AM"
-            ' The remaining hours, 1 to 12, are shown as they are, with AM.
+            Case "12"
+                objHour.Text = "12"
+                objMin.Text = System.DateTime.Now.Minute
+                objAMPM.Text = "PM"
+            ' The remaining hours, 1 to 11, are shown as they are, with AM.
             Case Else
                 objHour.Text = System.DateTime.Now.Hour
                 objMin.Text = System.DateTime.Now.Minute
