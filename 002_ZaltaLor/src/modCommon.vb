@@ -41,6 +41,7 @@ Module modCommon
             objStreamWriter.Close()
         Catch eX As Exception
             objStreamWriter.Close()
+            Throw
         End Try
     End Sub
 
@@ -168,11 +169,11 @@ Module modCommon
                         End If
                     Case 3     'Numeric
                         If m_bAltSort Then
-                            ' Both texts are converted to numbers for the subtraction. Integer
-                            ' conversion rounds, so values 0.4 apart give 0 and compare as equal.
-                            Result = CType(lvwItem_y.SubItems(mColumn).Text - lvwItem_x.SubItems(mColumn).Text, Integer)
+                            ' Both texts are converted to numbers for the subtraction. Only the
+                            ' sign of the difference is used, so fractional differences still count.
+                            Result = Math.Sign(CDbl(lvwItem_y.SubItems(mColumn).Text) - CDbl(lvwItem_x.SubItems(mColumn).Text))
                         Else
-                            Result = CType(lvwItem_x.SubItems(mColumn).Text - lvwItem_y.SubItems(mColumn).Text, Integer)
+                            Result = Math.Sign(CDbl(lvwItem_x.SubItems(mColumn).Text) - CDbl(lvwItem_y.SubItems(mColumn).Text))
                         End If
                     Case Else   'Text
                         If m_bAltSort Then
