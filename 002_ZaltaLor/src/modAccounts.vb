@@ -613,9 +613,7 @@ Module modAccounts
                         Case "DateTimePicker"
                             datOption = ctlMe
                             If row("fieldid").ToString = datOption.Tag Then
-                                datOption.CustomFormat = "dd/MM/yyyy"
-                                datOption.Format = DateTimePickerFormat.Custom
-                                datOption.Value = CDate(row("itemvalue").ToString)
+                                LoadCustomFieldDate(datOption, row("itemvalue").ToString)
                                 datOption.Refresh()
                             End If
                     End Select 'control.getype.name

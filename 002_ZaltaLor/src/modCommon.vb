@@ -46,6 +46,25 @@ Module modCommon
     End Sub
 
     ''' <summary>
+    ''' Puts a stored custom date field into its picker. The value was saved as the picker's text:
+    ''' a dd/MM/yyyy date is read in that layout whatever the culture and switches the picker to
+    ''' dd/MM/yyyy, and a time-only value is placed on today's date and keeps the picker's format.
+    ''' </summary>
+    Public Sub LoadCustomFieldDate(ByVal objDate As DateTimePicker, ByVal strValue As String)
+        Dim dtValue As DateTime
+        If Not DateTime.TryParseExact(strValue, "dd/MM/yyyy", System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.None, dtValue) Then
+            dtValue = CDate(strValue)
+        End If
+        If dtValue.Date = DateTime.MinValue.Date Then
+            objDate.Value = Today.Add(dtValue.TimeOfDay)
+        Else
+            objDate.CustomFormat = "dd/MM/yyyy"
+            objDate.Format = DateTimePickerFormat.Custom
+            objDate.Value = dtValue
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Sorts a list view on the clicked column as the list screens do: the first row decides
     ''' numeric, date or text, and a second click on the same column reverses the order.
     ''' </summary>

@@ -504,7 +504,7 @@ Module modContacts
 
                 Case "DateTimePicker"
                     ' The date is stored as the picker's displayed text, so its layout follows the
-                    ' picker's format. LoadContactsCustomFieldsData reads it back with CDate.
+                    ' picker's format. LoadContactsCustomFieldsData reads it back.
                     strSQLUpdate = strSQLUpdate & "Insert Into contacts_cusfieldval (fieldid, itemvalue, contactid) VALUES (" & cntrl.Tag & ",'" & cntrl.Text & "'," & intConID & ");"
 
             End Select
@@ -563,11 +563,7 @@ Module modContacts
                         Case "DateTimePicker"
                             objDate = cntrl
                             If drGrid.Item("fieldid").ToString = objDate.Tag Then
-                                ' When a saved value loads, the picker is switched to dd/MM/yyyy
-                                ' whatever its fieldformat was.
-                                objDate.CustomFormat = "dd/MM/yyyy"
-                                objDate.Format = DateTimePickerFormat.Custom
-                                objDate.Value = CDate(drGrid.Item("itemvalue").ToString)
+                                LoadCustomFieldDate(objDate, drGrid.Item("itemvalue").ToString)
                             End If
 
                     End Select

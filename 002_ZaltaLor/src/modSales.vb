@@ -974,11 +974,7 @@ Module modSales
                         Case "DateTimePicker"
                             Dim objDate As System.Windows.Forms.DateTimePicker = DirectCast(objObject2, System.Windows.Forms.DateTimePicker)
                             If objRow.Item("fieldid").ToString = objDate.Tag Then
-                                ' A stored date always shows as dd/MM/yyyy here, whatever
-                                ' fieldformat the field was built with.
-                                objDate.CustomFormat = "dd/MM/yyyy"
-                                objDate.Format = Windows.Forms.DateTimePickerFormat.Custom
-                                objDate.Value = CDate(objRow.Item("itemvalue").ToString)
+                                LoadCustomFieldDate(objDate, objRow.Item("itemvalue").ToString)
                             End If
                     End Select
                 Next
