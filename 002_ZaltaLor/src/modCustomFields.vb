@@ -17,6 +17,7 @@ Module modCustomFields
         Dim dstValue As Data.DataSet = frmMain.AdminCustom.QueryDB("Select * From " & strTableDB & " Where fieldid= " & intFieldID & " Order By ordervalue")
         Dim rowValue As Data.DataRow
 
+        cboBox.DataSource = Nothing
         cboBox.Items.Clear()
         ' Kept hidden while the list is cleared and rebound, then shown again once binding is
         ' complete.
