@@ -146,14 +146,31 @@ Module modCustomerServices
             frmSupportCaseEdit.cboAssignedTo.SelectedValue = objDataRow("assignedto").ToString
             frmSupportCaseEdit.cboFoundBy.SelectedValue = objDataRow("foundby").ToString
             frmSupportCaseEdit.cboEnteredBy.SelectedValue = objDataRow("createdby").ToString
-            ' If one rich-text field fails to load, the error is swallowed, and the fields after
-            ' it in this block are left as they were.
+            ' Each rich-text field loads on its own. A field that fails to load is emptied and
+            ' the error is logged, and the other fields still load.
             Try
                 frmSupportCaseEdit.txtDescription.RichText = objDataRow("description").ToString
+            Catch ex As Exception
+                frmSupportCaseEdit.txtDescription.Text = ""
+                frmMain.AdminCustom.AddLog(1, "LoadSupportCaseForEdit: " & ex.Message, 0, frmMain.intCurrentUserID)
+            End Try
+            Try
                 frmSupportCaseEdit.txtReproduce.RichText = objDataRow("steptoreproduce").ToString
+            Catch ex As Exception
+                frmSupportCaseEdit.txtReproduce.Text = ""
+                frmMain.AdminCustom.AddLog(1, "LoadSupportCaseForEdit: " & ex.Message, 0, frmMain.intCurrentUserID)
+            End Try
+            Try
                 frmSupportCaseEdit.txtWorkaround.RichText = objDataRow("workaround").ToString
+            Catch ex As Exception
+                frmSupportCaseEdit.txtWorkaround.Text = ""
+                frmMain.AdminCustom.AddLog(1, "LoadSupportCaseForEdit: " & ex.Message, 0, frmMain.intCurrentUserID)
+            End Try
+            Try
                 frmSupportCaseEdit.txtResolution.RichText = objDataRow("resolution").ToString
             Catch ex As Exception
+                frmSupportCaseEdit.txtResolution.Text = ""
+                frmMain.AdminCustom.AddLog(1, "LoadSupportCaseForEdit: " & ex.Message, 0, frmMain.intCurrentUserID)
             End Try
 
         Next
@@ -529,10 +546,7 @@ Module modCustomerServices
 
                             objDateTimePicker = objCtrl
                             If objDataRow("fieldid").ToString = objDateTimePicker.Tag Then
-                                ' The format is set before the value on every loaded date field.
-                                objDateTimePicker.CustomFormat = "dd/MM/yyyy"
-                                objDateTimePicker.Format = DateTimePickerFormat.Custom
-                                objDateTimePicker.Value = objDataRow("itemvalue").ToString
+                                LoadCustomFieldDate(objDateTimePicker, objDataRow("itemvalue").ToString)
                             End If
 
                     End Select
