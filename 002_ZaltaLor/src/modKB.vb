@@ -79,7 +79,8 @@ Module modKB
             Try
                 My.Forms.frmKnowledgebaseEdit.txtArticle.RichText = objRow("article").ToString
             Catch ex As Exception
-
+                My.Forms.frmKnowledgebaseEdit.txtArticle.Text = ""
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
 
         Next
