@@ -137,7 +137,7 @@ Class modOutlookIntegration
 
             While intCount < objMAPIFolderEnum.GetLength(0)
                 Dim objDefaultFolder As Outlook.MAPIFolder = Nothing
-                Dim rdoDefaultFolder As Redemption.rdoDefaultFolders = Redemption.rdoDefaultFolders.olFolderInbox
+                Dim rdoDefaultFolder As Redemption.rdoDefaultFolders = objMAPIFolderEnum.GetValue(intCount)
 
                 Select Case rdoDefaultFolder
                     Case rdoDefaultFolders.olFolderSentMail, rdoDefaultFolders.olFolderOutbox, rdoDefaultFolders.olFolderConflicts, rdoDefaultFolders.olFolderSyncIssues
@@ -154,33 +154,33 @@ Class modOutlookIntegration
                             If objDefaultFolder.DefaultItemType <> Outlook.OlItemType.olMailItem And objDefaultFolder.DefaultItemType <> Outlook.OlItemType.olContactItem Then
                             End If
 
-                            objTreeView.Nodes.Item(0).Nodes.Add(objDefaultFolder.Name)
-                            objTreeView.Nodes.Item(0).Nodes.Item(intCount).Tag = objDefaultFolder.EntryID
+                            Dim nodDefaultFolder As TreeNode = objTreeView.Nodes.Item(0).Nodes.Add(objDefaultFolder.Name)
+                            nodDefaultFolder.Tag = objDefaultFolder.EntryID
 
                             ' Icons are matched on English display names. Folders with other names
                             ' get the generic icon 1.
                             Select Case objDefaultFolder.Name
                                 Case "Inbox"
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).ImageIndex = 6
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).SelectedImageIndex = 6
+                                    nodDefaultFolder.ImageIndex = 6
+                                    nodDefaultFolder.SelectedImageIndex = 6
                                 Case "Outbox"
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).ImageIndex = 11
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).SelectedImageIndex = 11
+                                    nodDefaultFolder.ImageIndex = 11
+                                    nodDefaultFolder.SelectedImageIndex = 11
                                 Case "Drafts"
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).ImageIndex = 3
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).SelectedImageIndex = 3
+                                    nodDefaultFolder.ImageIndex = 3
+                                    nodDefaultFolder.SelectedImageIndex = 3
                                 Case "Deleted Items"
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).ImageIndex = 2
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).SelectedImageIndex = 2
+                                    nodDefaultFolder.ImageIndex = 2
+                                    nodDefaultFolder.SelectedImageIndex = 2
                                 Case "Junk E-mail"
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).ImageIndex = 7
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).SelectedImageIndex = 7
+                                    nodDefaultFolder.ImageIndex = 7
+                                    nodDefaultFolder.SelectedImageIndex = 7
                                 Case "Sent Items"
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).ImageIndex = 13
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).SelectedImageIndex = 13
+                                    nodDefaultFolder.ImageIndex = 13
+                                    nodDefaultFolder.SelectedImageIndex = 13
                                 Case Else
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).ImageIndex = 1
-                                    objTreeView.Nodes.Item(0).Nodes.Item(intCount).SelectedImageIndex = 1
+                                    nodDefaultFolder.ImageIndex = 1
+                                    nodDefaultFolder.SelectedImageIndex = 1
                             End Select
                         Catch ex As Exception
 
@@ -280,10 +280,6 @@ Class modOutlookIntegration
                     Call LoadOutlookHeadings("Contacts", frmOutlookIntegration.lvwItems)
                 Case "Tasks"
                     Call LoadOutlookHeadings("Tasks", frmOutlookIntegration.lvwItems)
-                Case "Journal"
-                    Call LoadOutlookHeadings("Journal", frmOutlookIntegration.lvwItems)
-                Case "Notes"
-                    Call LoadOutlookHeadings("Notes", frmOutlookIntegration.lvwItems)
                 Case Else
                     Call LoadOutlookHeadings("Mail", frmOutlookIntegration.lvwItems)
             End Select
