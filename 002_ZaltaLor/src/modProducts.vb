@@ -15,6 +15,7 @@ Module modProducts
 
         objDSCombo = frmMain.Products.ListProducts(" where deleted=0")
 
+        cboBox.DataSource = Nothing
         cboBox.Items.Clear()
         cboBox.Visible = False
 
