@@ -544,16 +544,17 @@ Module modSales
             frmSalesOppEdit.txtSaleValue.Text = objRow.Item("dealvalue").ToString
             frmSalesOppEdit.cboSaleCurrency.Text = objRow.Item("dealcurrency").ToString
             Try
-                ' A close date that CDate can't read is ignored, leaving the picker at its
-                ' previous value.
+                ' A close date that CDate can't read sets the picker to today instead.
                 frmSalesOppEdit.dtpCloseDate.Value = CDate(objRow.Item("closedate").ToString)
             Catch ex As Exception
-
+                frmSalesOppEdit.dtpCloseDate.Value = Today
             End Try
             
             frmSalesOppEdit.txtReason.Text = objRow.Item("streason").ToString
-            ' Here the flags are only ever set. An empty or non-positive value leaves the option
-            ' as it was.
+            ' Each option is cleared first, then checked when its value is above zero.
+            frmSalesOppEdit.optWon.Checked = False
+            frmSalesOppEdit.optLost.Checked = False
+            frmSalesOppEdit.optSusp.Checked = False
             If objRow.Item("stwon").ToString = "" Then
             ElseIf CDbl(objRow.Item("stwon").ToString) > 0 Then
                 frmSalesOppEdit.optWon.Checked = True
