@@ -186,7 +186,7 @@ Module modToDo
                 End If
 
                 'Minutes
-                frmToDoEdit.cboMin.Text = aryReminderTime(1)
+                frmToDoEdit.cboMin.Text = Microsoft.VisualBasic.Left(Trim(aryReminderTime(1)), 2)
 
                 'AM / PM
                 frmToDoEdit.cboAMPM.Text = Microsoft.VisualBasic.Right(dr("timedue").ToString, 2)
