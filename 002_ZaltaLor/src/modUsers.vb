@@ -111,26 +111,27 @@ Module modUsers
                 frmAdminUserOptions.Tag = intUserID
                 frmAdminUserOptions.cboDefaultPage.Text = objRow.Item("firstformtoshow").ToString                                                  'starting form name
                 frmAdminUserOptions.txtAttachPath.Text = objRow.Item("tempdirpath").ToString                                                       'temp folder path
-                If objRow.Item("flushtempdir").ToString = 1 Then frmAdminUserOptions.chkAttachFlush.Checked = True Else frmAdminUserOptions.chkAttachFlush.Checked = False 'temp folder flushing
-                If objRow.Item("send_mail").ToString = 1 Then frmAdminUserOptions.optSENDOutlook.Checked = True Else frmAdminUserOptions.optSENDJaldetiaServer.Checked = True 'email options
-                If objRow.Item("customer_active").ToString = 1 Then frmAdminUserOptions.chkACCActive.Checked = True Else frmAdminUserOptions.chkACCActive.Checked = False 'default account active
-                If objRow.Item("customer_partner").ToString = 1 Then frmAdminUserOptions.chkACCPartner.Checked = True Else frmAdminUserOptions.chkACCPartner.Checked = False 'default account partners
+                If objRow.Item("flushtempdir").ToString = "1" Then frmAdminUserOptions.chkAttachFlush.Checked = True Else frmAdminUserOptions.chkAttachFlush.Checked = False 'temp folder flushing
+                If objRow.Item("send_mail").ToString = "1" Then frmAdminUserOptions.optSENDOutlook.Checked = True Else frmAdminUserOptions.optSENDJaldetiaServer.Checked = True 'email options
+                If objRow.Item("customer_active").ToString = "1" Then frmAdminUserOptions.chkACCActive.Checked = True Else frmAdminUserOptions.chkACCActive.Checked = False 'default account active
+                If objRow.Item("customer_partner").ToString = "1" Then frmAdminUserOptions.chkACCPartner.Checked = True Else frmAdminUserOptions.chkACCPartner.Checked = False 'default account partners
                 frmAdminUserOptions.cboACCCountry.Text = objRow.Item("customer_country").ToString                                                  'default account country
                 frmAdminUserOptions.cboACCCategory.SelectedValue = objRow.Item("customer_cat").ToString                                                       'default account category
-                If objRow.Item("contacts_active").ToString = 1 Then frmAdminUserOptions.chkCONActive.Checked = True Else frmAdminUserOptions.chkCONActive.Checked = False 'default contact active
+                If objRow.Item("contacts_active").ToString = "1" Then frmAdminUserOptions.chkCONActive.Checked = True Else frmAdminUserOptions.chkCONActive.Checked = False 'default contact active
                 frmAdminUserOptions.cboCALView.Text = objRow.Item("calendar_view").ToString                                                        'default calendar view
-                If objRow.Item("activities_private").ToString = 1 Then frmAdminUserOptions.chkACTPrivate.Checked = True Else frmAdminUserOptions.chkACTPrivate.Checked = False 'default activity private
+                If objRow.Item("activities_private").ToString = "1" Then frmAdminUserOptions.chkACTPrivate.Checked = True Else frmAdminUserOptions.chkACTPrivate.Checked = False 'default activity private
                 frmAdminUserOptions.cboACTType.SelectedValue = objRow.Item("activities_type").ToString                                                            'default activity type
-                If objRow.Item("todo_public").ToString = 1 Then frmAdminUserOptions.chkTODOPublic.Checked = True Else frmAdminUserOptions.chkTODOPublic.Checked = False 'default todo public
-                If objRow.Item("todo_completed").ToString = 1 Then frmAdminUserOptions.chkTODOCompleted.Checked = True Else frmAdminUserOptions.chkTODOCompleted.Checked = False 'default todo completed
-                If objRow.Item("leads_active").ToString = 1 Then frmAdminUserOptions.chkLEADActive.Checked = True Else frmAdminUserOptions.chkLEADActive.Checked = False 'default lead active
+                If objRow.Item("todo_public").ToString = "1" Then frmAdminUserOptions.chkTODOPublic.Checked = True Else frmAdminUserOptions.chkTODOPublic.Checked = False 'default todo public
+                If objRow.Item("todo_completed").ToString = "1" Then frmAdminUserOptions.chkTODOCompleted.Checked = True Else frmAdminUserOptions.chkTODOCompleted.Checked = False 'default todo completed
+                If objRow.Item("leads_active").ToString = "1" Then frmAdminUserOptions.chkLEADActive.Checked = True Else frmAdminUserOptions.chkLEADActive.Checked = False 'default lead active
                 frmAdminUserOptions.cboLEADCountry.Text = objRow.Item("leads_country").ToString                                                    'default lead country
-                If objRow.Item("opps_active").ToString = 1 Then frmAdminUserOptions.chkOPPActive.Checked = True Else frmAdminUserOptions.chkOPPActive.Checked = False 'default opportunity active
+                If objRow.Item("opps_active").ToString = "1" Then frmAdminUserOptions.chkOPPActive.Checked = True Else frmAdminUserOptions.chkOPPActive.Checked = False 'default opportunity active
                 frmAdminUserOptions.cboOPPCountry.Text = objRow.Item("opps_country").ToString                                                      'default opportunity country
-                If objRow.Item("reports_public").ToString = 1 Then frmAdminUserOptions.chkREPPublic.Checked = True Else frmAdminUserOptions.chkREPPublic.Checked = False 'default report public
+                If objRow.Item("reports_public").ToString = "1" Then frmAdminUserOptions.chkREPPublic.Checked = True Else frmAdminUserOptions.chkREPPublic.Checked = False 'default report public
                 frmAdminUserOptions.cboDefaultSkin.Text = objRow.Item("skin_type").ToString                                                        'default skin
             Catch ex As Exception
-                'do nothing
+                'tell the user the options could not be fully loaded
+                MsgBox(ex.Message)
             End Try
         Next
 
