@@ -42,7 +42,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "ListAccounts: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
             rs = Nothing
 
             'Return the results
@@ -116,7 +116,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "AddAccount: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
             rs = Nothing
             strDateCreated = Nothing
 
@@ -937,6 +937,7 @@ Public Class Accounts
             End If
 
             Do While Not rsFields.EOF
+                If rsCheck IsNot Nothing AndAlso rsCheck.State <> ObjectStateEnum.adStateClosed Then rsCheck.Close()
                 If rsFields.Fields("fieldname").Value = "customers.customername" AndAlso strName > "" Then
                     rsCheck = ExecuteLikeQuery("select * from customers where customers.customername LIKE ? And customers.deleted=0", strName)
 
@@ -1003,7 +1004,7 @@ Public Class Accounts
                 rsFields.MoveNext()
             Loop
 
-            rsCheck.Close()
+            If rsCheck IsNot Nothing AndAlso rsCheck.State <> ObjectStateEnum.adStateClosed Then rsCheck.Close()
             rsCheck = Nothing
 
             rsFields.Close()
@@ -1048,6 +1049,7 @@ Public Class Accounts
                 intID = rs.Fields("id").Value
                 strName = rs.Fields("customername").Value
             End If
+            rs.Close()
 
             Dim strCustomerName As String
             Dim strPart As String()
@@ -1073,6 +1075,7 @@ Public Class Accounts
                         intID = rs.Fields("id").Value
                         strName = rs.Fields("customername").Value
                     End If
+                    rs.Close()
 
 
                 End If
@@ -1086,6 +1089,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "SearchForAccountID: " & ex.Message, 0, "")
 
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
             rs = Nothing
 
             'Return the results

@@ -144,6 +144,13 @@ Public Class Recordset
         objAdapter = Nothing
     End Sub
 
+    Public ReadOnly Property State As ObjectStateEnum
+        Get
+            If objTable Is Nothing Then Return ObjectStateEnum.adStateClosed
+            Return ObjectStateEnum.adStateOpen
+        End Get
+    End Property
+
     Public ReadOnly Property EOF As Boolean
         Get
             CheckOpen()
