@@ -32,7 +32,7 @@ Public Class Activities
             ListActivities = oDS
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListActivities: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             rs = Nothing
             Return oDS
         End Try
@@ -97,6 +97,7 @@ Public Class Activities
             AddActivity = CInt(ActivityID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddActivity: " & ex.Message, 0, "")
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             rs = Nothing
             strDateCreated = Nothing
             Return 0
@@ -161,7 +162,7 @@ Public Class Activities
             LinkActivity = LinkID
         Catch ex As Exception
             AdminCustom.AddLog(0, "LinkActivity: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             rs = Nothing
             strDateCreated = Nothing
             LinkActivity = 0
@@ -583,6 +584,7 @@ Public Class Activities
                         If rs.BOF = False And rs.EOF = False Then
                             strReturnMessage &= "Reference Field; "
                         End If
+                        rs.Close()
                     End If
                 End If
                 If bs.Fields("fieldname").Value = "activities.description" Then
@@ -591,12 +593,13 @@ Public Class Activities
                         If rs.BOF = False And rs.EOF = False Then
                             strReturnMessage &= "Description Field; "
                         End If
+                        rs.Close()
                     End If
                 End If
                 bs.MoveNext()
             Loop
 
-            rs.Close()
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             rs = Nothing
             bs.Close()
             bs = Nothing
@@ -937,11 +940,13 @@ Public Class Activities
                             strNewActivityDueDate = ""
                     End Select
                 Catch exError As Exception
-                    strErrorMessage = "Due Date Conversion Error. "
+                    strErrorMessage &= "Due Date Conversion Error. "
+                    strNewActivityDueDate = ""
                 End Try
 
                 If strNewActivityDueDate = "" Or strNewActivityDueDate = " " Then
                     strErrorMessage &= "Activity Due Date Invalid. "
+                    Continue For
                 Else
 
                 End If
