@@ -31,6 +31,7 @@ Public Class AdminCustom
             da.Fill(ds, rs, "mslog")
             Return ds
         Catch ex As Exception
+            AddLog(0, "ListServerLog: " & ex.Message, 0, "")
             Return ds
         End Try
     End Function
@@ -71,7 +72,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "ListCountries: " & ex.Message, 0, "")
-            rs.Close()
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -154,8 +155,11 @@ Public Class AdminCustom
                 'single delete
                 ServerConnection.cn.Execute("update countries set isactive=0 where id=" & intCountryID)
             End If
+
+            Return 1
         Catch ex As Exception
             AddLog(0, "InactivateCountry: " & ex.Message, 0, "")
+            Return 0
         End Try
     End Function
     Public Function ActivateCountry(ByVal intCountryID As Integer, ByVal strCountryListID As String) As Integer Implements WelraNex.AdminCustom.ActivateCountry
@@ -180,8 +184,11 @@ Public Class AdminCustom
                 'single delete
                 ServerConnection.cn.Execute("update countries set isactive=1 where id=" & intCountryID)
             End If
+
+            Return 1
         Catch ex As Exception
             AddLog(0, "ActivateCountry: " & ex.Message, 0, "")
+            Return 0
         End Try
     End Function
     Public Function GetCountryForEdit(ByVal intCountryID As Integer) As System.Data.DataSet Implements WelraNex.AdminCustom.GetCountryForEdit
@@ -307,8 +314,11 @@ Public Class AdminCustom
                 'single delete
                 ServerConnection.cn.Execute("update currency_types set isactive=0 where id=" & intCurrencyID)
             End If
+
+            Return 1
         Catch ex As Exception
             AddLog(0, "InactivateCurrency: " & ex.Message, 0, "")
+            Return 0
         End Try
     End Function
     Public Function ActivateCurrency(ByVal intCurrencyID As Integer, ByVal strCurrencyListID As String) As Integer Implements WelraNex.AdminCustom.ActivateCurrency
@@ -333,8 +343,11 @@ Public Class AdminCustom
                 'single delete
                 ServerConnection.cn.Execute("update currency_types set isactive=1 where id=" & intCurrencyID)
             End If
+
+            Return 1
         Catch ex As Exception
             AddLog(0, "ActivateCurrency: " & ex.Message, 0, "")
+            Return 0
         End Try
     End Function
     Public Function GetCurrencyForEdit(ByVal intCurrencyID As Integer) As System.Data.DataSet Implements WelraNex.AdminCustom.GetCurrencyForEdit
@@ -440,6 +453,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddAttachment: " & strTableName & ": " & ex.Message, 0, "")
+            If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             rs = Nothing
             Return 0
         End Try
