@@ -116,12 +116,14 @@ Public Class Common
     End Sub
     Public Function to_sql(ByVal Value As Object, ByVal DataType As Object) As String
 
-        If Value = Nothing Then
+        If Value Is Nothing Then
             to_sql = "NULL"
         ElseIf DataType = "date" And InStr(LCase(Me.cn.Provider), "jet") > 0 Then
             to_sql = "#" & Replace(Value, "'", "''") & "#"
         ElseIf DataType <> "number" Then
             to_sql = "'" & Replace(Value, "'", "''") & "'"
+        ElseIf Not IsNumeric(Value) Then
+            Throw New ArgumentException("Value is not numeric.", "Value")
         Else
             to_sql = Value
         End If
