@@ -25,7 +25,7 @@ Public Class Contacts
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListContacts: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -88,7 +88,7 @@ Public Class Contacts
             Return intLast
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddActivity: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
             rs = Nothing
             strDateCreated = Nothing
             Return 0
@@ -550,9 +550,10 @@ Public Class Contacts
                 End If
 
                 'now next record
+                If rsTemp.State <> ObjectStateEnum.adStateClosed Then rsTemp.Close()
                 rs.MoveNext()
             Loop
-            rsTemp.Close()
+            If rsTemp.State <> ObjectStateEnum.adStateClosed Then rsTemp.Close()
             rsTemp = Nothing
             rs.Close()
             rs = Nothing
@@ -586,6 +587,8 @@ Public Class Contacts
                 strContactName = rs.Fields("firstname").Value & " " & rs.Fields("lastname").Value
             End If
 
+            rs.Close()
+            rs = Nothing
             Return intContactID & ":" & strContactName
         Catch ex As Exception
             AdminCustom.AddLog(0, "SearchForContactID: " & ex.Message, 0, "")
