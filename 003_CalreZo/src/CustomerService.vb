@@ -25,13 +25,13 @@ Public Class CustomerService
                 If sqlQuery > "" Then
                     If sqlQuery.Contains("OR") Then
                         If strFilter > "" Then
-                            strFilter = "where supportcases.deleted=0 and" + strFilter + " and" + sqlQuery + "and supportcases.deleted=0"
+                            strFilter = "where supportcases.deleted=0 and (" + strFilter + ") and (" + sqlQuery + ") and supportcases.deleted=0"
                         Else
                             strFilter = "where supportcases.deleted=0 and" + sqlQuery + "and supportcases.deleted=0"
                         End If
                     Else
                         If strFilter > "" Then
-                            strFilter = "where" + strFilter + " and " + sqlQuery + "and supportcases.deleted=0"
+                            strFilter = "where " + strFilter + " and " + sqlQuery + " and supportcases.deleted=0"
                         Else
                             strFilter = "where" + sqlQuery + "and supportcases.deleted=0"
                         End If
@@ -52,7 +52,7 @@ Public Class CustomerService
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListSupportCases: " & ex.Message, 0, "")
-            rsListObject.Close()
+            If rsListObject.State <> ADODB.ObjectStateEnum.adStateClosed Then rsListObject.Close()
             rsListObject = Nothing
             Return ds
         End Try
@@ -301,6 +301,11 @@ Public Class CustomerService
         Try
             '   Firt check whether this is using custom query
             rsFolders = ServerConnection.cn.Execute("select * from supportcase_folders where id=" & intSupportFolderID)
+            If rsFolders.BOF Or rsFolders.EOF Then
+                rsFolders.Close()
+                rsFolders = Nothing
+                Return Retvalue
+            End If
             If Not IsDBNull(rsFolders.Fields("usecustomquery").Value) Then
                 If rsFolders.Fields("usecustomquery").Value = 1 Then
                     Retvalue = " " & rsFolders.Fields("query").Value & " "
@@ -315,6 +320,8 @@ Public Class CustomerService
             rsFolders = ServerConnection.cn.Execute("Select * From supportcase_folders_rest Where folderid=" & intSupportFolderID)
             If rsFolders.BOF Or rsFolders.EOF Then
                 Retvalue = ""
+                rsFolders.Close()
+                rsFolders = Nothing
                 Return Retvalue
             End If
             Do While rsFolders.EOF = False Or rsFolders.BOF
@@ -551,9 +558,10 @@ Public Class CustomerService
                         End If
                     End If
                 End If
+                If rsCheckDuplicate.State <> ADODB.ObjectStateEnum.adStateClosed Then rsCheckDuplicate.Close()
                 rsCheckFields.MoveNext()
             Loop
-            rsCheckDuplicate.Close()
+            If rsCheckDuplicate.State <> ADODB.ObjectStateEnum.adStateClosed Then rsCheckDuplicate.Close()
             rsCheckDuplicate = Nothing
             rsCheckFields.Close()
             rsCheckFields = Nothing
