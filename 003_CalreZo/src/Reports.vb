@@ -24,7 +24,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
             ReportDataSet = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ReportDataSet: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
             rs = Nothing
             ReportDataSet = ds
         Finally
@@ -96,7 +96,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
             AddReport = strNewReportID
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddReport: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso rs.State <> ObjectStateEnum.adStateClosed Then rs.Close()
             rs = Nothing
             strTime = Nothing
 
@@ -320,7 +320,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
             rs.Close()
             rs = Nothing
 
-            UpdateReportField = intReportID
+            UpdateReportField = intFieldID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateReportField: " & ex.Message, 0, "")
             rs.Close()
@@ -519,7 +519,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
 
                 rs.MoveNext()
             Loop
-            rs1.Close()
+            If rs1 IsNot Nothing AndAlso rs1.State <> ObjectStateEnum.adStateClosed Then rs1.Close()
             rs1 = Nothing
             rs.Close()
             rs = Nothing
