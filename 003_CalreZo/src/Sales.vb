@@ -28,9 +28,9 @@ Public Class Sales
                         'this is a problem, the OR puts the query 
                         'out of scope, so put the other query in brackets
                         If strFilter > "" Then
-                            strFilter = "where leads.deleted=0 and " & strFilter & " and" & strCustomSearch & "and leads.deleted=0"
+                            strFilter = "where leads.deleted=0 and " & strFilter & " and (" & strCustomSearch & ") and leads.deleted=0"
                         Else
-                            strFilter = "where leads.deleted=0 and" & strCustomSearch & "and leads.deleted=0"
+                            strFilter = "where leads.deleted=0 and (" & strCustomSearch & ") and leads.deleted=0"
                         End If
                     Else
                         If strFilter > "" Then
@@ -39,8 +39,10 @@ Public Class Sales
                             strFilter = "where" & strCustomSearch & "and leads.deleted=0"
                         End If
                     End If
-                Else
+                ElseIf strFilter > "" Then
                     strFilter = "where leads.deleted=0 and " & strFilter
+                Else
+                    strFilter = "where leads.deleted=0"
                 End If
             Else
                 If strFilter > "" Then
@@ -116,7 +118,7 @@ Public Class Sales
             Return CInt(strLeadID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddLead: " & ex.Message, 0, "")
-            rsLeads.Close()
+            If rsLeads IsNot Nothing AndAlso rsLeads.State <> ADODB.ObjectStateEnum.adStateClosed Then rsLeads.Close()
             rsLeads = Nothing
             strDateCreated = Nothing
             Return 0
@@ -374,6 +376,8 @@ Public Class Sales
                 End If
             End If
 
+            rsLeadsSearch.Close()
+            rsLeadsSearch = Nothing
             Return strWhere
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetLeadsFolderQuery: " & ex.Message, 0, "")
@@ -813,10 +817,11 @@ Public Class Sales
                         End If
                     End If
                 End If
+                If rsData.State <> ADODB.ObjectStateEnum.adStateClosed Then rsData.Close()
                 rsChecks.MoveNext()
             End While
 
-            rsData.Close()
+            If rsData.State <> ADODB.ObjectStateEnum.adStateClosed Then rsData.Close()
             rsData = Nothing
             rsChecks.Close()
             rsChecks = Nothing
@@ -854,6 +859,7 @@ Public Class Sales
                 intContactID = rsLeads.Fields("id").Value
                 strContactName = rsLeads.Fields("name").Value
             End If
+            rsLeads.Close()
 
             strAccountNameCheck = ""
 
@@ -878,7 +884,9 @@ Public Class Sales
                     Else
                         intAccountNameCheck = rsLeads.Fields("id").Value
                         strContactName = rsLeads.Fields("name").Value
+                        intContactID = intAccountNameCheck
                     End If
+                    rsLeads.Close()
                 End If
             End If
 
@@ -910,9 +918,9 @@ Public Class Sales
                         'this is a problem, the OR puts the query 
                         'out of scope, so put the other query in brackets
                         If strFilter > "" Then
-                            strFilter = "where oppertunities.deleted=0 and " & strFilter & " and" & strCustomSearch & "and oppertunities.deleted=0"
+                            strFilter = "where oppertunities.deleted=0 and " & strFilter & " and (" & strCustomSearch & ") and oppertunities.deleted=0"
                         Else
-                            strFilter = "where oppertunities.deleted=0 and" & strCustomSearch & "and oppertunities.deleted=0"
+                            strFilter = "where oppertunities.deleted=0 and (" & strCustomSearch & ") and oppertunities.deleted=0"
                         End If
                     Else
                         If strFilter > "" Then
@@ -921,8 +929,10 @@ Public Class Sales
                             strFilter = "where" & strCustomSearch & "and oppertunities.deleted=0"
                         End If
                     End If
-                Else
+                ElseIf strFilter > "" Then
                     strFilter = "where oppertunities.deleted=0 and " & strFilter
+                Else
+                    strFilter = "where oppertunities.deleted=0"
                 End If
             Else
                 If strFilter > "" Then
@@ -1473,6 +1483,8 @@ Public Class Sales
                 End If
             End If
 
+            rsOppsSearch.Close()
+            rsOppsSearch = Nothing
             Return strWhere
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetOppsFolderQuery: " & ex.Message, 0, "")
@@ -2144,10 +2156,11 @@ Public Class Sales
                         End If
                     End If
                 End If
+                If rsData.State <> ADODB.ObjectStateEnum.adStateClosed Then rsData.Close()
                 rsChecks.MoveNext()
             End While
 
-            rsData.Close()
+            If rsData.State <> ADODB.ObjectStateEnum.adStateClosed Then rsData.Close()
             rsData = Nothing
             rsChecks.Close()
             rsChecks = Nothing
@@ -2184,6 +2197,7 @@ Public Class Sales
                 intContactID = rsOpps.Fields("id").Value
                 strContactName = rsOpps.Fields("name").Value
             End If
+            rsOpps.Close()
 
             strAccountNameCheck = ""
 
@@ -2211,7 +2225,9 @@ Public Class Sales
                     Else
                         intAccountNameCheck = rsOpps.Fields("id").Value
                         strContactName = rsOpps.Fields("name").Value
+                        intContactID = intAccountNameCheck
                     End If
+                    rsOpps.Close()
                 End If
             End If
 
