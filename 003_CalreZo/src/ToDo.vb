@@ -32,7 +32,7 @@ Public Class ToDo
         Catch objException1 As Exception
             'Log Activity
             Call AdminCustom.AddLog(0, "ListToDoImportance: " & objException1.Message, 0, "")
-            rdToDoImportance.Close()
+            If (rdToDoImportance.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rdToDoImportance.Close()
             rdToDoImportance = Nothing
             Return dsToDoImportance
         End Try
@@ -63,7 +63,7 @@ Public Class ToDo
         Catch objException1 As Exception
             'Log Activity
             Call AdminCustom.AddLog(0, "ListToDo: " & objException1.Message, 0, "")
-            rdToDo.Close()
+            If (rdToDo.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rdToDo.Close()
             rdToDo = Nothing
             Return dsToDo
         End Try
@@ -103,6 +103,7 @@ Public Class ToDo
             rd = ServerConnection.cn.Execute(strSQL)
 
             strNewToDoID = rd.Fields(0).Value
+            rd.Close()
             rd = Nothing
             strDateCreated = Nothing
 
@@ -112,7 +113,7 @@ Public Class ToDo
         Catch objException1 As Exception
             'Log Activity
             Call AdminCustom.AddLog(0, "AddToDo: " & objException1.Message, 0, "")
-            rd.Close()
+            If rd IsNot Nothing AndAlso (rd.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rd.Close()
             rd = Nothing
             strDateCreated = Nothing
             Return 0
@@ -154,7 +155,7 @@ Public Class ToDo
         Catch objException1 As Exception
             'Log Activity
             Call AdminCustom.AddLog(0, "UpdateToDo: " & objException1.Message, 0, "")
-            rd.Close()
+            If (rd.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rd.Close()
             rd = Nothing
             Return 0
         End Try
@@ -281,6 +282,7 @@ Public Class ToDo
 
                 If rd.Fields("fieldname").Value = "todo_list.description" Then
                     If Not strDescription <= "" Then
+                        If (rd1.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rd1.Close()
                         rd1 = ServerConnection.cn.Execute("select * from todo_list where todo_list.description LIKE '" & Replace(strDescription, "'", "''") & "' And todo_list.deleted=0")
                         If Not rd1.BOF And Not rd1.EOF Then
                             strDuplicateField &= "Description Field; "
