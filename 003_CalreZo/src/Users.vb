@@ -80,7 +80,7 @@ Public Class Users : Inherits MarshalByRefObject
             ListUsers = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListUsers: " & ex.Message, 0, "")
-            RecSet.Close()
+            If (RecSet.State And ObjectStateEnum.adStateOpen) <> 0 Then RecSet.Close()
             RecSet = Nothing
             ListUsers = ds
         End Try
@@ -217,6 +217,7 @@ Public Class Users : Inherits MarshalByRefObject
             Else 'Delete One
                 ServerConnection.cn.Execute("update users set deleted=1, deletedby=" & intDeletedBy & " where id=" & intUserID)
             End If
+            DeleteUser = 1
         Catch ex As Exception
             AdminCustom.AddLog(0, "DeleteUser: " & ex.Message, 0, "")
         End Try
