@@ -57,7 +57,7 @@ Public Class EMail
 
         Catch myError As Exception
             AdminCustom.AddLog(0, "AddSMTPEMail: " & myError.Message, 0, "")
-            Recordset.Close()
+            If Recordset IsNot Nothing AndAlso (Recordset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then Recordset.Close()
             Recordset = Nothing
             Return 0
         End Try
@@ -155,6 +155,7 @@ Public Class EMail
             Return ""
 
         Catch myError As Exception
+            If Recordset IsNot Nothing AndAlso (Recordset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then Recordset.Close()
             Recordset = Nothing
             AdminCustom.AddLog(2, "SMTPCheck: " & myError.Message, 0, "DorvoTor Server")
             Return "SMTPCheck Error: " & myError.Message
@@ -260,6 +261,8 @@ Public Class EMail
             SMTPMessageUpdate(intID, 1, strDateSent, strSenderAddress, strSenderName, strSubject, strBodyText, strBodyHTML, "")
 
             'Clean Up
+            NewMail.Dispose()
+            SmtpMail.Dispose()
             NewMail = Nothing
             SmtpMail = Nothing
 
@@ -267,6 +270,8 @@ Public Class EMail
 
         Catch myError As Exception
             'Error Sending
+            NewMail.Dispose()
+            SmtpMail.Dispose()
             NewMail = Nothing
             SmtpMail = Nothing
             Return "SMTPSend Error: " & myError.Message
@@ -307,7 +312,7 @@ Public Class EMail
 
         Catch myError As Exception
             AdminCustom.AddLog(0, "SMTPMessageUpdate: " & myError.Message, 0, "")
-            Recordset.Close()
+            If Recordset IsNot Nothing AndAlso (Recordset.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then Recordset.Close()
             Recordset = Nothing
             Return 0
         End Try
