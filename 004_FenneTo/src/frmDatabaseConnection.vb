@@ -117,13 +117,13 @@ Public Class frmDatabaseConnection
                 txtMSAccessPath.Text = strSplitMSAccess(1)
             Case "Provider=SQLOLEDB.1"
                 ShowDBConfig(0, 1, 0)
-                strSplitMSSQL = Split(strSplitConnection(1), "=", , CompareMethod.Binary)
+                strSplitMSSQL = Split(strSplitConnection(1), "=", 2, CompareMethod.Binary)
                 txtMSSQLUser.Text = strSplitMSSQL(1)
-                strSplitMSSQL = Split(strSplitConnection(2), "=", , CompareMethod.Binary)
+                strSplitMSSQL = Split(strSplitConnection(2), "=", 2, CompareMethod.Binary)
                 txtMSSQLPass.Text = strSplitMSSQL(1)
-                strSplitMSSQL = Split(strSplitConnection(3), "=", , CompareMethod.Binary)
+                strSplitMSSQL = Split(strSplitConnection(3), "=", 2, CompareMethod.Binary)
                 txtMSSQLDBName.Text = strSplitMSSQL(1)
-                strSplitMSSQL = Split(strSplitConnection(4), "=", , CompareMethod.Binary)
+                strSplitMSSQL = Split(strSplitConnection(4), "=", 2, CompareMethod.Binary)
                 txtMSSQLServerIP.Text = strSplitMSSQL(1)
             Case "DRIVER={MySQL ODBC 3.51 Driver}"
                 ShowDBConfig(0, 0, 1)
@@ -138,7 +138,7 @@ Public Class frmDatabaseConnection
                 txtmySQLDBName.Text = strSplitmySQL(1)
                 strSplitmySQL = Split(strSplitConnection(5), "=", , CompareMethod.Binary)
                 txtmySQLUser.Text = strSplitmySQL(1)
-                strSplitmySQL = Split(strSplitConnection(6), "=", , CompareMethod.Binary)
+                strSplitmySQL = Split(strSplitConnection(6), "=", 2, CompareMethod.Binary)
                 txtmySQLPass.Text = strSplitmySQL(1)
         End Select
         strConnectionString = ""
