@@ -135,7 +135,7 @@ Public Class frmServerConfig
             tmpRS = Nothing
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
         
     End Sub
@@ -191,7 +191,9 @@ Public Class frmServerConfig
             tmpRS = Nothing
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+        Finally
+            If tmpRS IsNot Nothing AndAlso tmpRS.State <> ADODB.ObjectStateEnum.adStateClosed Then tmpRS.Close()
         End Try
 
     End Sub
@@ -225,7 +227,7 @@ Public Class frmServerConfig
             tmpRS = Nothing
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         End Try
 
     End Sub
