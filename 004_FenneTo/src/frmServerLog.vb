@@ -70,20 +70,20 @@ Public Class frmServerLog
     End Sub
 
     Private Sub cmdSaveas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveas.Click
-        SaveAsThread.RunWorkerAsync()
-    End Sub
-
-
-    Private Sub SaveAsThread_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles SaveAsThread.DoWork
-        Dim strSaveAs As String
         With SaveAsDialog
             .Title = "Save Server Log As..."
             .Filter = "TEXT (*.txt)|*.txt"
             .DefaultExt = "txt"
             .ShowDialog(Me)
         End With
+        SaveAsThread.RunWorkerAsync(SaveAsDialog.FileName)
+    End Sub
 
-        strSaveAs = SaveAsDialog.FileName
+
+    Private Sub SaveAsThread_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles SaveAsThread.DoWork
+        Dim strSaveAs As String
+
+        strSaveAs = CStr(e.Argument)
         If strSaveAs = "" Then
             SaveAsThread.Dispose()
             Exit Sub
@@ -107,9 +107,17 @@ Public Class frmServerLog
             SaveAsThread.Dispose()
         Catch ex As Exception
             SO.Close()
+            e.Result = ex
             SaveAsThread.Dispose()
         End Try
 
+    End Sub
+
+    Private Sub SaveAsThread_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles SaveAsThread.RunWorkerCompleted
+        ' The worker hands back the error it caught, so the message is shown on the form's thread.
+        If TypeOf e.Result Is Exception Then
+            MsgBox("Unable to save the server log. Please verify the database connection and try again.", MsgBoxStyle.Exclamation, "Save Server Log.")
+        End If
     End Sub
 
     Private Sub lblSupport_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblSupport.LinkClicked
