@@ -163,8 +163,8 @@ Module modCommon
 
     Public Function CheckDBVersion(ByVal strAppVersion As String) As String
         CheckConnection()
+        Dim rs As ADODB.Recordset = Nothing
         Try
-            Dim rs As ADODB.Recordset
             rs = New ADODB.Recordset
             rs = serverCN.Execute("select * from dboptions where optiondescription='DBVersion'")
             If rs.BOF Or rs.EOF Then 'no record found
@@ -178,6 +178,8 @@ Module modCommon
             End If
         Catch ex As Exception
             Return "Invalid database Version please run a database Upgrade."
+        Finally
+            If rs IsNot Nothing AndAlso rs.State <> 0 Then rs.Close()
         End Try
 
     End Function
@@ -190,7 +192,8 @@ Module modCommon
                 "")
 
             If strServerConnectPath = "" Then
-                UpdateServerConnectRegistryKey(My.Application.Info.DirectoryPath & "\server_connect.dat")
+                strServerConnectPath = My.Application.Info.DirectoryPath & "\server_connect.dat"
+                UpdateServerConnectRegistryKey(strServerConnectPath)
             End If
 
             ReadServerConnectRegistryKey = strServerConnectPath
