@@ -35,7 +35,7 @@ Module modDBDefaultData
         rs = serverCN.Execute(strSQL)
         ' An empty result sets both BOF and EOF, so either being true means no row matched. Every
         ' insert-if-missing block below uses the same test.
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             ' This row names usergroupid 1 before the Administrator group is inserted below. Later
             ' steps write userid 1 and groupid 1 without reading back any generated id, so all of
             ' it only lines up when admin and Administrator are the first rows in users and
@@ -52,7 +52,7 @@ Module modDBDefaultData
         ' Matched on groupname only.
         strSQL = "Select * From usergroups Where groupname='Administrator'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into usergroups (groupname,description,isactive) VALUES ('Administrator', 'Administrators User Group', 1)"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -61,10 +61,15 @@ Module modDBDefaultData
         End If
 
         ' Insert the user options for the admin user (userid = 1)
-        strSQL = "Insert into users_options (userid,tempdirpath,flushtempdir,outlookrefresh,supportrefresh,listviewmdi,listviewmax,editviewmax,editviewmdi,customer_active,contacts_active,leads_active,opps_active) VALUES (1,'',0,0,0,1,1,0,0,1,1,1,1)"
-        ' Unlike the user and group inserts above, this insert has no existence check, so it runs
-        ' on every call for userid 1.
-        serverCN.Execute(strSQL)
+        strSQL = "Select * From users_options Where userid=1"
+        rs = serverCN.Execute(strSQL)
+        If IsEmptyThenClose(rs) Then
+            strSQL = "Insert into users_options (userid,tempdirpath,flushtempdir,outlookrefresh,supportrefresh,listviewmdi,listviewmax,editviewmax,editviewmdi,customer_active,contacts_active,leads_active,opps_active) VALUES (1,'',0,0,0,1,1,0,0,1,1,1,1)"
+            ' Like the user and group inserts above, this insert runs only when userid 1 has no
+            ' options row.
+            serverCN.Execute(strSQL)
+        End If
+        rs = Nothing
 
         ' Insert the security categories
 
@@ -656,7 +661,7 @@ Module modDBDefaultData
         ' survive a rerun.
         strSQL = "Select * From dboptions Where optiondescription='SMTP Enabled'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('SMTP Enabled')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -669,7 +674,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='SMTP Host'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('SMTP Host')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -681,7 +686,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='SMTP Username'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('SMTP Username')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -693,7 +698,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='SMTP Password'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('SMTP Password')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -705,7 +710,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='SMTP Pause'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('SMTP Pause')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -716,7 +721,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='POP3 Host'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('POP3 Host')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -727,7 +732,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='POP3 Username'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('POP3 Username')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -738,7 +743,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='POP3 Password'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('POP3 Password')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -749,7 +754,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='POP3 Account Name'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('POP3 Account Name')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -760,7 +765,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='SMTP Account Name'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('SMTP Account Name')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -771,7 +776,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='POP3 Enabled'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('POP3 Enabled')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -782,7 +787,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP Enabled'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP Enabled')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -793,7 +798,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP URL'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP URL')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -804,7 +809,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP Web Port'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP Web Port')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -815,7 +820,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP IP'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP IP')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -826,7 +831,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP Port'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP Port')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -837,7 +842,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP Username'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP Username')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -848,7 +853,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP Password'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP Password')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -859,7 +864,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP Database'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP Database')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -870,7 +875,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP iDefects'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP iDefects')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -881,7 +886,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='TTP iCustomers'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('TTP iCustomers')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -892,7 +897,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='Send MS Outlook'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('Send MS Outlook')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -903,7 +908,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='Server DateFormat'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription) VALUES ('Server DateFormat')"
             serverCN.Execute(strSQL)
             ' The date format is written only when the key is first created. A value already
@@ -918,7 +923,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From dboptions Where optiondescription='DBVersion'"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into dboptions (optiondescription, optionvalue) VALUES ('DBVersion', '" & My.Application.Info.Version.ToString & "')"
             serverCN.Execute(strSQL)
             rs = Nothing
@@ -935,7 +940,7 @@ Module modDBDefaultData
         strSQL = "Select * From todo_importance"
         rs = serverCN.Execute(strSQL)
 
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert into todo_importance (importancename,ordervalue) VALUES ('High',0)"
             serverCN.Execute(strSQL)
 
@@ -954,7 +959,7 @@ Module modDBDefaultData
         strSQL = "Select * From activities_types"
         rs = serverCN.Execute(strSQL)
 
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
 
             strSQL = "Insert into activities_types (typename,ordervalue) VALUES ('Task',0)"
             serverCN.Execute(strSQL)
@@ -974,7 +979,7 @@ Module modDBDefaultData
         strSQL = "Select * From oppertunities_status"
         rs = serverCN.Execute(strSQL)
 
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
 
             strSQL = "Insert into oppertunities_status (statusname,ordervalue) VALUES ('New',0)"
             serverCN.Execute(strSQL)
@@ -995,7 +1000,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From supportcase_status"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
 
             'Open = 0
             'Waiting For Feedback = 1
@@ -1017,7 +1022,7 @@ Module modDBDefaultData
         ' Each folder table gets its single default folder only when it holds no folders at all.
         strSQL = "Select * From supportcase_folders"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             'Insert default folder All Cases
             strSQL = "Insert into supportcase_folders (parentid,foldername,userid,ordervalue,usecustomquery) VALUES (0,'All Cases',0,0,0)"
             serverCN.Execute(strSQL)
@@ -1030,7 +1035,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From leads_folders"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             'Insert default folder All Leads
             strSQL = "Insert into leads_folders (parentid,foldername,userid,ordervalue,usecustomquery) VALUES (0,'All Leads',0,0,0)"
             serverCN.Execute(strSQL)
@@ -1044,7 +1049,7 @@ Module modDBDefaultData
         ' Spelled oppertunities_folders, like the status table.
         strSQL = "Select * From oppertunities_folders"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             'Insert default folder All Opps
             strSQL = "Insert into oppertunities_folders (parentid,foldername,userid,ordervalue,usecustomquery) VALUES (0,'All Opps',0,0,0)"
             serverCN.Execute(strSQL)
@@ -1057,7 +1062,7 @@ Module modDBDefaultData
         rs = New ADODB.Recordset()
         strSQL = "Select * From customers_cat"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             'Insert default categories Customer and Partner
             strSQL = "Insert into customers_cat (catname,ordervalue) VALUES ('Customer',0)"
             serverCN.Execute(strSQL)
@@ -1077,7 +1082,7 @@ Module modDBDefaultData
         ' the same doubling, or the statement will not parse.
         strSQL = "Select * from countries"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert Into countries (country_name,isactive) Values ('Afghanistan',1)"
             serverCN.Execute(strSQL)
             strSQL = "Insert Into countries (country_name,isactive) Values ('Albania',1)"
@@ -1555,7 +1560,7 @@ Module modDBDefaultData
         'Insert the default amounts currency
         strSQL = "Select * from currency_types"
         rs = serverCN.Execute(strSQL)
-        If (rs.BOF Or rs.EOF) Then
+        If IsEmptyThenClose(rs) Then
             strSQL = "Insert Into currency_types (currency_name,isactive) Values ('USD',1)"
             serverCN.Execute(strSQL)
             strSQL = "Insert Into currency_types (currency_name,isactive) Values ('AUD',1)"
@@ -1571,12 +1576,18 @@ Module modDBDefaultData
             strSQL = "Insert Into currency_types (currency_name,isactive) Values ('RAND',1)"
             serverCN.Execute(strSQL)
 
-            ' This is the only report after the first one, and it sits inside the currency branch.
-            ' When currency_types already holds rows, the window stays at the 50 reported at the
-            ' start.
-            frmDatabaseProgress.UpdateProgress(100, "Default Data Created")
         End If
 
+        ' This is the only report after the first one, and it follows the currency branch so it
+        ' runs on every call.
+        frmDatabaseProgress.UpdateProgress(100, "Default Data Created")
+
+    End Function
+
+    Private Function IsEmptyThenClose(ByVal rs As ADODB.Recordset) As Boolean
+        Dim blnEmpty As Boolean = (rs.BOF Or rs.EOF)
+        rs.Close()
+        Return blnEmpty
     End Function
 
 
