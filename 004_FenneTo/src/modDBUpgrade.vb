@@ -386,6 +386,7 @@ DBContinue89:
                         rsmerge.MoveNext()
                     End While
 
+                    rsmerge.Close()
                     rsmerge = Nothing
                 End If
             Catch ex As Exception
@@ -859,6 +860,7 @@ MYSQLDBContinue89:
                         rsmerge.MoveNext()
                     End While
 
+                    rsmerge.Close()
                     rsmerge = Nothing
                 End If
             Catch ex As Exception
@@ -1292,6 +1294,7 @@ AccessDBContinue89:
                         rsmerge.MoveNext()
                     End While
 
+                    rsmerge.Close()
                     rsmerge = Nothing
                 End If
             Catch ex As Exception
