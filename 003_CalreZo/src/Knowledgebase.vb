@@ -219,9 +219,10 @@ Public Class Knowledgebase
                         End If
                     End If
                 End If
+                If rs1.State <> ObjectStateEnum.adStateClosed Then rs1.Close()
                 rs.MoveNext()
             End While
-            rs1.Close()
+            If rs1.State <> ObjectStateEnum.adStateClosed Then rs1.Close()
             rs1 = Nothing
             rs.Close()
             rs = Nothing
