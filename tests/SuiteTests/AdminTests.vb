@@ -65,6 +65,40 @@ Public Class AdminTests
     End Sub
 
     <Fact>
+    Public Sub OptionsLeftUnsetByTheDefaultDataDoNotStopTheOthersLoading()
+        Exec("update users_options set send_mail=NULL, opps_active=1 where userid=1")
+        Dim intMessages As Integer = Messages.Count
+        ClickTool("User Options")
+        OnUI(Sub()
+                 Assert.True(Forms.frmAdminUserOptions.chkOPPActive.Checked)
+                 Forms.frmAdminUserOptions.Close()
+             End Sub)
+        Assert.Equal(intMessages, Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AdministratorSelectedWithAnotherUserIsNotDeleted()
+        Exec("insert into users (usernames, passwords, isactive, firstname, deleted) values ('temp', 'x', 1, 'Temp', 0)")
+        ClickTool("Users")
+        Try
+            OnUI(Sub()
+                     Dim lvw As ListView = Forms.frmUsers.lvwUsers
+                     Click(Forms.frmUsers.cmdRefresh)
+                     ' Sorted by ID downwards, the administrator is not the first selected row.
+                     For i As Integer = 1 To 2
+                         If lvw.Items(0).Text = "1" Then Raise(lvw, "OnColumnClick", New ColumnClickEventArgs(0))
+                     Next
+                     SelectRow(lvw, "admin", "temp")
+                     Click(Forms.frmUsers.cmdDelete)
+                 End Sub)
+            Assert.Equal("The Administrator Cannot be deleted.", LastMessage())
+            Assert.Equal(0L, Query("select deleted from users where id=1").Rows(0)(0))
+        Finally
+            Exec("update users set deleted=0 where id=1")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DeletedUserIsUndeleted()
         Exec("insert into users (usernames, passwords, isactive, firstname, deleted) values ('gone', 'x', 1, 'Gone', 0)")
         ClickTool("Users")

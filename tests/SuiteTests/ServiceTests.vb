@@ -162,6 +162,13 @@ Public Class ServiceTests
         Dim intOpp As Integer = svc.AddOpp(1, "Opp Co", "", "Australia", "555", "", "", "Bob", "bob@opp.example", "", "", 1, 0, 0, 0, "", "", 1, 1, 1, 1, 50, 1, "1000", "AUD", "2026-12-31", 0, id, 0, 0, "6000", "WA")
         Assert.True(intOpp > 0, LastLog())
         Assert.Equal("Opp Co", Rows(svc.GetOppForEdit(intOpp))(0)("name"))
+        ' A folder without a query of its own lists its rows when no filter is given.
+        Dim intLeadFolder As Integer = CInt(Query("select id from leads_folders where foldername='All Leads'").Rows(0)(0))
+        Assert.Contains(Rows(svc.ListLeads("", intLeadFolder)).Cast(Of DataRow)(), Function(r) CInt(r("id")) = id)
+        Dim intOppFolder As Integer = CInt(Query("select id from oppertunities_folders where foldername='All Opps'").Rows(0)(0))
+        Assert.Contains(Rows(svc.ListOpps("", intOppFolder)).Cast(Of DataRow)(), Function(r) CInt(r("id")) = intOpp)
+        ' An address that no lead has finds the lead named like its domain.
+        Assert.NotEqual("0", svc.SearchForLeadID("ann@lead.example").Split(":"c)(0))
         svc.DeleteLead(id, "")
         Assert.Equal(0, Rows(svc.ListLeads("leads.id=" & id, 0)).Count)
         svc.DeleteOpp(intOpp, "")
