@@ -45,7 +45,7 @@ Public Class AdminCustom
         'Make this totaly error tolerant
         Try
             strCurrentDate = System.DateTime.Now.Month & "/" & System.DateTime.Now.Day & "/" & System.DateTime.Now.Year
-            'Bug #MB-454  Should Replace single quote with two single quotes for insert statement
+            'Single quotes are doubled for the insert statement
             strSQL = "Insert Into mslog (logdate, errorlevel, message, errornumber, username, deleted) Values ('" & strCurrentDate & "', " & intLevel & ", '" & Replace(strMessage, "'", "''") & "'," & intErrorNumber & ", '" & Replace(strUsername, "'", "''") & "',0)"
             ServerConnection.cn.Execute(strSQL)
         Catch ex As Exception
