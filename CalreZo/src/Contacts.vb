@@ -39,7 +39,7 @@ Public Class Contacts
         ServerConnection.CheckConnection()
         Try
             strDateCreated = Date.Now.Day & "/" & Date.Now.Month & "/" & Date.Now.Year
-            rs.Open("Select * From contacts Where deleted=" & intDeleted, ServerConnection.cn, 2, 3)
+            rs.Open("Select * From contacts Where deleted=" & intDeleted, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rs.AddNew()
             rs.Fields("customerid").Value = intCustomerID
             rs.Fields("userid").Value = intUserID
@@ -99,7 +99,7 @@ Public Class Contacts
         Dim rs As New ADODB.Recordset
         ServerConnection.CheckConnection()
         Try
-            rs.Open("Select * From contacts Where id=" & intContactID, ServerConnection.cn, 2, 3)
+            rs.Open("Select * From contacts Where id=" & intContactID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.BOF Or rs.EOF Then
                 rs.Close()
                 rs = Nothing
@@ -293,7 +293,7 @@ Public Class Contacts
             If sSQL = "" Then
                 Return 0
             End If
-            rs.Open(sSQL, ServerConnection.cn, 2, 3)
+            rs.Open(sSQL, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.BOF Or rs.EOF Then
             
             Else
@@ -305,7 +305,7 @@ Public Class Contacts
 
             'not exists so continue
             strDateLinked = Date.Now.Day & "/" & Date.Now.Month & "/" & Date.Now.Year
-            rs.Open("Select * From contacts_linked where contactid=" & intContactID, ServerConnection.cn, 2, 3)
+            rs.Open("Select * From contacts_linked where contactid=" & intContactID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rs.AddNew()
             'customerid
             rs.Fields("customerid").Value = intAccountID
@@ -404,7 +404,7 @@ Public Class Contacts
             If sSQL = "" Then
                 Return 0
             End If
-            rs.Open(sSQL, ServerConnection.cn, 2, 3)
+            rs.Open(sSQL, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rs.BOF Or rs.EOF Then
             Else
                 'this means there are recrods that exist so exit
@@ -415,7 +415,7 @@ Public Class Contacts
 
             'not exists so continue
             strDateLinked = Date.Now.Day & "/" & Date.Now.Month & "/" & Date.Now.Year
-            rs.Open("Select * From supportcases_linked where contactid=" & intContactID, ServerConnection.cn, 2, 3)
+            rs.Open("Select * From supportcases_linked where contactid=" & intContactID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rs.AddNew()
             'caseid
             rs.Fields("caseid").Value = intCaseID

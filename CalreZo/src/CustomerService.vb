@@ -65,7 +65,7 @@ Public Class CustomerService
         ServerConnection.CheckConnection()
         Try
             strDateCreated = System.DateTime.Now.Day & "/" & System.DateTime.Now.Month & "/" & System.DateTime.Now.Year
-            rsObject.Open("Select * From supportcases Where deleted=" & intDeleted, ServerConnection.cn, 2, 3)
+            rsObject.Open("Select * From supportcases Where deleted=" & intDeleted, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsObject.AddNew()
             rsObject.Fields("parentid").Value = intParentID
             rsObject.Fields("statusid").Value = intStatusID
@@ -104,7 +104,7 @@ Public Class CustomerService
         Dim strDescriptionHistory As String
         ServerConnection.CheckConnection()
         Try
-            rsObject.Open("Select * From supportcases Where id=" & intSupportCaseID, ServerConnection.cn, 2, 3)
+            rsObject.Open("Select * From supportcases Where id=" & intSupportCaseID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsObject.BOF Or rsObject.EOF Then
                 rsObject.Close()
                 rsObject = Nothing
@@ -146,7 +146,7 @@ Public Class CustomerService
         ServerConnection.CheckConnection()
         Try
             strDate = Date.Now.Day & "/" & Date.Now.Month & "/" & Date.Now.Year
-            rsObject.Open("select * from supportcase_changed Where caseid=" & intSupportCaseID, ServerConnection.cn, 2, 3)
+            rsObject.Open("select * from supportcase_changed Where caseid=" & intSupportCaseID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsObject.AddNew()
             rsObject.Fields("caseid").Value = intSupportCaseID
             rsObject.Fields("description").Value = strDescription
@@ -411,7 +411,7 @@ Public Class CustomerService
             If strSelect = "" Then
                 Return 0
             End If
-            rsObject.Open(strSelect, ServerConnection.cn, 2, 3)
+            rsObject.Open(strSelect, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsObject.BOF Or rsObject.EOF Then
             Else
                 rsObject.Close()
@@ -419,7 +419,7 @@ Public Class CustomerService
             End If
             rsObject.Close()
             strDateCreated = System.DateTime.Now.Day & "/" & System.DateTime.Now.Month & "/" & System.DateTime.Now.Year
-            rsObject.Open("Select * From supportcases_linked where caseid=" & intCaseID, ServerConnection.cn, 2, 3)
+            rsObject.Open("Select * From supportcases_linked where caseid=" & intCaseID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsObject.AddNew()
             rsObject.Fields("caseid").Value = intCaseID
             rsObject.Fields("kbid").Value = intKBID

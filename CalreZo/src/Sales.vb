@@ -77,7 +77,7 @@ Public Class Sales
         Try
             strDateCreated = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
-            rsLeads.Open("Select * From leads Where deleted=" & intDeleted, ServerConnection.cn, 2, 3)
+            rsLeads.Open("Select * From leads Where deleted=" & intDeleted, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsLeads.AddNew()
             rsLeads.Fields.Item("assignedto").Value = intAssignedTo
             rsLeads.Fields.Item("name").Value = strName
@@ -130,7 +130,7 @@ Public Class Sales
 
         ServerConnection.CheckConnection()
         Try
-            rsLeads.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+            rsLeads.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLeads.BOF Or rsLeads.EOF Then
                 rsLeads.Close()
                 rsLeads = Nothing
@@ -398,7 +398,7 @@ Public Class Sales
             strDate = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
             'check if there is already an opp with the same name
-            rsLeads.Open("Select * From oppertunities Where name='" & Replace(strLeadName, "'", "''") & "' And isactive=1 And deleted=0", ServerConnection.cn, 2, 3)
+            rsLeads.Open("Select * From oppertunities Where name='" & Replace(strLeadName, "'", "''") & "' And isactive=1 And deleted=0", ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLeads.BOF Or rsLeads.EOF Then
             Else
                 'an opportunity with this name already exists
@@ -413,7 +413,7 @@ Public Class Sales
 
             'Get the record to promote the lead
             rsLeads.Close()
-            rsLeads.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+            rsLeads.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLeads.BOF Or rsLeads.EOF Then
                 rsLeads.Close()
                 rsLeads = Nothing
@@ -472,7 +472,7 @@ Public Class Sales
 
                 'Get all the linked activities
                 rsOpp = New ADODB.Recordset
-                rsOpp.Open("Select * From activities_linked Where leadid= " & intLeadID, ServerConnection.cn, 2, 3)
+                rsOpp.Open("Select * From activities_linked Where leadid= " & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 While Not rsOpp.EOF
                     PromoteLeadToOppLinkActivity(rsOpp.Fields("activityid").Value, intNewOppID)
                     rsOpp.MoveNext()
@@ -482,7 +482,7 @@ Public Class Sales
 
                 'Get all the linked Contacts
                 rsOpp = New ADODB.Recordset
-                rsOpp.Open("Select * From leads_linked Where leadid= " & intLeadID, ServerConnection.cn, 2, 3)
+                rsOpp.Open("Select * From leads_linked Where leadid= " & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 While Not rsOpp.EOF
                     PromoteLeadToOppLinkContact(rsOpp.Fields("contactid").Value, intNewOppID)
                     rsOpp.MoveNext()
@@ -520,7 +520,7 @@ Public Class Sales
                 Return 0
             End If
 
-            rsLeadsLink.Open(strWhere, ServerConnection.cn, 2, 3)
+            rsLeadsLink.Open(strWhere, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLeadsLink.BOF Or rsLeadsLink.EOF Then
                 'nothing exists, so link the call to the account/contact
             Else
@@ -534,7 +534,7 @@ Public Class Sales
             strDate = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
 
-            rsLeadsLink.Open("Select * From activities_linked where activityid=" & intActivityID, ServerConnection.cn, 2, 3)
+            rsLeadsLink.Open("Select * From activities_linked where activityid=" & intActivityID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsLeadsLink.AddNew()
             rsLeadsLink.Fields.Item("activityid").Value = intActivityID
             rsLeadsLink.Fields.Item("leadid").Value = 0
@@ -582,7 +582,7 @@ Public Class Sales
                 Return 0
             End If
 
-            rsLeadsLink.Open(strWhere, ServerConnection.cn, 2, 3)
+            rsLeadsLink.Open(strWhere, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLeadsLink.BOF Or rsLeadsLink.EOF Then
                 'nothing exists, so link the call to the account/contact
             Else
@@ -595,7 +595,7 @@ Public Class Sales
 
             strDate = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
-            rsLeadsLink.Open("Select * From oppertunities_linked where contactid=" & intContactID, ServerConnection.cn, 2, 3)
+            rsLeadsLink.Open("Select * From oppertunities_linked where contactid=" & intContactID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsLeadsLink.AddNew()
             rsLeadsLink.Fields.Item("leadid").Value = 0
             rsLeadsLink.Fields.Item("oppertunityid").Value = intOppID
@@ -669,7 +669,7 @@ Public Class Sales
                 Return 0
             End If
 
-            rsLeadsLink.Open(strWhere, ServerConnection.cn, 2, 3)
+            rsLeadsLink.Open(strWhere, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsLeadsLink.BOF Or rsLeadsLink.EOF Then
                 'nothing exists, so link the call to the account/contact
             Else
@@ -683,7 +683,7 @@ Public Class Sales
             strDate = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
 
-            rsLeadsLink.Open("Select * From leads_linked where leadid=" & intLeadID, ServerConnection.cn, 2, 3)
+            rsLeadsLink.Open("Select * From leads_linked where leadid=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsLeadsLink.AddNew()
             rsLeadsLink.Fields.Item("leadid").Value = intLeadID
             rsLeadsLink.Fields.Item("customerid").Value = intAccountID
@@ -965,7 +965,7 @@ Public Class Sales
         Try
             strDateCreated = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
-            rsOpp.Open("Select * From oppertunities Where deleted=" & intDeleted, ServerConnection.cn, 2, 3)
+            rsOpp.Open("Select * From oppertunities Where deleted=" & intDeleted, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsOpp.AddNew()
             rsOpp.Fields.Item("assignedTo").Value = intAssignedTo
             rsOpp.Fields.Item("qualifiedBy").Value = intQualifiedBy
@@ -1031,7 +1031,7 @@ Public Class Sales
         ServerConnection.CheckConnection()
 
         Try
-            rsOpp.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+            rsOpp.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsOpp.BOF Or rsOpp.EOF Then
                 rsOpp.Close()
                 rsOpp = Nothing
@@ -1293,7 +1293,7 @@ Public Class Sales
                 Return 0
             End If
 
-            rsOppLink.Open(strWhere, ServerConnection.cn, 2, 3)
+            rsOppLink.Open(strWhere, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsOppLink.BOF Or rsOppLink.EOF Then
                 'nothing exists, so link the call to the account/contact
             Else
@@ -1306,7 +1306,7 @@ Public Class Sales
 
             strDate = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
-            rsOppLink.Open("Select * From oppertunities_linked where oppertunityid=" & intOppID, ServerConnection.cn, 2, 3)
+            rsOppLink.Open("Select * From oppertunities_linked where oppertunityid=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsOppLink.AddNew()
             rsOppLink.Fields.Item("leadid").Value = intLeadID
             rsOppLink.Fields.Item("oppertunityid").Value = intOppID
@@ -1505,7 +1505,7 @@ Public Class Sales
             strDate = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
             'check if there is already an account with the same name
-            rsOpps.Open("Select * From customers Where customername='" & Replace(strOppName, "'", "''") & "' And deleted=0", ServerConnection.cn, 2, 3)
+            rsOpps.Open("Select * From customers Where customername='" & Replace(strOppName, "'", "''") & "' And deleted=0", ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsOpps.BOF Or rsOpps.EOF Then
             Else
                 'an account with this name already exists
@@ -1518,7 +1518,7 @@ Public Class Sales
 
             'Get the record to promote the opportunity
             rsOpps.Close()
-            rsOpps.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+            rsOpps.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsOpps.BOF Or rsOpps.EOF Then
                 rsOpps.Close()
                 rsOpps = Nothing
@@ -1554,7 +1554,7 @@ Public Class Sales
 
             'Get all the linked Contacts
             rsAcc = New ADODB.Recordset
-            rsAcc.Open("Select * From oppertunities_linked Where oppertunityid= " & intOppID, ServerConnection.cn, 2, 3)
+            rsAcc.Open("Select * From oppertunities_linked Where oppertunityid= " & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             While Not rsAcc.EOF
                 PromoteOppToAccLinkContact(CInt(rsAcc.Fields("contactid").Value), intNewAccountID)
                 rsAcc.MoveNext()
@@ -1582,7 +1582,7 @@ Public Class Sales
         ServerConnection.CheckConnection()
 
         Try
-            rsOpp.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+            rsOpp.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsOpp.BOF Or rsOpp.EOF Then
                 rsOpp.Close()
                 rsOpp = Nothing
@@ -1629,7 +1629,7 @@ Public Class Sales
                 Return 0
             End If
 
-            rsAccLink.Open(strWhere, ServerConnection.cn, 2, 3)
+            rsAccLink.Open(strWhere, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If rsAccLink.BOF Or rsAccLink.EOF Then
                 'nothing exists, so link the call to the account/contact
             Else
@@ -1642,7 +1642,7 @@ Public Class Sales
 
             strDate = CStr(Date.Now.Day) & "/" & CStr(Date.Now.Month) & "/" & CStr(Date.Now.Year)
 
-            rsAccLink.Open("Select * From contacts_linked where contactid=" & intContactID, ServerConnection.cn, 2, 3)
+            rsAccLink.Open("Select * From contacts_linked where contactid=" & intContactID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsAccLink.AddNew()
             rsAccLink.Fields.Item("customerid").Value = intAccountID
             rsAccLink.Fields.Item("contactid").Value = intContactID
@@ -1679,7 +1679,7 @@ Public Class Sales
             'add the links
             If intLeadID > 0 Then
                 If intPriContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1691,7 +1691,7 @@ Public Class Sales
                 End If
 
                 If intEcoContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1703,7 +1703,7 @@ Public Class Sales
                 End If
 
                 If intTechContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1715,7 +1715,7 @@ Public Class Sales
                 End If
 
                 If intUserContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1727,7 +1727,7 @@ Public Class Sales
                 End If
 
                 If intCoaContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1740,7 +1740,7 @@ Public Class Sales
             End If
             If intOppID > 0 Then
                 If intPriContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1752,7 +1752,7 @@ Public Class Sales
                 End If
 
                 If intEcoContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1764,7 +1764,7 @@ Public Class Sales
                 End If
 
                 If intTechContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1776,7 +1776,7 @@ Public Class Sales
                 End If
 
                 If intUserContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1788,7 +1788,7 @@ Public Class Sales
                 End If
 
                 If intCoaContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1801,7 +1801,7 @@ Public Class Sales
             End If
             If intAccountID > 0 Then
                 If intPriContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1813,7 +1813,7 @@ Public Class Sales
                 End If
 
                 If intEcoContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1825,7 +1825,7 @@ Public Class Sales
                 End If
 
                 If intTechContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1837,7 +1837,7 @@ Public Class Sales
                 End If
 
                 If intUserContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1849,7 +1849,7 @@ Public Class Sales
                 End If
 
                 If intCoaContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1880,7 +1880,7 @@ Public Class Sales
             'remove the links
             If intLeadID > 0 Then
                 If intPriContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1892,7 +1892,7 @@ Public Class Sales
                 End If
 
                 If intEcoContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1904,7 +1904,7 @@ Public Class Sales
                 End If
 
                 If intTechContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1916,7 +1916,7 @@ Public Class Sales
                 End If
 
                 If intUserContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1928,7 +1928,7 @@ Public Class Sales
                 End If
 
                 If intCoaContactID > 0 Then
-                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From leads Where id=" & intLeadID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1941,7 +1941,7 @@ Public Class Sales
             End If
             If intOppID > 0 Then
                 If intPriContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1953,7 +1953,7 @@ Public Class Sales
                 End If
 
                 If intEcoContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1965,7 +1965,7 @@ Public Class Sales
                 End If
 
                 If intTechContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1977,7 +1977,7 @@ Public Class Sales
                 End If
 
                 If intUserContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -1989,7 +1989,7 @@ Public Class Sales
                 End If
 
                 If intCoaContactID > 0 Then
-                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From oppertunities Where id=" & intOppID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -2002,7 +2002,7 @@ Public Class Sales
             End If
             If intAccountID > 0 Then
                 If intPriContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -2014,7 +2014,7 @@ Public Class Sales
                 End If
 
                 If intEcoContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -2026,7 +2026,7 @@ Public Class Sales
                 End If
 
                 If intTechContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -2038,7 +2038,7 @@ Public Class Sales
                 End If
 
                 If intUserContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing
@@ -2050,7 +2050,7 @@ Public Class Sales
                 End If
 
                 If intCoaContactID > 0 Then
-                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, 2, 3)
+                    rsContacts.Open("Select * From customers Where id=" & intAccountID, ServerConnection.cn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                     If rsContacts.BOF Or rsContacts.EOF Then
                         rsContacts.Close()
                         rsContacts = Nothing

@@ -56,7 +56,7 @@ Module modCommon
     End Function
 
     Public Sub CheckConnection()
-        If serverCN.State = 0 Then
+        If serverCN.State = ADODB.ObjectStateEnum.adStateClosed Then
             ConnectCN()
             Exit Sub
         End If
@@ -179,7 +179,7 @@ Module modCommon
         Catch ex As Exception
             Return "Invalid database Version please run a database Upgrade."
         Finally
-            If rs IsNot Nothing AndAlso rs.State <> 0 Then rs.Close()
+            If rs IsNot Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
         End Try
 
     End Function

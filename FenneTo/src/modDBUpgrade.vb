@@ -369,9 +369,9 @@ DBContinue89:
                 If strCurrentVersion = "2.1.0.0" Then
                     Dim rsmerge As New ADODB.Recordset
 
-                    ' 2 and 3 are ADO's adOpenDynamic cursor type and adLockOptimistic lock type,
-                    ' which give an updatable recordset for the row writes below.
-                    rsmerge.Open("select * from users_options", ServerCN, 2, 3)
+                    ' The dynamic cursor and optimistic lock give an updatable recordset for the
+                    ' row writes below.
+                    rsmerge.Open("select * from users_options", ServerCN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     While rsmerge.EOF = False
                         rsmerge.Fields("customer_active").Value = 1
@@ -843,9 +843,8 @@ MYSQLDBContinue89:
                 If strCurrentVersion = "2.1.0.0" Then
                     Dim rsmerge As New ADODB.Recordset
 
-                    ' 2 and 3 are ADO's adOpenDynamic and adLockOptimistic, which give an
-                    ' updatable recordset.
-                    rsmerge.Open("select * from users_options", ServerCN, 2, 3)
+                    ' The dynamic cursor and optimistic lock give an updatable recordset.
+                    rsmerge.Open("select * from users_options", ServerCN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     While rsmerge.EOF = False
                         rsmerge.Fields("customer_active").Value = 1
@@ -1277,9 +1276,8 @@ AccessDBContinue89:
                 If strCurrentVersion = "2.1.0.0" Then
                     Dim rsmerge As New ADODB.Recordset
 
-                    ' 2 and 3 are ADO's adOpenDynamic and adLockOptimistic, which give an
-                    ' updatable recordset.
-                    rsmerge.Open("select * from users_options", ServerCN, 2, 3)
+                    ' The dynamic cursor and optimistic lock give an updatable recordset.
+                    rsmerge.Open("select * from users_options", ServerCN, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
                     While rsmerge.EOF = False
                         rsmerge.Fields("customer_active").Value = 1
