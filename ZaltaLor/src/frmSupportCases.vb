@@ -4,13 +4,13 @@ Public Class frmSupportCases
     Public intSelectedFolderID As Integer
     ''' <summary>
     ''' The UI thread fills this before starting the worker. The worker reads it and sets it to
-    ''' Nothing, and str1 to str4 carry the results back.
+    ''' Nothing, and the four preview strings carry the results back.
     ''' </summary>
     Private dsDetails As DataSet
-    Dim str1 As String
-    Dim str2 As String
-    Dim str3 As String
-    Dim str4 As String
+    Dim strSummary As String
+    Dim strDescription As String
+    Dim strResolution As String
+    Dim strWorkaround As String
     Private booPreviewPending As Boolean
 
     Private Sub StartPreview()
@@ -145,20 +145,20 @@ Public Class frmSupportCases
     End Sub
     ''' <summary>
     ''' Only the last row's values are kept when the preview table has several rows. If anything
-    ''' throws, the error is swallowed and any of str1 to str4 not yet read stay empty.
+    ''' throws, the error is swallowed and any of the four preview strings not yet read stay empty.
     ''' </summary>
     Private Sub BackgroundWorkerDetails_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorkerDetails.DoWork
         'Worker for show the background preview
-        str1 = ""
-        str2 = ""
-        str3 = ""
-        str4 = ""
+        strSummary = ""
+        strDescription = ""
+        strResolution = ""
+        strWorkaround = ""
         Try
             For Each dr As DataRow In dsDetails.Tables("supportcasepreview").Rows
-                str1 = dr.Item("summary").ToString
-                str2 = dr.Item("description").ToString
-                str3 = dr.Item("resolution").ToString
-                str4 = dr.Item("workaround").ToString
+                strSummary = dr.Item("summary").ToString
+                strDescription = dr.Item("description").ToString
+                strResolution = dr.Item("resolution").ToString
+                strWorkaround = dr.Item("workaround").ToString
             Next
 
             'Clear dSet
@@ -171,13 +171,13 @@ Public Class frmSupportCases
     ''' here but not in DoWork.
     ''' </summary>
     Private Sub BackgroundWorkerDetails_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorkerDetails.RunWorkerCompleted
-        Me.txtSummary.Text = str1
+        Me.txtSummary.Text = strSummary
 
         Try
             ' If one assignment throws, the boxes after it keep their previous text.
-            Me.txtDescription.RichText = str2
-            Me.txtResolution.RichText = str3
-            Me.txtWorkaround.RichText = str4
+            Me.txtDescription.RichText = strDescription
+            Me.txtResolution.RichText = strResolution
+            Me.txtWorkaround.RichText = strWorkaround
         Catch ex As Exception
         End Try
 
