@@ -341,7 +341,7 @@ Public Class frmActivitiesCalendar
         End If
     End Sub
     Private Sub mnuToDoDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuToDoDelete.Click
-        If frmMain.ItemPermission(5) = 0 Then
+        If frmMain.ItemPermission(6) = 0 Then
             Exit Sub
         End If
         If lvwToDo.SelectedItems.Count = 0 Then

@@ -92,7 +92,14 @@ Public Class WorkTests
                  Forms.frmActivitiesCalendar.mnuRefresh.PerformClick()
                  Dim calendar = Forms.frmActivitiesCalendar.CalendarInfoShare
                  Assert.Contains(Enumerable.Range(0, calendar.Appointments.Count).Select(Function(i) CStr(calendar.Appointments(i).Tag)), Function(t) t = "TOD" & strID)
+                 ' The calendar's to-do Delete needs the delete right (6), not the edit right (5).
+                 Main.dtsSecurity.Tables("usersecurity").Select("itemid=6")(0)("itempermission") = 0
+                 Forms.frmActivitiesCalendar.tabDetails.Tabs(1).Selected = True
+                 SelectRow(Forms.frmActivitiesCalendar.lvwToDo, "Renew certificates")
+                 Forms.frmActivitiesCalendar.mnuToDoDelete.PerformClick()
+                 Main.dtsSecurity = Nothing
              End Sub)
+        Assert.Equal(0, CInt(Query("select deleted from todo_list where id=" & strID).Rows(0)(0)))
         ClickTool("To Do")
         OnUI(Sub()
                  Dim lvw As ListView = Forms.frmToDo.lvwToDo
