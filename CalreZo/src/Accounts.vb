@@ -889,7 +889,8 @@ Public Class Accounts
             End If
 
             Dim array_query As String()
-            array_query = Split(strUpdateQuery, ";")
+            ' Split only at the semicolons outside quoted values: a value may hold one
+            array_query = System.Text.RegularExpressions.Regex.Split(strUpdateQuery, ";(?=(?:[^']*'[^']*')*[^']*$)")
             Dim cou_query As Integer
             cou_query = array_query.GetLength(0)
 

@@ -1140,10 +1140,11 @@ Public Class AdminCustom
             If strSearchQuery = "" Then
                 Return ds
             Else
-                'parse the string and execute each section
+                'parse the string and execute each section, split only at the semicolons outside
+                'quoted values: a searched text may hold one
                 Dim strItemArr() As String
                 Dim intCount As Integer
-                strItemArr = Split(strSearchQuery, ";")
+                strItemArr = System.Text.RegularExpressions.Regex.Split(strSearchQuery, ";(?=(?:[^']*'[^']*')*[^']*$)")
                 intCount = strItemArr.GetLength(0)
 
                 Dim i As Integer

@@ -367,7 +367,8 @@ Public Class Contacts
             End If
             Dim Separators As String = ";"
             Dim Values As String = strUpdateQuery
-            Dim Val() As String = Split(Values, Separators)
+            ' Split only at the semicolons outside quoted values: a value may hold one
+            Dim Val() As String = System.Text.RegularExpressions.Regex.Split(Values, ";(?=(?:[^']*'[^']*')*[^']*$)")
             FoundItems = Val.GetLength(0)
             For Cnt = 0 To FoundItems - 1
                 If Val(Cnt) > "" Then

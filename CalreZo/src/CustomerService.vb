@@ -365,8 +365,9 @@ Public Class CustomerService
             If strUpdateQuery = "" Then
                 Return 0
             End If
-            '   First Split the queries and put them to the array
-            strRecordset = Split(strUpdateQuery, ";")
+            '   First Split the queries and put them to the array, only at the semicolons outside
+            '   quoted values: a value may hold one
+            strRecordset = System.Text.RegularExpressions.Regex.Split(strUpdateQuery, ";(?=(?:[^']*'[^']*')*[^']*$)")
             intCount = strRecordset.GetLength(0)
             For i = 0 To intCount - 1
                 If strRecordset(i) > "" Then

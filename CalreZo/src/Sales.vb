@@ -1203,7 +1203,8 @@ Public Class Sales
                 Return 0
             End If
 
-            strQuery = Split(strUpdateQuery, ";")
+            ' Split only at the semicolons outside quoted values: a value may hold one
+            strQuery = System.Text.RegularExpressions.Regex.Split(strUpdateQuery, ";(?=(?:[^']*'[^']*')*[^']*$)")
             intQueryCount = strQuery.GetLength(0)
             For intCounter = 0 To intQueryCount - 1
                 If strQuery(intCounter) > "" Then

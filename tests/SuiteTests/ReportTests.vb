@@ -52,6 +52,7 @@ Public Class ReportTests
     <Fact>
     Public Sub SearchFindsANameUnderAccountsAndContactsAndANameThatIsNotThereFindsNothing()
         Exec("insert into customers (customername, catid, isactive, ispartner, deleted, assignedto) values ('Mdina Glass', 0, 1, 0, 0, 1)")
+        Exec("insert into customers (customername, catid, isactive, ispartner, deleted, assignedto) values ('Rabat; Gozo', 0, 1, 0, 0, 1)")
         Exec("insert into contacts (firstname, lastname, company, isactive, deleted, assignedto) values ('Mdina', 'Borg', 'Mdina Glass', 1, 0, 1)")
         ClickTool("Search")
         OnUI(Sub()
@@ -61,6 +62,10 @@ Public Class ReportTests
                  frm.chkACCName.Checked = True
                  Click(frm.cmdQLSearch)
                  Assert.Contains(Rows(frm.lvwResults), Function(r) r.Contains("Mdina Glass"))
+                 frm.txtSearch.Text = "Rabat; Gozo"
+                 Click(frm.cmdQLSearch)
+                 Assert.Contains(Rows(frm.lvwResults), Function(r) r.Contains("Rabat; Gozo"))
+                 frm.txtSearch.Text = "Mdina"
                  frm.tabSearchOptions.Tabs(5).Selected = True
                  frm.chkCONFirstname.Checked = True
                  Click(frm.cmdQLSearch)

@@ -20,6 +20,9 @@ Public Class ServiceTests
         Assert.Equal("Acme Pty", Rows(svc.ListAccounts("and customers.id=" & id))(0)("customername"))
         Assert.Equal(id, svc.UpdateAccount(id, "A-1", 0, "Acme Ltd", "1 Main St", "", "Perth", "Australia", "555", "", "", "a@acme.example", "", 10, 1, 0, 0, 0, "", "6000", "", 1, "WA", ""))
         Assert.Equal("Acme Ltd", Rows(svc.GetAccountForEdit(id))(0)("customername"))
+        ' A custom field's text may hold a semicolon: the statements are split only between them.
+        Assert.Equal(1, svc.UpdateAccountsCustomFields("Delete From customers_cusfieldval Where customerid=" & id & ";Insert Into customers_cusfieldval (fieldid, itemvalue, customerid) VALUES (1,'9am; 5pm'," & id & ");"))
+        Assert.Equal("9am; 5pm", Query("select itemvalue from customers_cusfieldval where customerid=" & id).Rows(0)(0))
         Dim intProduct As Integer = New CalreZo.Products().AddProduct("Widget", "", "", "", "", 0)
         Assert.True(svc.AddAccountProduct(id, intProduct, "1/2/2026", "1/2/2027", "SN1", "Q1", "100", "", "AUD", 0, 0) > 0, LastLog())
         Assert.Equal(1, Rows(svc.ListProductsForAccount(id)).Count)
