@@ -280,8 +280,8 @@ Public Module modServer
             'references our custom sink provider.
             Dim ipinjector As IpInjectorSinkProvider = New IpInjectorSinkProvider
 
-            'TURN ON OBJECT TO OBJECT CALLS
-            providerServer.TypeFilterLevel = System.Runtime.Serialization.Formatters.TypeFilterLevel.Full
+            'The calls carry strings, numbers and data sets only: the low filter level takes them
+            providerServer.TypeFilterLevel = System.Runtime.Serialization.Formatters.TypeFilterLevel.Low
 
             'Creates the channel properties for the Tcp channel
             properties("port") = strServerPort
@@ -376,7 +376,7 @@ Public Module modServer
         Dim providerClient As New System.Runtime.Remoting.Channels.BinaryClientFormatterSinkProvider
         Dim properties As System.Collections.IDictionary = New System.Collections.Hashtable
 
-        providerServer.TypeFilterLevel = System.Runtime.Serialization.Formatters.TypeFilterLevel.Full
+        providerServer.TypeFilterLevel = System.Runtime.Serialization.Formatters.TypeFilterLevel.Low
         properties("port") = 0
         properties("name") = "FenneToINIT"
         Channel = New System.Runtime.Remoting.Channels.Tcp.TcpChannel(properties, providerClient, providerServer)

@@ -131,7 +131,7 @@ Public Module Harness
         EnsureDatabase()
         If bServicesHosted Then Return
         Dim providerServer As New Runtime.Remoting.Channels.BinaryServerFormatterSinkProvider
-        providerServer.TypeFilterLevel = Runtime.Serialization.Formatters.TypeFilterLevel.Full
+        providerServer.TypeFilterLevel = Runtime.Serialization.Formatters.TypeFilterLevel.Low
         providerServer.Next = New FenneTo.IpInjectorSinkProvider
         Dim properties As New Hashtable
         properties("port") = ServerPort
