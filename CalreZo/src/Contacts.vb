@@ -368,7 +368,7 @@ Public Class Contacts
             Dim Separators As String = ";"
             Dim Values As String = strUpdateQuery
             ' Split only at the semicolons outside quoted values: a value may hold one
-            Dim Val() As String = System.Text.RegularExpressions.Regex.Split(Values, ";(?=(?:[^']*'[^']*')*[^']*$)")
+            Dim Val() As String = System.Text.RegularExpressions.Regex.Split(Values, Separators & "(?=(?:[^']*'[^']*')*[^']*$)")
             FoundItems = Val.GetLength(0)
             For Cnt = 0 To FoundItems - 1
                 If Val(Cnt) > "" Then
