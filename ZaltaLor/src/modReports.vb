@@ -830,8 +830,7 @@ Module modReports
 
                 strSplit = strReportSQL.Split("G")
                 ' An empty filter leaves the query with no WHERE at all, and therefore no deleted
-                ' or active condition either. This includes the empty string returned when the
-                ' date filter fails.
+                ' or active condition either.
                 If strWHEREDateFilter = "" Then
                     strReportSQL = strSplit(0) & " G" & strSplit(1)
                 Else
@@ -1079,7 +1078,7 @@ Module modReports
     End Function
     ''' <summary>
     ''' Returns the month/year condition on datecreated of the module's main table, already combined
-    ''' with strActiveFilter. Any failure returns an empty string.
+    ''' with strActiveFilter. Any failure returns a condition that matches no row.
     ''' </summary>
     Private Function GenerateReportDateFilter(ByVal intReportID As Integer, ByVal strReportModule As String, ByVal strActiveFilter As String, ByVal strFromMonth As String, ByVal strFromYear As String, ByVal strToMonth As String, ByVal strToYear As String) As String
         Dim strFilter As String
@@ -1104,7 +1103,8 @@ Module modReports
             'Specify number of years/months between the two dates
 
             dblYearDiff = Val(strToYear) - Val(strFromYear)
-            dblMonthDiff = Val(strToMonth) - Val(strFromMonth)
+            ' Months are counted on across year ends, so 11/2007 to 2/2008 runs 3 months past 11.
+            dblMonthDiff = dblYearDiff * 12 + Val(strToMonth) - Val(strFromMonth)
 
             dblYearDiff = dblYearDiff
             dblMonthDiff = dblMonthDiff
@@ -1125,14 +1125,16 @@ Module modReports
             'Join Arrays
             'Create a new array to concatenate both arrays together
             intDateArrayPos = 0
-            ' Worked example: a range from 3/2007 to 5/2008 gives years {2007, 2008} and months
-            ' {3, 4, 5}. The list is 3/2007, 4/2007, 5/2007, 3/2008, 4/2008, 5/2008, which is the
-            ' same month span in each year rather than a continuous run of months.
+            ' Worked example: a range from 11/2007 to 2/2008 gives years {2007, 2008} and months
+            ' {11, 12, 13, 14}. Month m falls in year (m - 1) \ 12 of the range, so the list is
+            ' 11/2007, 12/2007, 1/2008, 2/2008, a continuous run of months.
             For x = 0 To strDateArr1.Length - 1
                 For i = 0 To strDateArr2.Length - 1
-                    ReDim Preserve strDateArr3(intDateArrayPos)
-                    strDateArr3(intDateArrayPos) = strDateArr2(i) & "/" & strDateArr1(x)
-                    intDateArrayPos = intDateArrayPos + 1
+                    If (strDateArr2(i) - 1) \ 12 = x Then
+                        ReDim Preserve strDateArr3(intDateArrayPos)
+                        strDateArr3(intDateArrayPos) = ((strDateArr2(i) - 1) Mod 12 + 1) & "/" & strDateArr1(x)
+                        intDateArrayPos = intDateArrayPos + 1
+                    End If
                 Next
             Next
 
@@ -1163,11 +1165,12 @@ Module modReports
             intDateArrayPos = 0
             For i = 0 To strDateArr3.Length - 1
                 ' AND binds tighter than OR, so each month term carries its own copy of the active
-                ' filter, e.g. "x.datecreated LIKE '%3/2007' AND x.deleted=0 OR x.datecreated LIKE
-                ' '%4/2007' AND x.deleted=0". The leading % matches datecreated text that ends in
-                ' month/year. This relies on the stored text ending that way with the month not
-                ' zero-padded, since Val drops any leading zero.
-                strFilter = strFilter & strTempColumn & ".datecreated LIKE '%" & strDateArr3(i) & "' AND " & strActiveFilter & " OR "
+                ' filter, e.g. "x.datecreated LIKE '%/3/2007' AND x.deleted=0 OR x.datecreated LIKE
+                ' '%/4/2007' AND x.deleted=0". An empty active filter leaves the month term alone.
+                ' The leading %/ matches day/month/year text that ends in this month/year, and not
+                ' in 11/2007 for 1/2007. This relies on the stored text ending that way with the
+                ' month not zero-padded, since Val drops any leading zero.
+                strFilter = strFilter & strTempColumn & ".datecreated LIKE '%/" & strDateArr3(i) & "'" & IIf(strActiveFilter > "", " AND " & strActiveFilter, "") & " OR "
             Next
 
             'Check string ends with an OR (in all cases). If so delete it as it should be inclusive.  (2 options as more than one "or" may be being used as a filter).
@@ -1179,9 +1182,9 @@ Module modReports
             Return strFilter
 
         Catch ex As Exception
-            ' Any exception ends here with an empty string. The caller treats that as no WHERE at
-            ' all.
-            Return ""
+            ' Any exception ends here, such as a range that runs backwards and so covers no month.
+            ' The filter then matches no row, as an empty string would mean no WHERE at all.
+            Return "1=0"
         End Try
 
     End Function

@@ -47,6 +47,51 @@ Public Class ReportTests
         Assert.Equal("Malta", groupOf("Valletta Foods"))
         Assert.Equal("Malta", groupOf("Gozo Fisheries"))
         Assert.Equal("Italy", groupOf("Roma Tiles"))
+        ' The date filter runs on across a year end and keeps out other months and deleted rows;
+        ' a products list with no active filter takes the date filter alone.
+        Exec("insert into customers (customername, catid, country, isactive, ispartner, deleted, assignedto, datecreated) values ('Mdina Glass', 0, 'Malta', 1, 0, 0, 1, '3/11/2012'), ('Sliema Bakery', 0, 'Malta', 1, 0, 0, 1, '5/1/2013'), ('Zurrieq Farm', 0, 'Malta', 1, 0, 0, 1, '3/11/2013'), ('Old Mill', 0, 'Malta', 1, 0, 1, 1, '6/1/2013')")
+        Exec("insert into products (name, deleted, datecreated) values ('Tile Glaze', 0, '7/12/2012')")
+        ' Sets the open report's date filter from the given month of 2012, saves and runs it.
+        Dim runFrom2012 = Function(strTitle As String, strFromMonth As String, strToMonth As String, strToYear As String) As String
+                              OnUI(Sub()
+                                       Dim frmEdit As frmReportsEdit = Forms.frmReportsEdit
+                                       frmEdit.chkFilterDate.Checked = True
+                                       frmEdit.cboFromMonth.Text = strFromMonth
+                                       frmEdit.cboFromYear.Text = "2012"
+                                       frmEdit.cboToMonth.Text = strToMonth
+                                       frmEdit.cboToYear.Text = strToYear
+                                       Click(frmEdit.cmdUpdate)
+                                       SelectRow(Forms.frmReports.lvwReports, strTitle)
+                                       Click(Forms.frmReports.cmdRun)
+                                   End Sub)
+                              Return IO.File.ReadAllText(IO.Path.Combine(strDir, "report.htm"))
+                          End Function
+        Dim openAccounts = Sub() OnUI(Sub()
+                                          SelectRow(Forms.frmReports.lvwReports, "Accounts by country of business")
+                                          Raise(Forms.frmReports.lvwReports, "OnDoubleClick", EventArgs.Empty)
+                                      End Sub)
+        openAccounts()
+        strHtml = runFrom2012("Accounts by country of business", "11", "1", "2013")
+        Assert.Contains("Mdina Glass", strHtml)
+        Assert.Contains("Sliema Bakery", strHtml)
+        For Each strName As String In New String() {"Zurrieq Farm", "Old Mill", "Roma Tiles"}
+            Assert.DoesNotContain(strName, strHtml)
+        Next
+        ' A range that runs backwards covers no month.
+        openAccounts()
+        Assert.DoesNotContain("Mdina Glass", runFrom2012("Accounts by country of business", "12", "11", "2012"))
+        WhenShown("frmReportsType", Sub(frm)
+                                        CType(frm, frmReportsType).cboType.Text = "List"
+                                        Click(CType(frm, frmReportsType).cmdOK)
+                                    End Sub)
+        OnUI(Sub() Click(Forms.frmReports.cmdAdd))
+        OnUI(Sub()
+                 Forms.frmReportsEdit.cboReportOn.Text = "Products"
+                 Forms.frmReportsEdit.lvwFields.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Product Name").Checked = True
+                 Forms.frmReportsEdit.txtTitle.Text = "New products"
+                 Forms.frmReportsEdit.chkFilterActive.Checked = False
+             End Sub)
+        Assert.Contains("Tile Glaze", runFrom2012("New products", "12", "12", "2012"))
     End Sub
 
     <Fact>
