@@ -38,11 +38,11 @@ Partial Public Class frmAccountsEdit
 
         ' A permission value of 0 disables the button. Any other value leaves the button as the
         ' designer set it, so these checks only ever turn buttons off.
-        If frmMain.ItemPermission(7) = 0 Then
+        If frmMain.ItemPermission(22) = 0 Then
             cmdAddProduct.Enabled = False
         End If
 
-        If frmMain.ItemPermission(8) = 0 Then
+        If frmMain.ItemPermission(23) = 0 Then
             cmdEditProduct.Enabled = False
             cmdViewProduct.Enabled = False
         End If

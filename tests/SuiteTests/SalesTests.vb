@@ -117,6 +117,14 @@ Public Class SalesTests
              End Sub)
         ClickTool("Accounts")
         OnUI(Sub()
+                 ' Without the product add and edit rights (22, 23) the account's product buttons are off.
+                 Main.dtsSecurity.Tables("usersecurity").Select("itemid=22")(0)("itempermission") = 0
+                 Main.dtsSecurity.Tables("usersecurity").Select("itemid=23")(0)("itempermission") = 0
+                 SelectRow(Forms.frmAccounts.lvwAccounts, "Northwind Mills")
+                 Raise(Forms.frmAccounts.lvwAccounts, "OnDoubleClick", EventArgs.Empty)
+                 Assert.False(Forms.frmAccountsEdit.cmdAddProduct.Enabled Or Forms.frmAccountsEdit.cmdEditProduct.Enabled)
+                 Forms.frmAccountsEdit.Close()
+                 Main.dtsSecurity = Nothing
                  SelectRow(Forms.frmAccounts.lvwAccounts, "Northwind Mills")
                  Click(Forms.frmAccounts.cmdDelete)
                  Assert.DoesNotContain(Rows(Forms.frmAccounts.lvwAccounts), Function(r) r.Contains("Northwind Mills"))
