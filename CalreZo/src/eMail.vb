@@ -238,7 +238,8 @@ Public Class EMail
         SmtpMail = New System.Net.Mail.SmtpClient(strSMTP)
 
         ' If building or sending fails, the row is not updated and stays at sent=0, so the same
-        ' message is picked up again on the next call.
+        ' message is picked up again on the next call. A malformed recipient, or one the server
+        ' refuses for good (a 5xx reply), fails on every try, so such a row takes status 2.
         Try
             'Set Variables
             NewMail.From = New System.Net.Mail.MailAddress(strSMTPAccountName)
@@ -270,6 +271,9 @@ Public Class EMail
 
         Catch myError As Exception
             'Error Sending
+            If (TypeOf myError Is FormatException AndAlso NewMail.From IsNot Nothing) OrElse (TypeOf myError Is System.Net.Mail.SmtpFailedRecipientException AndAlso CType(myError, System.Net.Mail.SmtpFailedRecipientException).StatusCode >= 500) Then
+                SMTPMessageUpdate(intID, 2, strDateSent, strSenderAddress, strSenderName, strSubject, strBodyText, strBodyHTML, "SMTPSend Error: " & myError.Message)
+            End If
             NewMail.Dispose()
             SmtpMail.Dispose()
             NewMail = Nothing

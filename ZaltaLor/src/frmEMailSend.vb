@@ -106,6 +106,9 @@ Public Class frmEMailSend
 
             If optJaldetiaServer.Checked = True Then
                 frmMain.EMail.AddSMTPEMail(txtTo.Text, "", txtSubject.Text, txtBody.Text, txtBody.Text)
+                ' The server's queue holds one recipient per message, so CC and BCC get copies of their own.
+                If txtCC.Text > "" Then frmMain.EMail.AddSMTPEMail(txtCC.Text, "", txtSubject.Text, txtBody.Text, txtBody.Text)
+                If txtBCC.Text > "" Then frmMain.EMail.AddSMTPEMail(txtBCC.Text, "", txtSubject.Text, txtBody.Text, txtBody.Text)
             End If
 
             If intMailContactID = 0 And intMailAccountID = 0 And intMailLeadID = 0 And intMailOppID = 0 Then

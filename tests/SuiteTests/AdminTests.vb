@@ -179,10 +179,12 @@ Public Class AdminTests
                  Click(Forms.frmEMailSendTemplates.cmdSelect)
                  Assert.Equal("Following up", frmSend.txtSubject.Text)
                  frmSend.optJaldetiaServer.Checked = True
+                 frmSend.txtCC.Text = "accounts@localhost"
                  MenuItem("Send", frmSend).PerformClick()
                  Forms.frmAccountsEdit.Close()
              End Sub)
         Assert.Equal(1, Query("select count(*) from mailmsg where senderaddress='orders@localhost' and subject='Following up'").Rows(0)(0))
+        Assert.Equal(1, Query("select count(*) from mailmsg where senderaddress='accounts@localhost' and subject='Following up'").Rows(0)(0))
     End Sub
 
     <Fact>
