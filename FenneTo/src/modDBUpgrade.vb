@@ -420,7 +420,7 @@ DBContinue89:
 
             Try
                 'action plan security
-                If strCurrentVersion = "2.2.0.0" Then
+                If strCurrentVersion = "2.1.0.0" Or strCurrentVersion = "2.2.0.0" Then
                     strSQLCommand = "DELETE from securitycat where id=19"
                     Call ServerCN.Execute(strSQLCommand)
                     strSQLCommand = "DELETE from securityitems where id=90"
@@ -896,7 +896,7 @@ MYSQLDBContinue89:
 
             Try
                 'action plan security
-                If strCurrentVersion = "2.2.0.0" Then
+                If strCurrentVersion = "2.1.0.0" Or strCurrentVersion = "2.2.0.0" Then
                     strSQLCommand = "DELETE from securitycat where id=19"
                     Call ServerCN.Execute(strSQLCommand)
                     strSQLCommand = "DELETE from securityitems where id=90"
@@ -1324,7 +1324,7 @@ AccessDBContinue89:
 
             Try
                 'action plan security
-                If strCurrentVersion = "2.2.0.0" Then
+                If strCurrentVersion = "2.1.0.0" Or strCurrentVersion = "2.2.0.0" Then
                     strSQLCommand = "DELETE from securitycat where id=19"
                     Call ServerCN.Execute(strSQLCommand)
                     strSQLCommand = "DELETE from securityitems where id=90"

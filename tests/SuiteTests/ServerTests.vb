@@ -79,6 +79,10 @@ Public Class ServerTests
         OnUI(Sub() Assert.Equal("", Main.UpgradeDatabase()))
         Assert.Equal("2.3.0.0", Query("select optionvalue from dboptions where optiondescription='DBVersion'").Rows(0)(0))
         Assert.Equal(1, Query("select * from securityitems where id=95").Rows.Count)
+        Exec("update dboptions set optionvalue='2.1.0.0' where optiondescription='DBVersion'")
+        Exec("delete from securityitems where id=95")
+        OnUI(Sub() Assert.Equal("", Main.UpgradeDatabase()))
+        Assert.Equal(1, Query("select * from securityitems where id=95").Rows.Count)
         OnUI(Sub()
                  Click(MyProject.Forms.frmDorvoTorStatus.lblDbUpgrade)
                  Assert.Equal("The database is current (version 2.3.0.0).", MyProject.Forms.frmDatabaseProgress.lblCurrentProcess.Text)
@@ -157,13 +161,16 @@ Public Class ServerTests
              End Sub)
         Assert.Equal("127.0.0.1", Query("select optionvalue from dboptions where optiondescription='SMTP Host'").Rows(0)(0))
         Exec("update mailmsg set sent=2 where sent=0")
+        ' A malformed address fails on every try, so it leaves the queue and the next message goes.
+        Dim intBadID As Integer = New CalreZo.EMail().AddSMTPEMail("customer at example", "Sales", "Typo", "", "")
         Dim intID As Integer = New CalreZo.EMail().AddSMTPEMail("customer@example.test", "Sales", "Your quote", "Here it is.", "")
         Dim smtp As New SmtpListener
         OnUI(Sub()
                  Main.mnuServerEMailQueue.PerformClick()
                  Dim frm As frmServerEMailQueue = MyProject.Forms.frmServerEMailQueue
                  Click(frm.cmdRefresh)
-                 Assert.Equal("Your quote", frm.lvwServerEMailQueue.Items(0).SubItems(2).Text)
+                 Assert.Equal("Your quote", frm.lvwServerEMailQueue.Items(1).SubItems(2).Text)
+                 Click(frm.cmdProcessSMTP)
                  Click(frm.cmdProcessSMTP)
                  Assert.Equal(0, frm.lvwServerEMailQueue.Items.Count)
              End Sub)
@@ -171,6 +178,7 @@ Public Class ServerTests
         Assert.Contains("customer@example.test", smtp.Recipient)
         Assert.Contains("Here it is.", smtp.Message)
         Assert.Equal(1L, Query("select sent from mailmsg where id=" & intID).Rows(0)(0))
+        Assert.Equal(2L, Query("select sent from mailmsg where id=" & intBadID).Rows(0)(0))
     End Sub
 
     <Fact>
