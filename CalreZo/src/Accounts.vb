@@ -188,7 +188,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "LinkAccountContact: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDateCreated = Nothing
 
@@ -258,7 +258,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "LinkAccountSupportCase: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDateCreated = Nothing
 
@@ -328,7 +328,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "UpdateAccount: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -411,7 +411,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "GetAccountForEdit: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -447,7 +447,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "GetAccountPreview: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -483,7 +483,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "ListAccountsCombo: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -517,7 +517,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "ListAccountsCategories: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -560,7 +560,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "ListActivitiesForAccount: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -599,7 +599,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "ListOppsForAccount: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -639,7 +639,7 @@ Public Class Accounts
             'REport Error
             AdminCustom.AddLog(0, "ListContactsForAccount: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -678,7 +678,7 @@ Public Class Accounts
             'Report Error
             AdminCustom.AddLog(0, "ListProductsForAccount: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -732,7 +732,7 @@ Public Class Accounts
         Catch ex As Exception
             'Report Error
             AdminCustom.AddLog(0, "AddAccountProduct: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDateCreated = Nothing
 
@@ -786,7 +786,7 @@ Public Class Accounts
         Catch ex As Exception
             'Report Error
             AdminCustom.AddLog(0, "UpdateAccountProduct: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 
@@ -819,7 +819,7 @@ Public Class Accounts
             'REport Error
             AdminCustom.AddLog(0, "GetAccountProductForEdit: " & ex.Message, 0, "")
 
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
 

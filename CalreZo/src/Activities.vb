@@ -53,7 +53,7 @@ Public Class Activities
             ListActivityTypes = oDS
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListActivityTypes: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return oDS
         End Try
@@ -281,7 +281,7 @@ Public Class Activities
             GetActivityForEdit = oDS
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetActivityForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return oDS
         End Try
@@ -485,7 +485,7 @@ Public Class Activities
             ListActivityDueDates = oDS
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListActivityDueDates: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return oDS
         End Try
@@ -529,7 +529,7 @@ Public Class Activities
             AddFollowUpActivity = CInt(NewActivityID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddFollowUpActivity: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDateCreated = Nothing
             Return 0

@@ -100,7 +100,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddCountry: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -128,7 +128,7 @@ Public Class AdminCustom
             Return intCountryID
         Catch ex As Exception
             AddLog(0, "UpdateCountry: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -205,7 +205,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetCountryForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -230,7 +230,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "ListCurrency: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -259,7 +259,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddCurrency: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -287,7 +287,7 @@ Public Class AdminCustom
             Return intCurrencyID
         Catch ex As Exception
             AddLog(0, "UpdateCurrency: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -364,7 +364,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetCurrencyForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -403,7 +403,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "ListAttachments: " & strTableName & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -497,7 +497,7 @@ Public Class AdminCustom
             Return intAttachmentID
         Catch ex As Exception
             AddLog(0, "UpdateAttachment: " & strTableName & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -562,7 +562,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "ExtractAttachment: " & strTableName & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -598,7 +598,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetAttachmentForEdit: " & strTableName & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -634,7 +634,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "ListAttachmentCategory: " & strTableName & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -659,7 +659,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "ListEMailTemplates: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -691,7 +691,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddEMailTemplate: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -722,7 +722,7 @@ Public Class AdminCustom
             Return intTemplateID
         Catch ex As Exception
             AddLog(0, "UpdateEMailTemplate: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -770,7 +770,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetEMailTemplateForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -855,7 +855,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "ListLisValues: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -990,7 +990,7 @@ Public Class AdminCustom
             Return intValueID
         Catch ex As Exception
             AddLog(0, "UpdateLisValues: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1120,7 +1120,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetListValueEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -1195,7 +1195,7 @@ Public Class AdminCustom
             End If
         Catch ex As Exception
             AddLog(0, "ListCustomFields: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -1263,7 +1263,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddCustomField: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1324,7 +1324,7 @@ Public Class AdminCustom
             Return intFieldID
         Catch ex As Exception
             AddLog(0, "UpdateCustomField: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1377,7 +1377,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetCustomFieldEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -1410,7 +1410,7 @@ Public Class AdminCustom
             End If
         Catch ex As Exception
             AddLog(0, "ListCustomFieldListValues: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -1466,7 +1466,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddCustomFieldListValue: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1515,7 +1515,7 @@ Public Class AdminCustom
             Return intValueID
         Catch ex As Exception
             AddLog(0, "UpdateCustomFieldListValue: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1568,7 +1568,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetCustomFieldListValueEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -1603,7 +1603,7 @@ Public Class AdminCustom
             End If
         Catch ex As Exception
             AddLog(0, "ListAdminFolders: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -1660,7 +1660,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddAdminFolders: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1711,7 +1711,7 @@ Public Class AdminCustom
             Return intFolderID
         Catch ex As Exception
             AddLog(0, "UpdateAdminFolder: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1760,7 +1760,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetAdminFolderEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -1795,7 +1795,7 @@ Public Class AdminCustom
             End If
         Catch ex As Exception
             AddLog(0, "ListAdminFoldersRest: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -1849,7 +1849,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddAdminFoldersRest: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1897,7 +1897,7 @@ Public Class AdminCustom
             Return intRestID
         Catch ex As Exception
             AddLog(0, "UpdateAdminFolderRest: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -1946,7 +1946,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetAdminFolderRestEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -2022,7 +2022,7 @@ Public Class AdminCustom
             End If
         Catch ex As Exception
             AddLog(0, "ListDuplicateFields: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -2049,7 +2049,7 @@ Public Class AdminCustom
             Return CInt(strNewID)
         Catch ex As Exception
             AddLog(0, "AddDuplicateField: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -2072,7 +2072,7 @@ Public Class AdminCustom
             Return intFieldID
         Catch ex As Exception
             AddLog(0, "UpdateDuplicateField: " & strDBTable & ": " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -2105,7 +2105,7 @@ Public Class AdminCustom
             Return ds
         Catch ex As Exception
             AddLog(0, "GetDuplicateFieldEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try

@@ -132,7 +132,7 @@ Public Class Contacts
             Return intContactID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateContact: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -175,7 +175,7 @@ Public Class Contacts
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetContactForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -194,7 +194,7 @@ Public Class Contacts
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetContactPreview: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -212,7 +212,7 @@ Public Class Contacts
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListContactsCombo: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -230,7 +230,7 @@ Public Class Contacts
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListActivitiesForContact: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -248,7 +248,7 @@ Public Class Contacts
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListOppsForContact: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -266,7 +266,7 @@ Public Class Contacts
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListAccountsForContact: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -324,7 +324,7 @@ Public Class Contacts
             Return strLast
         Catch ex As Exception
             AdminCustom.AddLog(0, "LinkContact: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDateLinked = Nothing
             Return 0
@@ -435,7 +435,7 @@ Public Class Contacts
             Return strLast
         Catch ex As Exception
             AdminCustom.AddLog(0, "LinkSupportCaseContact: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDateLinked = Nothing
             Return 0

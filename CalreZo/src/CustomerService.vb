@@ -92,7 +92,7 @@ Public Class CustomerService
             Return CInt(strNewID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddSupportCase: " & ex.Message, 0, "")
-            rsObject.Close()
+            If rsObject IsNot Nothing AndAlso (rsObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsObject.Close()
             rsObject = Nothing
             strDateCreated = Nothing
             Return 0
@@ -134,7 +134,7 @@ Public Class CustomerService
             Return intSupportCaseID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateSupportCase: " & ex.Message, 0, "")
-            rsObject.Close()
+            If rsObject IsNot Nothing AndAlso (rsObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsObject.Close()
             rsObject = Nothing
             Return 0
         End Try
@@ -158,7 +158,7 @@ Public Class CustomerService
             Return 0
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateSupportCaseHistory: " & ex.Message, 0, "")
-            rsObject.Close()
+            If rsObject IsNot Nothing AndAlso (rsObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsObject.Close()
             rsObject = Nothing
             Return 0
         End Try
@@ -207,7 +207,7 @@ Public Class CustomerService
 
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetSupportCaseForEdit: " & ex.Message, 0, "")
-            rsSupportCase.Close()
+            If rsSupportCase IsNot Nothing AndAlso (rsSupportCase.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsSupportCase.Close()
             rsSupportCase = Nothing
             Return ds
         End Try
@@ -225,7 +225,7 @@ Public Class CustomerService
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListSupportCaseHistory: " & ex.Message, 0, "")
-            rsListObject.Close()
+            If rsListObject IsNot Nothing AndAlso (rsListObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsListObject.Close()
             rsListObject = Nothing
             Return ds
         End Try
@@ -244,7 +244,7 @@ Public Class CustomerService
 
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetSupportCasePreview: " & ex.Message, 0, "")
-            rsSupportCase.Close()
+            If rsSupportCase IsNot Nothing AndAlso (rsSupportCase.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsSupportCase.Close()
             rsSupportCase = Nothing
             Return ds
         End Try
@@ -263,7 +263,7 @@ Public Class CustomerService
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListSupportCasesStatus: " & ex.Message, 0, "")
-            rsListObject.Close()
+            If rsListObject IsNot Nothing AndAlso (rsListObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsListObject.Close()
             rsListObject = Nothing
             Return ds
         End Try
@@ -284,7 +284,7 @@ Public Class CustomerService
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListSupportCasesFolders: " & ex.Message, 0, "")
-            rsFolders.Close()
+            If rsFolders IsNot Nothing AndAlso (rsFolders.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsFolders.Close()
             rsFolders = Nothing
             Return ds
         End Try
@@ -346,7 +346,7 @@ Public Class CustomerService
             Return Retvalue
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetSupportCaseFolderQuery: " & ex.Message, 0, "")
-            rsFolders.Close()
+            If rsFolders IsNot Nothing AndAlso (rsFolders.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsFolders.Close()
             rsFolders = Nothing
             Return " "
         End Try
@@ -437,7 +437,7 @@ Public Class CustomerService
             Return CInt(strNewID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "LinkSupportCase: " & ex.Message, 0, "")
-            rsObject.Close()
+            If rsObject IsNot Nothing AndAlso (rsObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsObject.Close()
             rsObject = Nothing
             strDateCreated = Nothing
             Return 0
@@ -486,7 +486,7 @@ Public Class CustomerService
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListContactsForCase: " & ex.Message, 0, "")
-            rsListObject.Close()
+            If rsListObject IsNot Nothing AndAlso (rsListObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsListObject.Close()
             rsListObject = Nothing
             Return ds
         End Try
@@ -508,7 +508,7 @@ Public Class CustomerService
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListAccountsForCase: " & ex.Message, 0, "")
-            rsListObject.Close()
+            If rsListObject IsNot Nothing AndAlso (rsListObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsListObject.Close()
             rsListObject = Nothing
             Return ds
         End Try
@@ -530,7 +530,7 @@ Public Class CustomerService
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListKBsForCase: " & ex.Message, 0, "")
-            rsListObject.Close()
+            If rsListObject IsNot Nothing AndAlso (rsListObject.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsListObject.Close()
             rsListObject = Nothing
             Return ds
         End Try

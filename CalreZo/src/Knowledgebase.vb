@@ -20,7 +20,7 @@ Public Class Knowledgebase
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListKb: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try
@@ -54,7 +54,7 @@ Public Class Knowledgebase
             Return strResults
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddKB: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDate = Nothing
             Return 0
@@ -102,7 +102,7 @@ Public Class Knowledgebase
             Return strResults
         Catch ex As Exception
             AdminCustom.AddLog(0, "LinkSupportCaseKB: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDate = Nothing
             Return 0
@@ -131,7 +131,7 @@ Public Class Knowledgebase
             Return intKBID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateKB: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -174,7 +174,7 @@ Public Class Knowledgebase
             Return ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetKBForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return ds
         End Try

@@ -21,7 +21,7 @@ Public Class Products
             Return dsAdministratorCustom
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListProducts: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return dsAdministratorCustom
         End Try
@@ -56,7 +56,7 @@ Public Class Products
             Return strReturn
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddProduct: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDate = Nothing
             Return 0
@@ -86,7 +86,7 @@ Public Class Products
             Return intProductID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateProduct: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -129,7 +129,7 @@ Public Class Products
             Return dsAdministratorCustom
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetProductForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return dsAdministratorCustom
         End Try
@@ -147,7 +147,7 @@ Public Class Products
             Return dsAdministratorCustom
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListProductItem: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return dsAdministratorCustom
         End Try
@@ -183,7 +183,7 @@ Public Class Products
             Return strReturn
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddProductItem: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             strDate = Nothing
             Return 0
@@ -214,7 +214,7 @@ Public Class Products
             Return intItemID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateProductItem: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return 0
         End Try
@@ -276,7 +276,7 @@ Public Class Products
             Return dsAdministratorCustom
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetProductItemForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             Return dsAdministratorCustom
         End Try

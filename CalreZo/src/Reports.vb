@@ -45,7 +45,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
             ListReport = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListReport: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             ListReport = ds
         Finally
@@ -144,7 +144,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
             UpdateReport = intReportID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateReport: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
             Return 0
@@ -196,7 +196,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
             GetReportForEdit = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetReportForEdit: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
             GetReportForEdit = ds
         Finally
@@ -323,7 +323,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
             UpdateReportField = intFieldID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateReportField: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
             Return 0
@@ -464,7 +464,7 @@ Public Class Reports : Inherits MarshalByRefObject : Implements WelraNex.Reports
             UpdateReportSection = intSectionID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateReportSection: " & ex.Message, 0, "")
-            rs.Close()
+            If rs IsNot Nothing AndAlso (rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rs.Close()
             rs = Nothing
 
             Return 0

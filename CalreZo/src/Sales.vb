@@ -165,7 +165,7 @@ Public Class Sales
             Return intLeadID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateLead: " & ex.Message, 0, "")
-            rsLeads.Close()
+            If rsLeads IsNot Nothing AndAlso (rsLeads.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLeads.Close()
             rsLeads = Nothing
             Return 0
         End Try
@@ -249,7 +249,7 @@ Public Class Sales
             Return dsLeads
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetLeadPreview: " & ex.Message, 0, "")
-            rsLeads.Close()
+            If rsLeads IsNot Nothing AndAlso (rsLeads.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLeads.Close()
             rsLeads = Nothing
             Return dsLeads
         End Try
@@ -272,7 +272,7 @@ Public Class Sales
             Return dsLeads
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetLeadForEdit: " & ex.Message, 0, "")
-            rsLeads.Close()
+            If rsLeads IsNot Nothing AndAlso (rsLeads.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLeads.Close()
             rsLeads = Nothing
             Return dsLeads
         End Try
@@ -295,7 +295,7 @@ Public Class Sales
             Return dsActivities
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListActivitiesForLead: " & ex.Message, 0, "")
-            rsActivities.Close()
+            If rsActivities IsNot Nothing AndAlso (rsActivities.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsActivities.Close()
             rsActivities = Nothing
 
             Return dsActivities
@@ -319,7 +319,7 @@ Public Class Sales
             Return dsLeadsFolders
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListLeadsFolders: " & ex.Message, 0, "")
-            rsLeadsFolders.Close()
+            If rsLeadsFolders IsNot Nothing AndAlso (rsLeadsFolders.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLeadsFolders.Close()
             rsLeadsFolders = Nothing
 
             Return dsLeadsFolders
@@ -381,7 +381,7 @@ Public Class Sales
             Return strWhere
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetLeadsFolderQuery: " & ex.Message, 0, "")
-            rsLeadsSearch.Close()
+            If rsLeadsSearch IsNot Nothing AndAlso (rsLeadsSearch.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLeadsSearch.Close()
             rsLeadsSearch = Nothing
             Return " "
         End Try
@@ -557,7 +557,7 @@ Public Class Sales
             Return CInt(strLinkID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "PromoteLeadToOppLinkActivity: " & ex.Message, 0, "")
-            rsLeadsLink.Close()
+            If rsLeadsLink IsNot Nothing AndAlso (rsLeadsLink.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLeadsLink.Close()
             rsLeadsLink = Nothing
             strDate = Nothing
             Return 0
@@ -616,7 +616,7 @@ Public Class Sales
             Return CInt(strLinkID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "PromoteLeadToOppLinkContact: " & ex.Message, 0, "")
-            rsLeadsLink.Close()
+            If rsLeadsLink IsNot Nothing AndAlso (rsLeadsLink.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLeadsLink.Close()
             rsLeadsLink = Nothing
             strDate = Nothing
             Return 0
@@ -640,7 +640,7 @@ Public Class Sales
             Return dsContacts
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListContactsForLead: " & ex.Message, 0, "")
-            rsContacts.Close()
+            If rsContacts IsNot Nothing AndAlso (rsContacts.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsContacts.Close()
             rsContacts = Nothing
 
             Return dsContacts
@@ -700,7 +700,7 @@ Public Class Sales
             Return CInt(strLinkID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "LinkLead: " & ex.Message, 0, "")
-            rsLeadsLink.Close()
+            If rsLeadsLink IsNot Nothing AndAlso (rsLeadsLink.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLeadsLink.Close()
             rsLeadsLink = Nothing
             strDate = Nothing
             Return 0
@@ -1018,7 +1018,7 @@ Public Class Sales
             Return CInt(strOppID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "AddOpp: " & ex.Message, 0, "")
-            rsOpp.Close()
+            If rsOpp IsNot Nothing AndAlso (rsOpp.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOpp.Close()
             rsOpp = Nothing
             strDateCreated = Nothing
             Return 0
@@ -1077,7 +1077,7 @@ Public Class Sales
             Return intOppID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateOpp: " & ex.Message, 0, "")
-            rsOpp.Close()
+            If rsOpp IsNot Nothing AndAlso (rsOpp.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOpp.Close()
             rsOpp = Nothing
             Return 0
         End Try
@@ -1161,7 +1161,7 @@ Public Class Sales
             Return dsOpp
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetOppPreview: " & ex.Message, 0, "")
-            rsOpp.Close()
+            If rsOpp IsNot Nothing AndAlso (rsOpp.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOpp.Close()
             rsOpp = Nothing
 
             Return dsOpp
@@ -1185,7 +1185,7 @@ Public Class Sales
             Return dsOpp
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetOppForEdit: " & ex.Message, 0, "")
-            rsOpp.Close()
+            If rsOpp IsNot Nothing AndAlso (rsOpp.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOpp.Close()
             rsOpp = Nothing
 
             Return dsOpp
@@ -1238,7 +1238,7 @@ Public Class Sales
             Return dsOppsStatus
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListOppStatus: " & ex.Message, 0, "")
-            rsOppsStatus.Close()
+            If rsOppsStatus IsNot Nothing AndAlso (rsOppsStatus.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOppsStatus.Close()
             rsOppsStatus = Nothing
 
             Return dsOppsStatus
@@ -1262,7 +1262,7 @@ Public Class Sales
             Return dsActivities
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListActivitiesForOpp: " & ex.Message, 0, "")
-            rsActivities.Close()
+            If rsActivities IsNot Nothing AndAlso (rsActivities.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsActivities.Close()
             rsActivities = Nothing
 
             Return dsActivities
@@ -1326,7 +1326,7 @@ Public Class Sales
             Return CInt(strLinkID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "LinkOpportunity: " & ex.Message, 0, "")
-            rsOppLink.Close()
+            If rsOppLink IsNot Nothing AndAlso (rsOppLink.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOppLink.Close()
             rsOppLink = Nothing
             strDate = Nothing
             Return 0
@@ -1380,7 +1380,7 @@ Public Class Sales
             Return dsContacts
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListContactsForOpp: " & ex.Message, 0, "")
-            rsContacts.Close()
+            If rsContacts IsNot Nothing AndAlso (rsContacts.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsContacts.Close()
             rsContacts = Nothing
 
             Return dsContacts
@@ -1404,7 +1404,7 @@ Public Class Sales
             Return dsLinked
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListLeadsForOpp: " & ex.Message, 0, "")
-            rsLinked.Close()
+            If rsLinked IsNot Nothing AndAlso (rsLinked.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsLinked.Close()
             rsLinked = Nothing
             Return dsLinked
         End Try
@@ -1427,7 +1427,7 @@ Public Class Sales
             Return dsOppsFolders
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListOppsFolders: " & ex.Message, 0, "")
-            rsOppsFolders.Close()
+            If rsOppsFolders IsNot Nothing AndAlso (rsOppsFolders.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOppsFolders.Close()
             rsOppsFolders = Nothing
 
             Return dsOppsFolders
@@ -1489,7 +1489,7 @@ Public Class Sales
             Return strWhere
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetOppsFolderQuery: " & ex.Message, 0, "")
-            rsOppsSearch.Close()
+            If rsOppsSearch IsNot Nothing AndAlso (rsOppsSearch.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOppsSearch.Close()
             rsOppsSearch = Nothing
             Return " "
         End Try
@@ -1607,7 +1607,7 @@ Public Class Sales
             Return intOppID
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateOppStatus: " & ex.Message, 0, "")
-            rsOpp.Close()
+            If rsOpp IsNot Nothing AndAlso (rsOpp.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsOpp.Close()
             rsOpp = Nothing
             Return 0
         End Try
@@ -1663,7 +1663,7 @@ Public Class Sales
             Return CInt(strLinkID)
         Catch ex As Exception
             AdminCustom.AddLog(0, "PromoteOppToAccLinkContact: " & ex.Message, 0, "")
-            rsAccLink.Close()
+            If rsAccLink IsNot Nothing AndAlso (rsAccLink.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsAccLink.Close()
             rsAccLink = Nothing
             strDate = Nothing
 
@@ -1866,7 +1866,7 @@ Public Class Sales
 
         Catch ex As Exception
             AdminCustom.AddLog(0, "LinkKeyContacts: " & ex.Message, 0, "")
-            rsContacts.Close()
+            If rsContacts IsNot Nothing AndAlso (rsContacts.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsContacts.Close()
             rsContacts = Nothing
             Return 0
         End Try
@@ -2067,7 +2067,7 @@ Public Class Sales
 
         Catch ex As Exception
             AdminCustom.AddLog(0, "DeleteKeyContactLinks: " & ex.Message, 0, "")
-            rsContacts.Close()
+            If rsContacts IsNot Nothing AndAlso (rsContacts.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsContacts.Close()
             rsContacts = Nothing
             Return 0
         End Try

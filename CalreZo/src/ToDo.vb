@@ -186,7 +186,7 @@ Public Class ToDo
         Catch objException1 As Exception
             'Log Activity
             Call AdminCustom.AddLog(0, "UpdateToDoDateTime: " & objException1.Message, 0, "")
-            rd.Close()
+            If rd IsNot Nothing AndAlso (rd.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rd.Close()
             rd = Nothing
             Return 0
         End Try
@@ -213,7 +213,7 @@ Public Class ToDo
         Catch objException1 As Exception
             'Log Activity
             Call AdminCustom.AddLog(0, "GetToDoForEdit: " & objException1.Message, 0, "")
-            rdToDo.Close()
+            If rdToDo IsNot Nothing AndAlso (rdToDo.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rdToDo.Close()
             rdToDo = Nothing
             Return dsToDo
         End Try

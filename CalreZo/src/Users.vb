@@ -282,7 +282,7 @@ Public Class Users : Inherits MarshalByRefObject
             ListUserGroups = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListUserGroup: " & ex.Message, 0, "")
-            RecSet.Close()
+            If RecSet IsNot Nothing AndAlso (RecSet.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RecSet.Close()
             RecSet = Nothing
             ListUserGroups = ds
         End Try
@@ -321,7 +321,7 @@ Public Class Users : Inherits MarshalByRefObject
             GetUserGroupForEdit = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "GetUserGroupForEdit: " & ex.Message, 0, "")
-            RecSet.Close()
+            If RecSet IsNot Nothing AndAlso (RecSet.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RecSet.Close()
             RecSet = Nothing
             GetUserGroupForEdit = ds
         End Try
@@ -426,7 +426,7 @@ Public Class Users : Inherits MarshalByRefObject
             ListSecurityCategories = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListSecurityCategories: " & ex.Message, 0, "")
-            RecSet.Close()
+            If RecSet IsNot Nothing AndAlso (RecSet.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RecSet.Close()
             RecSet = Nothing
             ListSecurityCategories = ds
         End Try
@@ -447,7 +447,7 @@ Public Class Users : Inherits MarshalByRefObject
             ListSecurityCategoriesItems = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListSecurityCategoriesItems: " & ex.Message, 0, "")
-            RecSet.Close()
+            If RecSet IsNot Nothing AndAlso (RecSet.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RecSet.Close()
             RecSet = Nothing
             ListSecurityCategoriesItems = ds
         End Try
@@ -467,7 +467,7 @@ Public Class Users : Inherits MarshalByRefObject
             ListSecurityCategoriesItemsPermissions = ds
         Catch ex As Exception
             AdminCustom.AddLog(0, "ListSecurityCategoriesItemsPermissions: " & ex.Message, 0, "")
-            RecSet.Close()
+            If RecSet IsNot Nothing AndAlso (RecSet.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RecSet.Close()
             RecSet = Nothing
             ListSecurityCategoriesItemsPermissions = ds
         End Try
@@ -492,7 +492,7 @@ Public Class Users : Inherits MarshalByRefObject
             UpdateUserGroupPermissions = 1
         Catch ex As Exception
             AdminCustom.AddLog(0, "UpdateUserGroupPermissions: " & ex.Message, 0, "")
-            RecSet.Close()
+            If RecSet IsNot Nothing AndAlso (RecSet.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then RecSet.Close()
             RecSet = Nothing
             UpdateUserGroupPermissions = 0
         End Try
