@@ -15,11 +15,15 @@ Public Class ReportTests
         IO.File.Delete(IO.Path.Combine(strDir, "report.htm"))
         OnUI(Sub() Main.strTempFilePath = strDir)
         ClickTool("Reports")
-        WhenShown("frmReportsType", Sub(frm)
-                                        CType(frm, frmReportsType).cboType.Text = "List"
-                                        Click(CType(frm, frmReportsType).cmdOK)
-                                    End Sub)
-        OnUI(Sub() Click(Forms.frmReports.cmdAdd))
+        ' Adds a report of the List type and leaves its edit screen open.
+        Dim addListReport = Sub()
+                                WhenShown("frmReportsType", Sub(frm)
+                                                                CType(frm, frmReportsType).cboType.Text = "List"
+                                                                Click(CType(frm, frmReportsType).cmdOK)
+                                                            End Sub)
+                                OnUI(Sub() Click(Forms.frmReports.cmdAdd))
+                            End Sub
+        addListReport()
         OnUI(Sub()
                  Dim frmEdit As frmReportsEdit = Forms.frmReportsEdit
                  frmEdit.cboReportOn.Text = "Accounts"
@@ -80,11 +84,7 @@ Public Class ReportTests
         ' A range that runs backwards covers no month.
         openAccounts()
         Assert.DoesNotContain("Mdina Glass", runFrom2012("Accounts by country of business", "12", "11", "2012"))
-        WhenShown("frmReportsType", Sub(frm)
-                                        CType(frm, frmReportsType).cboType.Text = "List"
-                                        Click(CType(frm, frmReportsType).cmdOK)
-                                    End Sub)
-        OnUI(Sub() Click(Forms.frmReports.cmdAdd))
+        addListReport()
         OnUI(Sub()
                  Forms.frmReportsEdit.cboReportOn.Text = "Products"
                  Forms.frmReportsEdit.lvwFields.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Product Name").Checked = True
